@@ -1,0 +1,535 @@
+Imports Microsoft.Win32
+
+Namespace TweakUtils
+Partial Public Class Form1
+    Inherits Windows.Forms.GlassForm
+
+#Region "Über-Menü"
+    Private Sub MetroButton10_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton10.Click
+        CheckForUpdate()
+    End Sub
+#End Region
+
+#Region "Allgemines"
+    Sub ReadGeneralSettings()
+        ' ReadAllLines throws if the settings folder or file is missing, and nothing here creates
+        ' a default file.
+        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "general.sf"))
+        For Each line In readgeneral
+            ' Each line is expected as "Key:Value". Keys are found with a case-sensitive Contains
+            ' and the first matching branch wins, so a new key must not contain the name of an
+            ' earlier key. Lines that match no key are skipped, and a key missing from the file
+            ' leaves its field unchanged.
+            If line.Contains("GodMode") Then
+                ' Split cuts at every colon and only the second part is used, so "GodMode:True"
+                ' gives "True". A matching line with no colon makes index 1 throw. The text is
+                ' converted to the field's type on assignment, so a value that does not convert to
+                ' that type throws as well.
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                GodMode = linesplit(1)
+                Continue For
+            ElseIf line.Contains("BootOptimizing") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                BootOptimizing = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ConfirmFileDeleteDialog") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ConfirmFileDeleteDialog = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AutoRebootAfterUpdate") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AutoRebootAfterUpdate = linesplit(1)
+                Continue For
+            ElseIf line.Contains("WinX") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                WinX = linesplit(1)
+                Continue For
+            ElseIf line.Contains("TaskManager") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                TaskManager = linesplit(1)
+                Continue For
+            ElseIf line.Contains("WebSearchPrompt") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                WebSearchPrompt = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AutoRebootAfterCrash") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AutoRebootAfterCrash = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ForceShutdown") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ForceShutdown = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ErrorReporting") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ErrorReporting = linesplit(1)
+                Continue For
+            ElseIf line.Contains("SimpleFileSharing") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                SimpleFileSharing = linesplit(1)
+                Continue For
+            ElseIf line.Contains("KernelInMemory") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                KernelInMemory = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ClearPageFileAtShutdown") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ClearPageFileAtShutdown = linesplit(1)
+                Continue For
+            ElseIf line.Contains("BandwidthLimit") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                BandwidthLimit = linesplit(1)
+                Continue For
+            ElseIf line.Contains("VerboseLogging") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                VerboseLogging = linesplit(1)
+                Continue For
+            End If
+        Next
+    End Sub
+    Sub WriteGeneralSettings()
+        If IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "general.sf")) Then
+            IO.File.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "general.sf"))
+        End If
+        ' Writes one "Key:Value" line per field in the format ReadGeneralSettings parses.
+        ' Boolean.ToString gives "True" or "False", which convert back to the same values when
+        ' read. The settings folder must already exist, or the StreamWriter constructor throws.
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "general.sf"))
+        With writer
+            .WriteLine("GodMode:" + GodMode.ToString)
+            .WriteLine("BootOptimizing:" + BootOptimizing.ToString)
+            .WriteLine("ConfirmFileDeleteDialog:" + ConfirmFileDeleteDialog.ToString)
+            .WriteLine("AutoRebootAfterUpdate:" + AutoRebootAfterUpdate.ToString)
+            .WriteLine("WinX:" + WinX.ToString)
+            .WriteLine("TaskManager:" + TaskManager.ToString)
+            .WriteLine("WebSearchPrompt:" + WebSearchPrompt.ToString)
+            .WriteLine("AutoRebootAfterCrash:" + AutoRebootAfterCrash.ToString)
+            .WriteLine("ForceShutdown:" + ForceShutdown.ToString)
+            .WriteLine("ErrorReporting:" + ErrorReporting.ToString)
+            .WriteLine("SimpleFileSharing:" + SimpleFileSharing.ToString)
+            .WriteLine("KernelInMemory:" + KernelInMemory.ToString)
+            .WriteLine("ClearPageFileAtShutdown:" + ClearPageFileAtShutdown.ToString)
+            .WriteLine("BandwidthLimit:" + BandwidthLimit.ToString)
+            .WriteLine("VerboseLogging:" + VerboseLogging.ToString)
+            .Flush()
+            .Close()
+        End With
+    End Sub
+    Private Sub MetroButton5_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton5.Click
+        ' Each default is set twice: on GeneralSettings, and on the form field that
+        ' WriteGeneralSettings writes from. Both must be set before the write, or the file keeps
+        ' the old value.
+        GeneralSettings.GodMode = False
+        GodMode = False
+        GeneralSettings.BootOptimizing = False
+        BootOptimizing = False
+        GeneralSettings.ConfirmFileDeleteDialog = False
+        ConfirmFileDeleteDialog = False
+        GeneralSettings.AutoRebootAfterUpdate = True
+        AutoRebootAfterUpdate = True
+        GeneralSettings.WinX = True
+        WinX = True
+        GeneralSettings.TaskManager = True
+        TaskManager = True
+        GeneralSettings.WebSearchPrompt = True
+        WebSearchPrompt = True
+        GeneralSettings.AutoRebootAfterCrash = True
+        AutoRebootAfterCrash = True
+        GeneralSettings.ForceShutdown = False
+        ForceShutdown = False
+        GeneralSettings.ErrorReporting = True
+        ErrorReporting = True
+        GeneralSettings.SimpleFileSharing = True
+        SimpleFileSharing = True
+        GeneralSettings.KernelInMemory = False
+        KernelInMemory = False
+        GeneralSettings.ClearPageFileAtShutdown = False
+        ClearPageFileAtShutdown = False
+        GeneralSettings.BandwidthLimit = True
+        BandwidthLimit = True
+        GeneralSettings.VerboseLogging = False
+        VerboseLogging = False
+        My.Settings.Changed = True
+        WriteGeneralSettings()
+        MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
+#Region "Darstellung"
+    Sub ReadRepresentationSettings()
+        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf"))
+        For Each line In readgeneral
+            ' The underscore in "Border_Width" keeps this branch from also matching the
+            ' "PaddedBorderWidth" line, which contains "BorderWidth". The key must stay the same
+            ' as the one WriteRepresentationSettings writes.
+            If line.Contains("Border_Width") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                BorderWidth = linesplit(1)
+                Continue For
+            ElseIf line.Contains("PaddedBorderWidth") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                PaddedBorderWidth = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AeroPeekDelayTime") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AeroPeekDelayTime = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ShortcutArrows") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ShortcutArrows = linesplit(1)
+                Continue For
+            ElseIf line.Contains("PaintDesktopVersion") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                PaintDesktopVersion = linesplit(1)
+                Continue For
+            ElseIf line.Contains("DisplayTrayItems") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                DisplayTrayItems = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AnimateWindow") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AnimateWindow = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AeroShake") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AeroShake = linesplit(1)
+                Continue For
+            ElseIf line.Contains("AeroSnap") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                AeroSnap = linesplit(1)
+                Continue For
+            ElseIf line.Contains("NotificationBalloons") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                NotificationBalloons = linesplit(1)
+                Continue For
+            ElseIf line.Contains("DesktopPreview") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                DesktopPreview = linesplit(1)
+                Continue For
+            ElseIf line.Contains("TaskbarVisible") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                TaskbarVisible = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ExtendedContextMenu") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ExtendedContextMenu = linesplit(1)
+                Continue For
+            ElseIf line.Contains("RecycleBinOnComputer") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                RecycleBinOnComputer = linesplit(1)
+                Continue For
+            End If
+        Next
+    End Sub
+    Sub WriteRepresentationSettings()
+        If IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf")) Then
+            IO.File.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf"))
+        End If
+        ' Line order does not matter to ReadRepresentationSettings, because it matches by key.
+        ' Each key written here must be exactly the text it searches for, including
+        ' "Border_Width".
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf"))
+        With writer
+            .WriteLine("Border_Width:" + BorderWidth.ToString)
+            .WriteLine("PaddedBorderWidth:" + PaddedBorderWidth.ToString)
+            .WriteLine("AeroPeekDelayTime:" + AeroPeekDelayTime.ToString)
+            .WriteLine("ShortcutArrows:" + ShortcutArrows.ToString)
+            .WriteLine("PaintDesktopVersion:" + PaintDesktopVersion.ToString)
+            .WriteLine("DisplayTrayItems:" + DisplayTrayItems.ToString)
+            .WriteLine("AnimateWindow:" + AnimateWindow.ToString)
+            .WriteLine("AeroShake:" + AeroShake.ToString)
+            .WriteLine("AeroSnap:" + AeroSnap.ToString)
+            .WriteLine("NotificationBalloons:" + NotificationBalloons.ToString)
+            .WriteLine("DesktopPreview:" + DesktopPreview.ToString)
+            .WriteLine("TaskbarVisible:" + TaskbarVisible.ToString)
+            .WriteLine("ExtendedContextMenu:" + ExtendedContextMenu.ToString)
+            .WriteLine("RecycleBinOnComputer:" + RecycleBinOnComputer.ToString)
+            .Flush()
+            .Close()
+        End With
+    End Sub
+    Private Sub MetroButton2_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton2.Click
+        ' Windows.WindowBorder is a value type here, since its fields are set without New. Both
+        ' widths are filled in before it is assigned to WindowBorders. The form fields get the
+        ' same values because WriteRepresentationSettings saves the fields, not WindowBorders.
+        Dim borders As Windows.WindowBorder
+        borders.BorderWidth = -60
+        BorderWidth = -60
+        borders.PaddedBorderWidth = -15
+        PaddedBorderWidth = -15
+        RepresentationSettings.WindowBorders = borders
+        RepresentationSettings.AeroPeekDelayTime = 500
+        AeroPeekDelayTime = 500
+        RepresentationSettings.ShortcutArrows = True
+        ShortcutArrows = True
+        RepresentationSettings.PaintDesktopVersion = False
+        PaintDesktopVersion = False
+        RepresentationSettings.DisplayTrayItems = True
+        DisplayTrayItems = True
+        RepresentationSettings.AnimateWindow = True
+        AnimateWindow = True
+        RepresentationSettings.AeroShake = True
+        AeroShake = True
+        RepresentationSettings.AeroSnap = True
+        AeroSnap = True
+        RepresentationSettings.NotificationBalloons = True
+        NotificationBalloons = True
+        RepresentationSettings.DesktopPreview = True
+        DesktopPreview = True
+        RepresentationSettings.TaskbarVisible = True
+        TaskbarVisible = True
+        RepresentationSettings.ExtendedContextMenu = False
+        ExtendedContextMenu = False
+        RepresentationSettings.RecycleBinOnComputer = False
+        RecycleBinOnComputer = False
+        My.Settings.Changed = True
+        WriteRepresentationSettings()
+        MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
+#Region "Geräte"
+    Sub ReadDevicesSettings()
+        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf"))
+        For Each line In readgeneral
+            If line.Contains("LowDiskSpaceCheck") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                LowDiskSpaceCheck = linesplit(1)
+                Continue For
+            End If
+        Next
+    End Sub
+    Sub WriteDevicesSettings()
+        If IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf")) Then
+            IO.File.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf"))
+        End If
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf"))
+        With writer
+            .WriteLine("LowDiskSpaceCheck:" + LowDiskSpaceCheck.ToString)
+            .Flush()
+            .Close()
+        End With
+    End Sub
+    Private Sub MetroButton3_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton3.Click
+        ComboBox3.SelectedIndex = 0
+        DevicesSettings.LowDiskSpaceCheck = True
+        LowDiskSpaceCheck = True
+        My.Settings.Changed = True
+        WriteDevicesSettings()
+        MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
+#Region "Sicherheit"
+    ''' <summary>
+    ''' Same line format and first-match rules as ReadGeneralSettings.
+    ''' </summary>
+    Sub ReadSecuritySettings()
+        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf"))
+        For Each line In readgeneral
+            If line.Contains("CMDAccess") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                CMDAccess = linesplit(1)
+                Continue For
+            ElseIf line.Contains("Firewall") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                Firewall = linesplit(1)
+                Continue For
+            ElseIf line.Contains("UserAccountControl") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                UserAccountControl = linesplit(1)
+                Continue For
+            End If
+        Next
+    End Sub
+    Sub WriteSecuritySettings()
+        If IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf")) Then
+            IO.File.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf"))
+        End If
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf"))
+        With writer
+            .WriteLine("CMDAccess:" + CMDAccess.ToString)
+            .WriteLine("Firewall:" + Firewall.ToString)
+            .WriteLine("UserAccountControl:" + UserAccountControl.ToString)
+            .Flush()
+            .Close()
+        End With
+    End Sub
+    Private Sub MetroButton4_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton4.Click
+        SecuritySettings.CommandLineAccess = Windows.CMDAccess.AllAccess
+        ' The file stores this field, not SecuritySettings.CommandLineAccess, so 0 is what the
+        ' reset writes for CMDAccess.
+        CMDAccess = 0
+        SecuritySettings.Firewall = True
+        Firewall = True
+        SecuritySettings.UserAccountControl = True
+        UserAccountControl = True
+        My.Settings.Changed = True
+        WriteSecuritySettings()
+        MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
+#Region "Windows 8"
+    ''' <summary>
+    ''' Same line format and first-match rules as ReadGeneralSettings. "LockScreen" is not contained
+    ''' in any later key, so its branch cannot catch the other screen keys.
+    ''' </summary>
+    Sub ReadWindows8Settings()
+        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf"))
+        For Each line In readgeneral
+            If line.Contains("LockScreen") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                LockScreen = linesplit(1)
+                Continue For
+            ElseIf line.Contains("Charmbar") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                Charmbar = linesplit(1)
+                Continue For
+            ElseIf line.Contains("HotCorners") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                HotCorners = linesplit(1)
+                Continue For
+            ElseIf line.Contains("SkipMetroStartScreen") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                SkipMetroStartScreen = linesplit(1)
+                Continue For
+            ElseIf line.Contains("UninstallFromStart") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                UninstallFromStart = linesplit(1)
+                Continue For
+            ElseIf line.Contains("ChangeStartScreenBackground") Then
+                Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
+                ChangeStartScreenBackground = linesplit(1)
+                Continue For
+            End If
+        Next
+    End Sub
+    Sub WriteWindows8Settings()
+        If IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf")) Then
+            IO.File.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf"))
+        End If
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf"))
+        With writer
+            .WriteLine("LockScreen:" + LockScreen.ToString)
+            .WriteLine("Charmbar:" + Charmbar.ToString)
+            .WriteLine("HotCorners:" + HotCorners.ToString)
+            .WriteLine("SkipMetroStartScreen:" + SkipMetroStartScreen.ToString)
+            .WriteLine("UninstallFromStart:" + UninstallFromStart.ToString)
+            .WriteLine("ChangeStartScreenBackground:" + ChangeStartScreenBackground.ToString)
+            .Flush()
+            .Close()
+        End With
+    End Sub
+    Private Sub MetroButton11_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton11.Click
+        Windows8Settings.EnableLockScreen = True
+        LockScreen = True
+        Windows8Settings.EnableCharmbar = True
+        Charmbar = True
+        Windows8Settings.EnableHotCorners = True
+        HotCorners = True
+        Windows8Settings.SkipMetroStartScreen = False
+        SkipMetroStartScreen = False
+        Windows8Settings.EnableUninstallFromStart = True
+        UninstallFromStart = True
+        Windows8Settings.EnableChangingStartBackground = True
+        ChangeStartScreenBackground = True
+        My.Settings.Changed = True
+        WriteWindows8Settings()
+        MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+#End Region
+
+#Region "Über"
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Process.Start("mailto:kontakt@mail.example")
+    End Sub
+#End Region
+
+#Region "Monitor"
+    Private Sub TrackBar2_Scroll(sender As System.Object, e As System.EventArgs) Handles TrackBar2.Scroll
+        ' This runs on every Scroll event, so the gamma changes while the slider moves, not only
+        ' when it is released. The label gets the integer value through implicit conversion to
+        ' text.
+        Monitor.MonitorGamma = TrackBar2.Value
+        Label18.Text = TrackBar2.Value
+    End Sub
+#End Region
+
+#Region "Einstellungen"
+    Private Sub MetroCheck2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck2.CheckedChanged
+        ' Setting Checked from code also raises CheckedChanged. While FirstRun is True, the change
+        ' is neither saved nor followed by a restart.
+        If FirstRun = False Then
+            My.Settings.GlassDesign = MetroCheck2.Checked
+            ' The setting is saved explicitly before Restart, so the value is already stored when
+            ' the new instance starts.
+            My.Settings.Save()
+            DesignChange = True
+            MessageBox.Show("Die Andwendung wird jetzt neu gestartet, damit die Änderungen wirksam werden.", "Anwendung neu starten", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Application.Restart()
+        End If
+    End Sub
+#End Region
+
+#Region "Anpassen"
+    Private Sub MetroButton13_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton13.Click
+        Form9.Show()
+    End Sub
+    Private Sub MetroButton14_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton14.Click
+        Dim file As New OpenFileDialog
+        ' Each pair is "description|patterns". The dialog opens on the first entry, JPG, so PNG
+        ' and BMP files are only listed after the user switches the filter.
+        file.Filter = "JPG (*.jpg, *.jpeg)|*.jpg;*.jpeg|Portable Network Graphics (*.png)|*.png|Bitmap (*.bmp)|*.bmp"
+        If file.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            ImagePath = file.FileName
+            ' Image.FromFile keeps the file locked while the image is alive. ImagePath is set
+            ' before loading, so if the file is not a valid image and FromFile throws, ImagePath
+            ' already holds the new path while the text box still shows the old one.
+            PictureBox1.Image = Image.FromFile(file.FileName)
+            TextBox2.Text = file.FileName
+        End If
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Registers the application under a fixed CLSID in HKEY_CLASSES_ROOT and lists it in the
+    ''' Control Panel namespace under HKEY_LOCAL_MACHINE. Both hives need write access, which
+    ''' normally means an elevated process; without it OpenSubKey with writable True throws. The
+    ''' CLSID text must be the same in every path below.
+    ''' </summary>
+    Sub AddTweakUtilsToControlPanel()
+        Dim key = Registry.ClassesRoot.OpenSubKey("CLSID", True)
+        ' CreateSubKey opens the key if it already exists, so running this again rewrites the
+        ' values instead of failing. The key it returns is not kept, so the key is opened again
+        ' below for writing.
+        key.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        Dim TweakUtilsKey = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
+        ' Nothing as the value name sets the key's default value, which is the display name.
+        TweakUtilsKey.SetValue(Nothing, "TweakUtils", Microsoft.Win32.RegistryValueKind.String)
+        TweakUtilsKey.SetValue("InfoTip", "Mit TweakUtils können Sie ihren Computer an ihre Bedürfnisse anpassen und können Informationen zum besseren Verständnis über ihren Computer auslesen.", Microsoft.Win32.RegistryValueKind.String)
+        TweakUtilsKey.CreateSubKey("DefaultIcon")
+        Dim DefaultIcon = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\DefaultIcon", True)
+        ' ",0" after the path selects the first icon resource in the executable.
+        DefaultIcon.SetValue(Nothing, Application.ExecutablePath + ",0", Microsoft.Win32.RegistryValueKind.String)
+        TweakUtilsKey.CreateSubKey("Shell")
+        TweakUtilsKey.CreateSubKey("Shell\Open")
+        TweakUtilsKey.CreateSubKey("Shell\Open\command")
+        Dim cmdkey = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\Shell\Open\command", True)
+        ' The default value of Shell\Open\command is the command Explorer runs when the entry is
+        ' opened.
+        cmdkey.SetValue(Nothing, Application.ExecutablePath, Microsoft.Win32.RegistryValueKind.String)
+        TweakUtilsKey.CreateSubKey("ShellFolder")
+        Dim ShellFolder = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\ShellFolder", True)
+        ' The four flags are distinct bits, so their sum equals their Or: &H10 + &H4 + &H2 + &H8 =
+        ' &H1E (30), stored as a DWORD.
+        ShellFolder.SetValue("Attributes", (&H10 + &H4 + &H2 + &H8), Microsoft.Win32.RegistryValueKind.DWord)
+        'Folgender Quelltext trägt die Apllikation in die Windows Systemsteuerung ein. (Eine Art 'Fake-Eintrag'), sodass TweakUtils
+        'in der Windows Systemsteuerung auffindbar ist.
+        Dim key2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
+        key2.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        Dim TweakUtilsKey2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
+        TweakUtilsKey2.SetValue(Nothing, "Fügt TweakUtils zur Systemsteuerung hinzu ...", Microsoft.Win32.RegistryValueKind.String)
+    End Sub
+End Class
+End Namespace

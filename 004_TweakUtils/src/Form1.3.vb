@@ -1,0 +1,83 @@
+Imports System.IO
+
+Imports System.Media
+
+Imports Microsoft.WindowsAPICodePack.Dialogs
+Imports Microsoft.WindowsAPICodePack.Shell
+
+
+Namespace TweakUtils
+Partial Public Class Form1
+    Inherits Windows.Forms.GlassForm
+    Private GadgetVersionShown As Boolean
+
+    Public Sub RemoveTweakUtilsFromControlPanel()
+        Dim mk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("CLSID", True)
+        mk.DeleteSubKeyTree("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
+        key.DeleteSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+    End Sub
+
+    Private Sub MetroCheck3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck3.CheckedChanged
+
+        If MetroCheck3.Checked Then
+            AddTweakUtilsToControlPanel()
+            My.Settings.InControlPanel = True
+        Else
+            RemoveTweakUtilsFromControlPanel()
+            My.Settings.InControlPanel = False
+        End If
+
+    End Sub
+
+    Private Sub MetroButton12_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton12.Click
+
+        Dim result As DialogResult = MessageBox.Show("Die Bedienungsanleitung ist nicht mehr auf dem neuesten Stand. Möchten Sie sie trotzdem öffnen?", "Bedienungsanleitung", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+
+        If result = DialogResult.Yes Then
+            Process.Start(Path.Combine(My.Application.Info.DirectoryPath, "Bedienungsanleitung.pdf"))
+        End If
+
+    End Sub
+
+
+    Private Sub CommandLink5_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink5.Click
+        Form7.Show()
+    End Sub
+
+    Private Sub CommandLink3_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink3.Click
+        Form5.Show()
+    End Sub
+
+    Private Sub CommandLink4_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink4.Click
+        Form6.Show()
+    End Sub
+
+    Private Sub CommandLink1_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink1.Click
+        Form4.Show()
+    End Sub
+
+    Private Sub CommandLink2_Click(sender As System.Object, e As System.EventArgs) Handles CommandLink2.Click
+        Form11.Show()
+    End Sub
+
+    Private Sub GadgetVersionAnzeigenversteckenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GadgetVersionAnzeigenversteckenToolStripMenuItem.Click
+        If GadgetVersionShown Then
+            Form12.Close()
+            GadgetVersionShown = False
+        ElseIf Not GadgetVersionShown Then
+            Form12.Show()
+            GadgetVersionShown = True
+        End If
+    End Sub
+
+    Private Sub EinstellungenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EinstellungenToolStripMenuItem.Click
+        Me.Show()
+        TabControl1.SelectedTab = TabPage8
+    End Sub
+
+    Private Sub BeendenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
+        Application.Exit()
+    End Sub
+End Class
+End Namespace

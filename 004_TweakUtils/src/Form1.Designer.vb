@@ -1,0 +1,74 @@
+Namespace TweakUtils
+Partial Class Form1
+    Inherits Windows.Forms.GlassForm
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents MetroSwitch5 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch4 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch3 As Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch2 As Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch1 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch9 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch8 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch7 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch6 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents MetroButton2 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton1 As Windows.Forms.MetroButton
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch10 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch12 As Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch11 As Windows.Forms.MetroSwitch
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch14 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch13 As Windows.Forms.MetroSwitch
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents MetroButton5 As Windows.Forms.MetroButton
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch29 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch28 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch27 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch26 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch25 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch24 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch23 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents MetroSwitch22 As Windows.Forms.MetroSwitch
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,56 @@
+Imports Windows.Net
+Imports System.Threading
+Imports System.IO
+
+Namespace TweakUtils
+Public Class Form11
+    Private WithEvents UpdateDownload As New Windows.Net.Download
+    Dim UpdateThread As New Thread(AddressOf DownloadUpdate)
+
+    Private Sub Form11_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+
+        If My.Settings.GlassDesign Then
+            GlassEnabled = True
+        ElseIf Not My.Settings.GlassDesign Then
+            GlassEnabled = False
+            Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        End If
+
+        UpdateThread.Start()
+
+    End Sub
+
+    Private Sub DownloadUpdate()
+        UpdateDownload.DownloadFile(My.Settings.UpdateURL, Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
+    End Sub
+
+    Private Sub UpdateDownload_DownloadFinished(sender As Object, e As Windows.Net.DownloadFinishedEventArgs) Handles UpdateDownload.DownloadFinished
+        Dim msg = MessageBox.Show("Die Datei befindet sich im Verzeichnis: " & Environment.NewLine & "Möchten Sie den Ordner öffnen?", "Erfolgreich aktualisiert", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If msg = System.Windows.Forms.DialogResult.Yes Then
+            Process.Start(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
+
+        End If
+        Me.Close()
+
+    End Sub
+
+    Private Sub UpdateDownload_DownloadProgressChanged(sender As Object, e As Windows.Net.DownloadProgressChangedEventArgs) Handles UpdateDownload.DownloadProgressChanged
+
+        Me.BeginInvoke(Sub()
+                           Me.MetroProgress1.Value = CLng(e.Percentage)
+                       End Sub)
+        Me.BeginInvoke(Sub()
+                           Me.Label1.Text = e.BytesReceived(SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(SizeUnit.Kilobytes) & " KB"
+                       End Sub)
+        Me.BeginInvoke(Sub()
+                           Me.Label2.Text = e.Percentage.ToString & " %"
+                       End Sub)
+        Me.BeginInvoke(Sub()
+                           Me.Label3.Text = e.DownloadSpeed & " KB/s"
+                       End Sub)
+        Me.BeginInvoke(Sub()
+                           Me.Label4.Text = e.RemainingTime(TimeUnit.Seconds) & " sec verbleibend"
+                       End Sub)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,393 @@
+Imports System.Threading
+Imports TweakUtils
+Imports System.ServiceProcess
+Imports Microsoft.WindowsAPICodePack.Shell
+Imports Microsoft.WindowsAPICodePack.Shell.PropertySystem
+
+Namespace TweakUtils
+Partial Public Class Form2
+    Inherits Windows.Forms.GlassForm
+
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents TextBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents TextBox33 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox32 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents CPUCounter As System.Diagnostics.PerformanceCounter
+    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress2 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress3 As Windows.Forms.MetroProgress
+    Friend WithEvents TextBox65 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox66 As System.Windows.Forms.TextBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox67 As System.Windows.Forms.TextBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DetailsAnzeigenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage14 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage15 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage16 As System.Windows.Forms.TabPage
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeinstallierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' Starts one worker per information group, so the slow lookups run side by side instead of one
+    ''' after another on the UI thread. A thread that has already been started cannot be started
+    ''' again, so this is only called once, from Form2_Load.
+    ''' </summary>
+    Private Sub GetInformation()
+
+        ComputerThread.Start()
+        OSThread.Start()
+        UserThread.Start()
+        CPUThread.Start()
+        RAMThread.Start()
+        MotherboardThread.Start()
+        BIOSThread.Start()
+        GraphicThread.Start()
+        DriveThread.Start()
+        NetworkThread.Start()
+        PrinterThread.Start()
+
+    End Sub
+
+    ''' <summary>
+    ''' All values are read into locals on the calling thread first. Only the delegate passed to
+    ''' BeginInvoke may touch controls, because Windows Forms controls belong to the thread that
+    ''' created the form.
+    ''' </summary>
+    Private Sub ComputerInfo()
+
+        ' Computer Information
+        Dim ComputerName As String = Computer.DeviceName
+        Dim ComputerFamily As String = Computer.DeviceFamily
+        Dim ComputerManufacturer As String = Computer.DeviceManufacturer
+        Dim ComputerGUID As String = Computer.UniversallyUniqueIdentifier
+        Dim ComputerPCName As String = Computer.Name
+        Dim ComputerDescription As String = Computer.Description
+        Dim ComputerPicture As Image = Computer.ManufacturerPicture
+
+        ' BeginInvoke queues the delegate on the UI thread and returns at once, so the worker
+        ' never waits for the UI. It needs the form's window handle, which exists once Load has
+        ' been raised.
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub OSInfo()
+
+        ' OS Information
+        Dim OSName As String = OS.Name
+        Dim OSVersion As String = OS.NTVersion
+        Dim OSPrettyVersion As String = OS.Version
+        Dim OSCodename As String = OS.Codename
+        Dim OSArchitecture As String = OS.Architecture
+        Dim OSPlatform As String = OS.Platform
+        Dim OSProductKey As String = OS.WindowsProductKey
+        Dim OSProductID As String = OS.ProductID
+        Dim OSBootMode As String = OS.BootMode
+        Dim OSLogo As Image = OS.Logo
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+
+    Private Sub UserInfo()
+
+        ' User Information
+        Dim UserName As String = User.Name
+        Dim UserDomain As String = User.Domain
+        Dim UserGroup As String = User.Group
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub CPUInfo()
+
+        ' CPU Information
+        Dim CPUName As String = CPU.Name
+        Dim CPUSpeed As String = CPU.ClockSpeed
+        Dim CPULogical As String = CPU.LogicalProcessors.ToString
+        Dim CPUCores As String = CPU.Cores.ToString
+        Dim CPUL2Size As String = CPU.L2CacheSize.ToString
+        Dim CPUL2Speed As String = CPU.L2CacheSpeed.ToString
+        Dim CPUL3Size As String = CPU.L3CacheSize.ToString
+        Dim CPUL3Speed As String = CPU.L3CacheSpeed.ToString
+        Dim CPUPicture As Image = CPU.Picture
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+
+    Private Sub RAMInfo()
+
+        ' RAM Information
+        Dim PhysicalRAM As String = RAM.PhysicalRAM(Windows.InfoType.Normal) & " MB"
+        Dim VirtualRAM As String = RAM.VirtualRAM(Windows.InfoType.Normal) & " MB"
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub MotherboardInfo()
+
+        ' Motherboard Information
+        Dim MotherboardName As String = Motherboard.Name
+        Dim MotherboardID As String = Motherboard.DeviceID
+        Dim MotherboardPrimaryBus As String = Motherboard.PrimaryBusType
+        Dim MotherboardSecondaryBus As String = Motherboard.SecondaryBusType
+        Dim MotherboardStatus As String = Motherboard.Status
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub BIOSInfo()
+
+        ' BIOS Information
+        Dim BIOSName As String = BIOS.Name
+        Dim BIOSVersion As String = BIOS.Version
+        Dim BIOSSerialNumber As String = BIOS.SerialNumber
+        Dim BIOSManufacturer As String = BIOS.Manufacturer
+        Dim BIOSReleaseDate As String = BIOS.ReleaseDate
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub GraphicInfo()
+
+        ' Graphic Information
+        Dim GraphicName As String = Graphic.Name
+        Dim GraphicScreens As String = Graphic.Screens.ToString
+        Dim GraphicPrimaryResolution As String = Graphic.Resolution
+        Dim GraphicColorDepth As String = Graphic.ColorDepth.ToString
+        Dim GraphicVideoCards As String = Graphic.VideoCards
+        ' ToArray copies the list, so the array handed to the UI thread stays fixed even if the
+        ' source changes later.
+        Dim GraphicSupportedResultions() As String = Graphic.SupportedResolutions.ToArray
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+
+    Private Sub DriveInfo()
+
+        ' Drive Information
+        Dim Drive() As Drives.Drive = Drives.Drives.ToArray
+
+        ' CD-DVD-BD Drives
+        Dim CDDVDBDName As String = CDDVDBD.Name
+        Dim CDDVDBDDescription As String = CDDVDBD.Description
+        Dim CDDVDBDDrive As String = CDDVDBD.Drive
+        Dim CDDVDBDMediaLoaded As String = CDDVDBD.MediaLoaded.ToString
+        Dim CDDVDBDSerialNumber As String = CDDVDBD.SerialNumber
+        Dim CDDVDBDPNPID As String = CDDVDBD.ID
+        Dim CDDVDBDManufacturer As String = CDDVDBD.Manufacturer
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+
+    Private Sub NetworkInfo()
+
+        ' Network Information
+        Dim NetworkLocalIP As String = Network.LocalIP
+        Dim NetworkPublicIP As String = Network.PublicIP
+        Dim NetworkAdapters() As String = Network.Adapters.ToArray
+
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    Private Sub PrinterInfo()
+
+        ' Printer Information
+        Dim Settings As New Drawing.Printing.PrinterSettings
+        Dim MainPrinter As String = Settings.PrinterName
+        Dim Printers() As String = Printer.Printers.ToArray
+
+
+        Me.BeginInvoke(New Action(Sub()
+
+        End Sub))
+
+    End Sub
+
+    ''' <summary>
+    ''' Tick of a Windows Forms timer is raised on the UI thread, so controls are set directly here
+    ''' without BeginInvoke.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+
+        ' CPU Temp
+        TextBox18.Text = CPU.Temperature
+
+        ' CPU Usage
+        Dim CurrentCPUUsage As Double = Math.Round(CPUCounter.NextValue, 1)
+        ' NextValue computes the load from the previous sample, so the first call returns 0 and
+        ' each later reading covers the time since the previous tick. Example: 42.46 rounds to
+        ' 42.5 for the label. CInt then rounds half to even, so the bar shows 42, while 43.5 would
+        ' show 44.
+        MetroProgress1.Value = CInt(CurrentCPUUsage)
+        ' The Double is formatted with the current culture, so a German system shows "42,5 %".
+        Label23.Text = CurrentCPUUsage & " %"
+
+        ' RAM Usage
+        Dim CurrentRAMUsed As Long = CLng(RAM.UsedRAM / RAM.PhysicalRAM(Windows.InfoType.Normal) * 100)
+        ' Example: 6144 MB used of 16384 MB gives 37.5, which CLng rounds half to even, to 38.
+        MetroProgress2.Value = CurrentRAMUsed
+        Label28.Text = CurrentRAMUsed & " %"
+        TextBox21.Text = RAM.PhysicalRAM(Windows.InfoType.Free) & " MB"
+        TextBox23.Text = RAM.VirtualRAM(Windows.InfoType.Free) & " MB"
+        Label29.Text = RAM.UsedRAM & " MB von " & RAM.PhysicalRAM(Windows.InfoType.Normal) & " MB werden verwendet"
+
+        ' Battery Percentage
+        MetroProgress3.Value = CLng(Battery.Charge)
+        Label46.Text = Battery.Charge & " %"
+
+        ' Power Line Status
+        If Battery.PowerLineStatus = Windows.PowerLineStatus.Online Then
+            ' If the status matches none of the three cases, the text and picture keep the values
+            ' from the previous tick.
+            TextBox38.Text = "Netzbetrieb, wird aufgeladen ..."
+            PictureBox5.Image = My.Resources.Battery_Line_Full
+        ElseIf Battery.PowerLineStatus = Windows.PowerLineStatus.Offline Then
+            TextBox38.Text = "Netzbetrieb"
+            PictureBox5.Image = My.Resources.Battery_Line
+        ElseIf Battery.PowerLineStatus = Windows.PowerLineStatus.Battery Then
+            TextBox38.Text = "Akkubetrieb"
+            PictureBox5.Image = My.Resources.Battery_Full
+        End If
+
+        ' Internet Connection State
+        If Network.ConnectedToInternet = True Then
+            TextBox53.Text = "Verbindung hergestellt"
+        ElseIf Network.ConnectedToInternet = False Then
+            TextBox53.Text = "Verbindung nicht hergestellt"
+        End If
+
+        ' Lock Buttons
+        TextBox54.Text = Keyboard.CapsLock.ToString
+        TextBox55.Text = Keyboard.ScrollLock.ToString
+        TextBox56.Text = Keyboard.AltKeyDown.ToString
+        TextBox57.Text = Keyboard.CtrlKeyDown.ToString
+        TextBox58.Text = Keyboard.ShiftKeyDown.ToString
+
+    End Sub
+
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' Glass Effekt
+        If My.Settings.GlassDesign = True Then
+            ' GlassEnabled is only switched on here. When the setting is off, it keeps the value
+            ' the form already has.
+            GlassEnabled = True
+        End If
+
+        GetInformation()
+        ' The timer starts after the workers. Its ticks and the workers' BeginInvoke callbacks
+        ' both run on the UI thread, so they never run at the same time.
+        Timer1.Enabled = True
+
+        ' Setting SelectedIndex throws ArgumentOutOfRangeException if ComboBox3 has no items. It
+        ' raises SelectedIndexChanged when the index actually changes.
+        ComboBox3.SelectedIndex = 0
+
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
+
+        ' SelectedIndex is -1 when nothing is selected. The index is passed to Drives unchanged,
+        ' so ComboBox2's items must be in the same order as the entries in Drives.
+        Dim L As Integer = ComboBox2.SelectedIndex
+
+        TextBox39.Text = Drives.Name(L)
+        TextBox40.Text = Drives.Capacity(L, True)
+        TextBox41.Text = Drives.FreeSpace(L, True)
+        TextBox42.Text = Drives.Format(L)
+        TextBox43.Text = Drives.Type(L).ToString
+
+    End Sub
+
+End Class
+End Namespace

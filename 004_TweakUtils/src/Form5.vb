@@ -1,0 +1,112 @@
+Imports System.IO
+Imports System.Threading
+Imports Windows.Net
+Imports Microsoft.WindowsAPICodePack.Taskbar
+
+Namespace TweakUtils
+Public Class Form5
+
+    Private WithEvents Download As New Windows.Net.Download
+    ''' <summary>
+    ''' A Thread object can be started only once, so the click handler replaces this one after it
+    ''' has run.
+    ''' </summary>
+    Private DownloadThread As New Thread(AddressOf Download_Download)
+
+    Private sfd As New SaveFileDialog
+    Private SizeUnit As Windows.Net.SizeUnit = Windows.Net.SizeUnit.KB
+    Private TimeUnit As Windows.Net.TimeUnit = Windows.Net.TimeUnit.Minutes
+    Private Taskbar As TaskbarManager = TaskbarManager.Instance
+
+    Private Sub MetroButton1_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton1.Click
+        ' The suggested name and filter come from the file name Download.FileName gives for the
+        ' entered URL.
+        sfd.FileName() = Path.GetFileNameWithoutExtension(Download.FileName(TextBox1.Text))
+        ' For "setup.zip" this gives "ZIP-File(*.zip)|*.zip". With no extension it becomes
+        ' "-File(*)|*".
+        sfd.Filter = Path.GetExtension(Download.FileName(TextBox1.Text)).Replace(".", "").ToUpper + "-File(*" + Path.GetExtension(Download.FileName(TextBox1.Text)) + ")|*" + Path.GetExtension(Download.FileName(TextBox1.Text))
+        If sfd.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            ' Only one download runs at a time. A click during a download still shows the dialog
+            ' but starts nothing.
+            If DownloadThread.IsAlive Then Return
+            ' A thread that has finished cannot be restarted, so a new one is created on the same
+            ' method.
+            If DownloadThread.ThreadState <> System.Threading.ThreadState.Unstarted Then DownloadThread = New Thread(AddressOf Download_Download)
+            DownloadThread.Start()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The labels and bar are changed through BeginInvoke so those updates run on the UI thread.
+    ''' The units are read on every event, so a menu choice shows from the next progress report on.
+    ''' </summary>
+    Private Sub Download_DownloadProgressChanged(sender As Object, e As Windows.Net.DownloadProgressChangedEventArgs) Handles Download.DownloadProgressChanged
+        If SizeUnit = Windows.Net.SizeUnit.B Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.B) & " B von " & e.TotalBytes(Windows.Net.SizeUnit.B) & " B"))
+        ElseIf SizeUnit = Windows.Net.SizeUnit.KB Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.KB) & " KB von " & e.TotalBytes(Windows.Net.SizeUnit.KB) & " KB"))
+        ElseIf SizeUnit = Windows.Net.SizeUnit.MB Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.MB) & " MB von " & e.TotalBytes(Windows.Net.SizeUnit.MB) & " MB"))
+        ElseIf SizeUnit = Windows.Net.SizeUnit.GB Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.GB) & " GB von " & e.TotalBytes(Windows.Net.SizeUnit.GB) & " GB"))
+        End If
+        ' The bar's Value is a Long with range 0 to 100.
+        BeginInvoke(New MethodInvoker(Sub() MetroProgress1.Value = CLng(e.Percentage)))
+        Taskbar.SetProgressState(TaskbarProgressBarState.Normal)
+        Taskbar.SetProgressValue(CInt(e.Percentage), 100)
+        BeginInvoke(New MethodInvoker(Sub() Label3.Text = e.Percentage & " %"))
+        BeginInvoke(New MethodInvoker(Sub() Label4.Text = e.DownloadSpeed & " KB/s"))
+        If TimeUnit = Windows.Net.TimeUnit.Seconds Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Seconds) & " Sekunden verbleibend"))
+        ElseIf TimeUnit = Windows.Net.TimeUnit.Minutes Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Minutes) & " Minuten verbleibend"))
+        ElseIf TimeUnit = Windows.Net.TimeUnit.Hours Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Hours) & " Stunden verbleibend"))
+        ElseIf TimeUnit = Windows.Net.TimeUnit.Days Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Days) & " Tage verbleibend"))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs on DownloadThread. The URL and target path are read once, when the thread starts.
+    ''' </summary>
+    Private Sub Download_Download()
+        Download.DownloadFile(TextBox1.Text, sfd.FileName)
+    End Sub
+
+#Region "EreignisMethodenVonMirBearbeitet"
+    Private Sub BytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles BytesToolStripMenuItem.Click
+        SizeUnit = Windows.Net.SizeUnit.B
+    End Sub
+
+    Private Sub KilobytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles KilobytesToolStripMenuItem.Click
+        SizeUnit = Windows.Net.SizeUnit.KB
+    End Sub
+
+    Private Sub MegabytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles MegabytesToolStripMenuItem.Click
+        SizeUnit = Windows.Net.SizeUnit.MB
+    End Sub
+
+    Private Sub GigabytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles GigabytesToolStripMenuItem.Click
+        SizeUnit = Windows.Net.SizeUnit.GB
+    End Sub
+
+    Private Sub SekundenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SekundenToolStripMenuItem.Click
+        TimeUnit = Windows.Net.TimeUnit.Seconds
+    End Sub
+
+    Private Sub MinutenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles MinutenToolStripMenuItem.Click
+        TimeUnit = Windows.Net.TimeUnit.Minutes
+    End Sub
+
+    Private Sub StundenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles StundenToolStripMenuItem.Click
+        TimeUnit = Windows.Net.TimeUnit.Hours
+    End Sub
+
+    Private Sub TageToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles TageToolStripMenuItem.Click
+        TimeUnit = Windows.Net.TimeUnit.Days
+    End Sub
+#End Region
+
+End Class
+End Namespace

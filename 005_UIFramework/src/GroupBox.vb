@@ -1,0 +1,110 @@
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Imports System.Drawing.Drawing2D
+Imports System.ComponentModel
+
+''' <summary>
+''' Container that draws its own border and caption. WS_EX_TRANSPARENT lets whatever lies behind
+''' show through outside the drawn parts.
+''' </summary>
+<ToolboxBitmap(GetType(System.Windows.Forms.GroupBox))> _
+Public Class Groupbox
+
+    Private _AeroMode As Boolean = False
+
+    Private _TextRectColor As Color = SystemColors.Control
+
+    Sub New()
+        InitializeComponent()
+
+        SetStyle(ControlStyles.AllPaintingInWmPaint Or _
+                 ControlStyles.OptimizedDoubleBuffer Or _
+                 ControlStyles.ResizeRedraw Or _
+                 ControlStyles.UserPaint Or _
+                 ControlStyles.SupportsTransparentBackColor, True)
+    End Sub
+    Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
+        MyBase.OnPaint(e)
+
+        With e.Graphics()
+            .SmoothingMode = SmoothingMode.AntiAlias
+
+            ' AeroMode only changes the text rendering hint. Layout and colors are the same in
+            ' both modes.
+            If AeroMode Then
+                .TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
+            Else
+                .TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
+            End If
+
+
+            ' The border starts at y 7, so the caption drawn at y 0 sits across the top edge. With
+            ' a Height of 100 the rectangle spans y 7 to 99.
+            Dim groupBoxRectangle As New Rectangle(0, 7, Width - 1, Height - 8)
+            .DrawRectangle(SystemPens.ControlDark, groupBoxRectangle)
+
+
+            Dim strSize As SizeF = e.Graphics.MeasureString(Me.Text,
+Me.Font)
+
+
+            Dim clr As Color
+
+            ' Painting requires a parent. The caption backing uses the parent's back color, or
+            ' TextRectColor when the parent's color is Transparent.
+            If FromHandle(Parent.Handle).BackColor = Color.Transparent Then
+                clr = TextRectColor
+            Else
+                clr = FromHandle(Parent.Handle).BackColor
+            End If
+
+            ' Blanks the border line behind the caption. It is 2 px wider and 1 px taller than the
+            ' measured text and starts at x 6, the same as DrawString.
+            e.Graphics.FillRectangle(New SolidBrush(clr),
+6, 0, strSize.Width + 2, strSize.Height + 1)
+
+
+            Dim drawFormat As New StringFormat(StringFormat.GenericDefault)
+            e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), 6, 0, drawFormat)
+        End With
+    End Sub
+
+    Protected Overrides Sub OnPaintBackground(ByVal pevent As System.Windows.Forms.PaintEventArgs)
+        MyBase.OnPaintBackground(pevent)
+    End Sub
+
+    Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
+        Get
+            Dim cp As CreateParams = MyBase.CreateParams
+
+            cp.ExStyle = cp.ExStyle Or &H20 'WS_EX_TRANSPARENT
+            Return cp
+        End Get
+    End Property
+
+    <Browsable(True), Category("Verhalten")> _
+Public Property AeroMode() As Boolean
+        Get
+            Return _AeroMode
+        End Get
+        Set(ByVal value As Boolean)
+            _AeroMode = value
+            Invalidate()
+        End Set
+    End Property
+
+    <Category("Darstellung"),
+Browsable(True)>
+    Public Property TextRectColor() As Color
+        Get
+            Return _TextRectColor
+        End Get
+        Set(ByVal val As Color)
+            _TextRectColor = val
+            Invalidate()
+        End Set
+    End Property
+
+
+End Class
