@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.Windows.Forms.VisualStyles
+Imports ContentAlignment = System.Drawing.ContentAlignment
 
 <ToolboxBitmap(GetType(System.Windows.Forms.Button))> _
 Public Class DropDownButton

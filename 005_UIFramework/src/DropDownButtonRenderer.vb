@@ -1,4 +1,5 @@
 Imports System.Windows.Forms.VisualStyles
+Imports ContentAlignment = System.Drawing.ContentAlignment
 
 Public Class DropDownButtonRenderer
 

@@ -15,6 +15,9 @@ Public Class Groupbox
 
     Private _TextRectColor As Color = SystemColors.Control
 
+    Private _Round As Boolean = False
+    Private _RoundRadius As Integer = 0
+
     Sub New()
         InitializeComponent()
 
@@ -42,7 +45,11 @@ Public Class Groupbox
             ' The border starts at y 7, so the caption drawn at y 0 sits across the top edge. With
             ' a Height of 100 the rectangle spans y 7 to 99.
             Dim groupBoxRectangle As New Rectangle(0, 7, Width - 1, Height - 8)
-            .DrawRectangle(SystemPens.ControlDark, groupBoxRectangle)
+            If Round AndAlso RoundRadius > 0 Then
+                .DrawPath(SystemPens.ControlDark, RoundedRectangle(groupBoxRectangle, RoundRadius))
+            Else
+                .DrawRectangle(SystemPens.ControlDark, groupBoxRectangle)
+            End If
 
 
             Dim strSize As SizeF = e.Graphics.MeasureString(Me.Text,
@@ -93,6 +100,42 @@ Public Property AeroMode() As Boolean
             Invalidate()
         End Set
     End Property
+
+    ''' <summary>
+    ''' With Round on, the border is drawn with corners of RoundRadius pixels.
+    ''' </summary>
+    <Browsable(True), Category("Darstellung")>
+    Public Property Round() As Boolean
+        Get
+            Return _Round
+        End Get
+        Set(ByVal value As Boolean)
+            _Round = value
+            Invalidate()
+        End Set
+    End Property
+
+    <Browsable(True), Category("Darstellung")>
+    Public Property RoundRadius() As Integer
+        Get
+            Return _RoundRadius
+        End Get
+        Set(ByVal value As Integer)
+            _RoundRadius = value
+            Invalidate()
+        End Set
+    End Property
+
+    Private Shared Function RoundedRectangle(ByVal r As Rectangle, ByVal radius As Integer) As GraphicsPath
+        Dim d As Integer = Math.Min(radius * 2, Math.Min(r.Width, r.Height))
+        Dim path As New GraphicsPath()
+        path.AddArc(r.X, r.Y, d, d, 180, 90)
+        path.AddArc(r.Right - d, r.Y, d, d, 270, 90)
+        path.AddArc(r.Right - d, r.Bottom - d, d, d, 0, 90)
+        path.AddArc(r.X, r.Bottom - d, d, d, 90, 90)
+        path.CloseFigure()
+        Return path
+    End Function
 
     <Category("Darstellung"),
 Browsable(True)>
