@@ -6,7 +6,7 @@ Namespace TweakUtils
 Public Class Form4
 
     Public CredentialDialog As New CredentialDialog
-    Public AccountsRegKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Fennotra Brilafen\TweakUtils\Accounts", True)
+    Public AccountsRegKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Sample Vendor\TweakUtils\Accounts", True)
     Private Sub Form4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If My.Settings.UsePasswordSecure AndAlso ListBox1.Items.Count = 0 Then
             e.Cancel = True
