@@ -123,6 +123,8 @@ Imports System.ComponentModel
         Get
             Dim cp As CreateParams = MyBase.CreateParams
             cp.ExStyle = cp.ExStyle Or 32
+            ' Text reads Nothing, and Mono cannot create a window with a Nothing caption.
+            cp.Caption = String.Empty
             Return cp
         End Get
     End Property
