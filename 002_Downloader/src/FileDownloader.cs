@@ -92,6 +92,40 @@ namespace Downloader
             LocalFile = File;
         }
 
+        /// <summary>
+        /// For callers that name the address and the target with each DownloadFile(url, path) call.
+        /// </summary>
+        public FileDownloader()
+        {
+        }
+
+        /// <summary>
+        /// Downloads url to path on the caller's thread. Each call is a new download: the counters,
+        /// the stopwatch and the cancel flag start again from zero, so one object can be reused.
+        /// </summary>
+        public bool DownloadFile(string url, string path)
+        {
+            URI = new Uri(url);
+            LocalFile = path;
+            _BytesReceived = 0;
+            _Percentage = 0;
+            _TotalBytes = 0;
+            UserCanceled = false;
+            StopWatch.Reset();
+            return DownloadFile();
+        }
+
+        /// <summary>
+        /// The file name at the end of the URL's path, unescaped ("http://host/a/setup%201.zip?x=1"
+        /// gives "setup 1.zip"); "" when the path ends with a slash. Text that is no absolute URL is
+        /// taken as a path.
+        /// </summary>
+        public string FileName(string url)
+        {
+            Uri Address;
+            return Path.GetFileName(Uri.TryCreate(url, UriKind.Absolute, out Address) ? Address.LocalPath : url);
+        }
+
         public bool DownloadFile()
         {
             bool DownloadFile = default(bool);
@@ -178,7 +212,7 @@ namespace Downloader
                         _TotalBytes = checked((int)Response.ContentLength);
                         if (DownloadProgressChangedEvent != null)
                         {
-                            DownloadProgressChangedEvent(this, new DownloadProgressChangedEventArgs(_Percentage, _BytesReceived, _TotalBytes));
+                            DownloadProgressChangedEvent(this, new DownloadProgressChangedEventArgs(_Percentage, _BytesReceived, _TotalBytes, StopWatch.ElapsedMilliseconds));
                         }
                     }
                 }
@@ -284,6 +318,7 @@ namespace Downloader
         int _Percentage = 0;
         int _BytesReceived = 0;
         int _TotalBytes = 0;
+        long _ElapsedMilliseconds = 0;
 
         /// <summary>
         /// The values are copied in when the event is raised, so later chunks do not change an args
@@ -294,6 +329,15 @@ namespace Downloader
             _Percentage = Percentage;
             _BytesReceived = BytesReceived;
             _TotalBytes = TotalBytes;
+        }
+
+        /// <summary>
+        /// ElapsedMilliseconds is the transfer time so far, from which the speed and the remaining
+        /// time are worked out.
+        /// </summary>
+        public DownloadProgressChangedEventArgs(int Percentage, int BytesReceived, int TotalBytes, long ElapsedMilliseconds) : this(Percentage, BytesReceived, TotalBytes)
+        {
+            _ElapsedMilliseconds = ElapsedMilliseconds;
         }
 
         [Description("Der Fortschritt des Downloadvorgangs in Prozenz.")] public int Percentage
@@ -350,6 +394,57 @@ namespace Downloader
             }
             return default(int);
         }
+
+        /// <summary>
+        /// Bytes per second so far; 0 before any time has passed.
+        /// </summary>
+        double BytesPerSecond
+        {
+            get
+            {
+                return _ElapsedMilliseconds > 0 ? _BytesReceived / (_ElapsedMilliseconds / 1000.0) : 0;
+            }
+        }
+
+        [Description("Die Downloadgeschwindigkeit in KB/s.")]
+        public int DownloadSpeed
+        {
+            get
+            {
+                return (int)Math.Round(BytesPerSecond / 1024);
+            }
+        }
+
+        /// <summary>
+        /// The bytes still to come at the speed so far, rounded to whole units. It is 0 while the
+        /// speed or the total length is not known yet.
+        /// </summary>
+        [Description("Die verbleibende Zeit des Downloadvorgangs.")]
+        public int RemainingTime(TimeUnit TimeUnit)
+        {
+            if (BytesPerSecond <= 0 || _TotalBytes <= 0)
+            {
+                return 0;
+            }
+            double Seconds = (_TotalBytes - _BytesReceived) / BytesPerSecond;
+            if (TimeUnit == TimeUnit.Seconds)
+            {
+                return (int)Math.Round(Seconds);
+            }
+            else if (TimeUnit == TimeUnit.Minutes)
+            {
+                return (int)Math.Round(Seconds / 60);
+            }
+            else if (TimeUnit == TimeUnit.Hours)
+            {
+                return (int)Math.Round(Seconds / 60 / 60);
+            }
+            else if (TimeUnit == TimeUnit.Days)
+            {
+                return (int)Math.Round(Seconds / 60 / 60 / 24);
+            }
+            return default(int);
+        }
     }
 
     public class DownloadFinishedEventArgs : System.EventArgs
@@ -379,5 +474,13 @@ namespace Downloader
         Kilobytes,
         Megabytes,
         Gigabytes
+    }
+
+    public enum TimeUnit
+    {
+        Seconds,
+        Minutes,
+        Hours,
+        Days
     }
 }

@@ -1,46 +1,46 @@
 Namespace TweakUtils
 Partial Class Form1
-    Inherits Global.Windows.Forms.GlassForm
+    Inherits Global.UIFramework.Form
 
-    Friend WithEvents MetroSwitch21 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch21 As Global.UIFramework.Switch
     Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch20 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch20 As Global.UIFramework.Switch
     Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch19 As Global.Windows.Forms.MetroSwitch
-    Friend WithEvents MetroSwitch18 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch19 As Global.UIFramework.Switch
+    Friend WithEvents MetroSwitch18 As Global.UIFramework.Switch
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch17 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch17 As Global.UIFramework.Switch
     Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch16 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch16 As Global.UIFramework.Switch
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch15 As Global.Windows.Forms.MetroSwitch
-    Friend WithEvents MetroButton3 As Global.Windows.Forms.MetroButton
-    Friend WithEvents MetroButton4 As Global.Windows.Forms.MetroButton
+    Friend WithEvents MetroSwitch15 As Global.UIFramework.Switch
+    Friend WithEvents MetroButton3 As Global.UIFramework.Button
+    Friend WithEvents MetroButton4 As Global.UIFramework.Button
     Friend WithEvents Label40 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch30 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch30 As Global.UIFramework.Switch
     Friend WithEvents Label41 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch31 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch31 As Global.UIFramework.Switch
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents Label47 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch37 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch37 As Global.UIFramework.Switch
     Friend WithEvents Label46 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch36 As Global.Windows.Forms.MetroSwitch
-    Friend WithEvents MetroSwitch35 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch36 As Global.UIFramework.Switch
+    Friend WithEvents MetroSwitch35 As Global.UIFramework.Switch
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch34 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch34 As Global.UIFramework.Switch
     Friend WithEvents Label43 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch33 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch33 As Global.UIFramework.Switch
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents MetroSwitch32 As Global.Windows.Forms.MetroSwitch
+    Friend WithEvents MetroSwitch32 As Global.UIFramework.Switch
     Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents MetroButton7 As Global.Windows.Forms.MetroButton
-    Friend WithEvents MetroButton6 As Global.Windows.Forms.MetroButton
+    Friend WithEvents MetroButton7 As Global.UIFramework.Button
+    Friend WithEvents MetroButton6 As Global.UIFramework.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
-    Friend WithEvents MetroButton9 As Global.Windows.Forms.MetroButton
-    Friend WithEvents MetroButton8 As Global.Windows.Forms.MetroButton
+    Friend WithEvents MetroButton9 As Global.UIFramework.Button
+    Friend WithEvents MetroButton8 As Global.UIFramework.Button
     Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
@@ -58,8 +58,8 @@ Partial Class Form1
     Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
     Friend WithEvents MetroCheck1 As Global.Windows.Forms.MetroCheck
-    Friend WithEvents MetroGroup2 As Global.Windows.Forms.MetroGroup
-    Friend WithEvents MetroButton10 As Global.Windows.Forms.MetroButton
+    Friend WithEvents MetroGroup2 As Global.UIFramework.Groupbox
+    Friend WithEvents MetroButton10 As Global.UIFramework.Button
     Friend WithEvents Label63 As System.Windows.Forms.Label
     Friend WithEvents Label62 As System.Windows.Forms.Label
     Friend WithEvents Label64 As System.Windows.Forms.Label
@@ -67,7 +67,7 @@ Partial Class Form1
     Friend WithEvents Label66 As System.Windows.Forms.Label
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
-    Friend WithEvents MetroButton11 As Global.Windows.Forms.MetroButton
+    Friend WithEvents MetroButton11 As Global.UIFramework.Button
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents MetroLabel1 As Global.Windows.Forms.MetroLabel
     Friend WithEvents MetroLabel2 As Global.Windows.Forms.MetroLabel

@@ -2,11 +2,50 @@ Imports Microsoft.Win32
 
 Namespace TweakUtils
 Partial Public Class Form1
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
 #Region "Über-Menü"
     Private Sub MetroButton10_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton10.Click
         CheckForUpdate()
+    End Sub
+    ''' <summary>
+    ''' Fetches the version file ("Version%Adresse") on a worker thread, as the Updater does, and keeps the
+    ''' address in My.Settings.UpdateURL, where Form11 downloads from. A version other than this program's
+    ''' opens Form11. During the start (FirstRun) a failed lookup and an up-to-date version stay silent; from
+    ''' the button they are reported.
+    ''' </summary>
+    Sub CheckForUpdate()
+        Dim Reported As Boolean = Not FirstRun
+        Dim UpdateThread As New Threading.Thread(
+            Sub()
+                Dim CurrentVersion As String = FileVersionInfo.GetVersionInfo(GetType(Form1).Assembly.Location).FileVersion
+                Dim NewVersion As String
+                Try
+                    Dim client As New System.Net.WebClient
+                    Dim info() As String = System.Text.RegularExpressions.Regex.Split(client.DownloadString(New Uri("http://updates.example/documents/tweakutils_version.txt")), "%")
+                    NewVersion = info(0).Trim
+                    My.Settings.UpdateURL = info(1).Trim
+                Catch ex As Exception When TypeOf ex Is System.Net.WebException OrElse TypeOf ex Is IndexOutOfRangeException
+                    If Reported Then ShowUpdateResult(Sub() MessageBox.Show("Die Suche nach Updates ist fehlgeschlagen: " & ex.Message, "Update", MessageBoxButtons.OK, MessageBoxIcon.Error))
+                    Return
+                End Try
+                If CurrentVersion <> NewVersion Then
+                    ShowUpdateResult(Sub() Form11.Show())
+                ElseIf Reported Then
+                    ShowUpdateResult(Sub() MessageBox.Show("TweakUtils ist auf dem neuesten Stand (Version " & CurrentVersion & ").", "Kein Update verfügbar", MessageBoxButtons.OK, MessageBoxIcon.Information))
+                End If
+            End Sub)
+        UpdateThread.IsBackground = True
+        UpdateThread.Start()
+    End Sub
+    ''' <summary>
+    ''' Runs the result on the UI thread, unless the window has been closed in the meantime.
+    ''' </summary>
+    Private Sub ShowUpdateResult(result As Action)
+        Try
+            If Not IsDisposed Then BeginInvoke(result)
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 #End Region
 
@@ -153,6 +192,201 @@ Partial Public Class Form1
         WriteGeneralSettings()
         MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+    Private Sub MetroSwitch15_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch15.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch15.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.GodMode = True
+                GodMode = True
+            ElseIf MetroSwitch15.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.GodMode = False
+                GodMode = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch16_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch16.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch16.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.BootOptimizing = True
+                BootOptimizing = True
+            ElseIf MetroSwitch16.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.BootOptimizing = False
+                BootOptimizing = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch17_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch17.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch17.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.ConfirmFileDeleteDialog = True
+                ConfirmFileDeleteDialog = True
+            ElseIf MetroSwitch17.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.ConfirmFileDeleteDialog = False
+                ConfirmFileDeleteDialog = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch18_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch18.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch18.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.AutoRebootAfterUpdate = True
+                AutoRebootAfterUpdate = True
+            ElseIf MetroSwitch18.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.AutoRebootAfterUpdate = False
+                AutoRebootAfterUpdate = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch19_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch19.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch19.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.WinX = True
+                WinX = True
+            ElseIf MetroSwitch19.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.WinX = False
+                WinX = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch20_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch20.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch20.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.TaskManager = True
+                TaskManager = True
+            ElseIf MetroSwitch20.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.TaskManager = False
+                TaskManager = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch21_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch21.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch21.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.WebSearchPrompt = True
+                WebSearchPrompt = True
+            ElseIf MetroSwitch21.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.WebSearchPrompt = False
+                WebSearchPrompt = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch22_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch22.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch22.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.AutoRebootAfterCrash = True
+                AutoRebootAfterCrash = True
+            ElseIf MetroSwitch22.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.AutoRebootAfterCrash = False
+                AutoRebootAfterCrash = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch23_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch23.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch23.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.ForceShutdown = True
+                ForceShutdown = True
+            ElseIf MetroSwitch23.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.ForceShutdown = False
+                ForceShutdown = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch24_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch24.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch24.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.ErrorReporting = True
+                ErrorReporting = True
+            ElseIf MetroSwitch24.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.ErrorReporting = False
+                ErrorReporting = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch25_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch25.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch25.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.SimpleFileSharing = True
+                SimpleFileSharing = True
+            ElseIf MetroSwitch25.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.SimpleFileSharing = False
+                SimpleFileSharing = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch26_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch26.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch26.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.KernelInMemory = True
+                KernelInMemory = True
+            ElseIf MetroSwitch26.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.KernelInMemory = False
+                KernelInMemory = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch27_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch27.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch27.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.ClearPageFileAtShutdown = True
+                ClearPageFileAtShutdown = True
+            ElseIf MetroSwitch27.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.ClearPageFileAtShutdown = False
+                ClearPageFileAtShutdown = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch28_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch28.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch28.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.BandwidthLimit = True
+                BandwidthLimit = True
+            ElseIf MetroSwitch28.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.BandwidthLimit = False
+                BandwidthLimit = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch29_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch29.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch29.SwitchState = UIFramework.SwitchState.Left Then
+                GeneralSettings.VerboseLogging = True
+                VerboseLogging = True
+            ElseIf MetroSwitch29.SwitchState = UIFramework.SwitchState.Right Then
+                GeneralSettings.VerboseLogging = False
+                VerboseLogging = False
+            End If
+            My.Settings.Changed = True
+            WriteGeneralSettings()
+        End If
+    End Sub
 #End Region
 
 #Region "Darstellung"
@@ -165,10 +399,14 @@ Partial Public Class Form1
             If line.Contains("Border_Width") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
                 BorderWidth = linesplit(1)
+                ' WindowBorders keeps both widths, so that NumericUpDown1/2 change one and send the
+                ' other as stored.
+                WindowBorders.BorderWidth = BorderWidth
                 Continue For
             ElseIf line.Contains("PaddedBorderWidth") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
                 PaddedBorderWidth = linesplit(1)
+                WindowBorders.PaddedBorderWidth = PaddedBorderWidth
                 Continue For
             ElseIf line.Contains("AeroPeekDelayTime") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
@@ -258,6 +496,7 @@ Partial Public Class Form1
         borders.PaddedBorderWidth = -15
         PaddedBorderWidth = -15
         RepresentationSettings.WindowBorders = borders
+        WindowBorders = borders
         RepresentationSettings.AeroPeekDelayTime = 500
         AeroPeekDelayTime = 500
         RepresentationSettings.ShortcutArrows = True
@@ -318,6 +557,53 @@ Partial Public Class Form1
         WriteDevicesSettings()
         MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+    Private Sub MetroSwitch10_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch10.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch10.SwitchState = UIFramework.SwitchState.Left Then
+                DevicesSettings.LowDiskSpaceCheck = True
+                LowDiskSpaceCheck = True
+            ElseIf MetroSwitch10.SwitchState = UIFramework.SwitchState.Right Then
+                DevicesSettings.LowDiskSpaceCheck = False
+                LowDiskSpaceCheck = False
+            End If
+            My.Settings.Changed = True
+            WriteDevicesSettings()
+        End If
+    End Sub
+    ''' <summary>
+    ''' The items are in the order of Windows.Settings.DisplayOrientation (Querformat, Hochformat, Querformat
+    ''' (gedreht), Hochformat (gedreht)), so the index is the orientation. It is applied at once and not stored;
+    ''' Load and the reset choose Querformat.
+    ''' </summary>
+    Private Sub ComboBox3_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
+        If FirstRun = False Then
+            Monitor.MonitorOrientation = CType(ComboBox3.SelectedIndex, Windows.Settings.DisplayOrientation)
+        End If
+    End Sub
+    ''' <summary>
+    ''' "Monitor ausschalten": Ein switches the monitor off, Aus on again. Like the sliders, it is not stored.
+    ''' </summary>
+    Private Sub MetroSwitch11_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch11.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch11.SwitchState = UIFramework.SwitchState.Left Then
+                Monitor.MonitorPower = False
+            ElseIf MetroSwitch11.SwitchState = UIFramework.SwitchState.Right Then
+                Monitor.MonitorPower = True
+            End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' "Schublade des CD-/DVD-Laufwerks öffnen": Ein opens the tray, Aus closes it. It is not stored.
+    ''' </summary>
+    Private Sub MetroSwitch12_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch12.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch12.SwitchState = UIFramework.SwitchState.Left Then
+                DiscTray.TrayOpen = True
+            ElseIf MetroSwitch12.SwitchState = UIFramework.SwitchState.Right Then
+                DiscTray.TrayOpen = False
+            End If
+        End If
+    End Sub
 #End Region
 
 #Region "Sicherheit"
@@ -367,6 +653,44 @@ Partial Public Class Form1
         My.Settings.Changed = True
         WriteSecuritySettings()
         MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+    ''' <summary>
+    ''' The items are in the order of Windows.CMDAccess, so index 0 is AllAccess. As in the reset, the file
+    ''' keeps the index (CMDAccess).
+    ''' </summary>
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If FirstRun = False Then
+            SecuritySettings.CommandLineAccess = CType(ComboBox1.SelectedIndex, Windows.CMDAccess)
+            CMDAccess = ComboBox1.SelectedIndex
+            My.Settings.Changed = True
+            WriteSecuritySettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch13_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch13.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch13.SwitchState = UIFramework.SwitchState.Left Then
+                SecuritySettings.Firewall = True
+                Firewall = True
+            ElseIf MetroSwitch13.SwitchState = UIFramework.SwitchState.Right Then
+                SecuritySettings.Firewall = False
+                Firewall = False
+            End If
+            My.Settings.Changed = True
+            WriteSecuritySettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch14_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch14.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch14.SwitchState = UIFramework.SwitchState.Left Then
+                SecuritySettings.UserAccountControl = True
+                UserAccountControl = True
+            ElseIf MetroSwitch14.SwitchState = UIFramework.SwitchState.Right Then
+                SecuritySettings.UserAccountControl = False
+                UserAccountControl = False
+            End If
+            My.Settings.Changed = True
+            WriteSecuritySettings()
+        End If
     End Sub
 #End Region
 
@@ -438,11 +762,94 @@ Partial Public Class Form1
         WriteWindows8Settings()
         MessageBox.Show("Der Standardeinstellungen wurden erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+    Private Sub MetroSwitch32_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch32.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch32.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.EnableLockScreen = True
+                LockScreen = True
+            ElseIf MetroSwitch32.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.EnableLockScreen = False
+                LockScreen = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
+    Private Sub MetroSwitch33_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch33.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch33.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.EnableCharmbar = True
+                Charmbar = True
+            ElseIf MetroSwitch33.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.EnableCharmbar = False
+                Charmbar = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
+    Private Sub MetroSwitch34_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch34.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch34.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.EnableHotCorners = True
+                HotCorners = True
+            ElseIf MetroSwitch34.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.EnableHotCorners = False
+                HotCorners = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
+    Private Sub MetroSwitch35_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch35.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch35.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.SkipMetroStartScreen = True
+                SkipMetroStartScreen = True
+            ElseIf MetroSwitch35.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.SkipMetroStartScreen = False
+                SkipMetroStartScreen = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
+    Private Sub MetroSwitch36_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch36.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch36.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.EnableUninstallFromStart = True
+                UninstallFromStart = True
+            ElseIf MetroSwitch36.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.EnableUninstallFromStart = False
+                UninstallFromStart = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
+    Private Sub MetroSwitch37_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch37.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch37.SwitchState = UIFramework.SwitchState.Left Then
+                Windows8Settings.EnableChangingStartBackground = True
+                ChangeStartScreenBackground = True
+            ElseIf MetroSwitch37.SwitchState = UIFramework.SwitchState.Right Then
+                Windows8Settings.EnableChangingStartBackground = False
+                ChangeStartScreenBackground = False
+            End If
+            My.Settings.Changed = True
+            WriteWindows8Settings()
+        End If
+    End Sub
 #End Region
 
 #Region "Über"
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Process.Start("mailto:kontakt@mail.example")
+        Try
+            Process.Start("mailto:kontakt@mail.example")
+        Catch ex As System.ComponentModel.Win32Exception When Type.GetType("Mono.Runtime") IsNot Nothing
+            ' As with the manual (MetroButton12): under Mono the mail program is reached through xdg-open.
+            Process.Start("xdg-open", "mailto:kontakt@mail.example")
+        End Try
     End Sub
 #End Region
 
@@ -457,6 +864,22 @@ Partial Public Class Form1
 #End Region
 
 #Region "Einstellungen"
+    ''' <summary>
+    ''' Autostart: the Run value TweakUtils (the path of the program) makes Windows start TweakUtils at logon.
+    ''' As with MetroCheck2, Load's setting of Checked changes nothing.
+    ''' </summary>
+    Private Sub MetroCheck1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck1.CheckedChanged
+        If FirstRun = False Then
+            Using RunKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+                If MetroCheck1.Checked Then
+                    RunKey.SetValue("TweakUtils", Application.ExecutablePath, RegistryValueKind.String)
+                Else
+                    RunKey.DeleteValue("TweakUtils", False)
+                End If
+            End Using
+            My.Settings.Autostart = MetroCheck1.Checked
+        End If
+    End Sub
     Private Sub MetroCheck2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck2.CheckedChanged
         ' Setting Checked from code also raises CheckedChanged. While FirstRun is True, the change
         ' is neither saved nor followed by a restart.
@@ -489,6 +912,31 @@ Partial Public Class Form1
             PictureBox1.Image = Image.FromFile(file.FileName)
             TextBox2.Text = file.FileName
         End If
+    End Sub
+    ''' <summary>
+    ''' Makes the picture chosen with MetroButton14 (ImagePath) the background of the logon screen.
+    ''' </summary>
+    Private Sub MetroButton6_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton6.Click
+        If String.IsNullOrEmpty(ImagePath) Then
+            MessageBox.Show("Bitte wählen Sie zuerst ein Hintergrundbild aus.", "Anmeldebildschirm", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return
+        End If
+        Try
+            Windows.Settings.LogonScreen.ApplyBackground(ImagePath)
+            My.Settings.Changed = True
+            MessageBox.Show("Das Hintergrundbild des Anmeldebildschirms wurde erfolgreich geändert.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+            MessageBox.Show(ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+    Private Sub MetroButton7_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton7.Click
+        Try
+            Windows.Settings.LogonScreen.RestoreDefaultBackground()
+            My.Settings.Changed = True
+            MessageBox.Show("Der Standardhintergrund des Anmeldebildschirms wurde erfolgreich wiederhergestellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+            MessageBox.Show(ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 

@@ -8,7 +8,7 @@ Imports Microsoft.WindowsAPICodePack.Shell
 
 Namespace TweakUtils
 Partial Public Class Form1
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
     Private GadgetVersionShown As Boolean
 
     Public Sub RemoveTweakUtilsFromControlPanel()
@@ -19,6 +19,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MetroCheck3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck3.CheckedChanged
+        ' As with MetroCheck2: Load's setting of Checked leaves the Control Panel keys as they are.
+        If FirstRun Then Exit Sub
 
         If MetroCheck3.Checked Then
             AddTweakUtilsToControlPanel()
@@ -35,7 +37,12 @@ Partial Public Class Form1
         Dim result As DialogResult = MessageBox.Show("Die Bedienungsanleitung ist nicht mehr auf dem neuesten Stand. Möchten Sie sie trotzdem öffnen?", "Bedienungsanleitung", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If result = DialogResult.Yes Then
-            Process.Start(Path.Combine(My.Application.Info.DirectoryPath, "Bedienungsanleitung.pdf"))
+            Try
+                Process.Start(Path.Combine(My.Application.Info.DirectoryPath, "Bedienungsanleitung.pdf"))
+            Catch ex As System.ComponentModel.Win32Exception When Type.GetType("Mono.Runtime") IsNot Nothing
+                ' Mono 6 opens documents and links only through xdg-open, the desktop's "Öffnen mit" (mono/mono#17204).
+                Process.Start("xdg-open", """" & Path.Combine(My.Application.Info.DirectoryPath, "Bedienungsanleitung.pdf") & """")
+            End Try
         End If
 
     End Sub
@@ -77,7 +84,25 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BeendenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
+        ' Application.Exit disposes no form, so the tray icon is taken down here, while the display is still there.
+        NotifyIcon1.Visible = False
         Application.Exit()
+    End Sub
+
+    Private Sub MetroButton8_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton8.Click
+        Form2.Show()
+    End Sub
+
+    Private Sub MetroButton9_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton9.Click
+        ShowOverview()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono, NotifyIcon(components) does not join the container, so components.Dispose misses the tray icon;
+    ''' one left to the finalizer keeps the program from ending when the window is closed.
+    ''' </summary>
+    Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        NotifyIcon1.Dispose()
     End Sub
 End Class
 End Namespace

@@ -3,14 +3,14 @@ Imports System.IO
 
 Namespace TweakUtils
 Partial Public Class Form1
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     Friend WithEvents MetroCheck2 As Windows.Forms.MetroCheck
-    Friend WithEvents MetroButton13 As Windows.Forms.MetroButton
-    Friend WithEvents MetroButton14 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton13 As UIFramework.Button
+    Friend WithEvents MetroButton14 As UIFramework.Button
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents MetroCheck3 As Windows.Forms.MetroCheck
-    Friend WithEvents MetroButton12 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton12 As UIFramework.Button
     Friend WithEvents CommandLink5 As Windows.Forms.CommandLink
     Friend WithEvents CommandLink3 As Windows.Forms.CommandLink
     Friend WithEvents CommandLink4 As Windows.Forms.CommandLink
@@ -21,6 +21,31 @@ Partial Public Class Form1
     Friend WithEvents GadgetVersionAnzeigenversteckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    ' The values of the settings files (settings\*.sf): Read*Settings fills them, Write*Settings writes them.
+    Friend GodMode, BootOptimizing, ConfirmFileDeleteDialog, AutoRebootAfterUpdate, WinX, TaskManager, WebSearchPrompt,
+        AutoRebootAfterCrash, ForceShutdown, ErrorReporting, SimpleFileSharing, KernelInMemory, ClearPageFileAtShutdown,
+        BandwidthLimit, VerboseLogging As Boolean
+    Friend ShortcutArrows, PaintDesktopVersion, DisplayTrayItems, AnimateWindow, AeroShake, AeroSnap, NotificationBalloons,
+        DesktopPreview, TaskbarVisible, ExtendedContextMenu, RecycleBinOnComputer As Boolean
+    Friend BorderWidth, PaddedBorderWidth, AeroPeekDelayTime As Integer
+    Friend WindowBorders As Windows.WindowBorder
+    Friend LowDiskSpaceCheck As Boolean
+    ''' <summary>
+    ''' The item index of ComboBox1, 0 = Windows.CMDAccess.AllAccess.
+    ''' </summary>
+    Friend CMDAccess As Integer
+    Friend Firewall, UserAccountControl As Boolean
+    Friend LockScreen, Charmbar, HotCorners, SkipMetroStartScreen, UninstallFromStart, ChangeStartScreenBackground As Boolean
+    ''' <summary>
+    ''' True until LoadSettingsAndInfos has filled the controls; until then the handlers write nothing.
+    ''' </summary>
+    Friend FirstRun As Boolean = True
+    Friend DesignChange As Boolean
+    Friend ImagePath As String
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LoadAll()
+    End Sub
     ''' <summary>
     ''' The delegate matches the signature of LoadSettingsAndInfos, which BeginInvoke needs.
     ''' </summary>
@@ -87,134 +112,134 @@ Partial Public Class Form1
         ' Setting a switch raises StateChanged. The handlers do nothing until FirstRun is set to
         ' False at the end of this method, so filling the controls here writes nothing back.
         If GodMode = True Then
-            MetroSwitch15.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch15.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch15.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch15.SwitchState = UIFramework.SwitchState.Right
         End If
         If BootOptimizing = True Then
-            MetroSwitch16.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch16.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch16.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch16.SwitchState = UIFramework.SwitchState.Right
         End If
         If ConfirmFileDeleteDialog = True Then
-            MetroSwitch17.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch17.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch17.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch17.SwitchState = UIFramework.SwitchState.Right
         End If
         If AutoRebootAfterUpdate = True Then
-            MetroSwitch18.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch18.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch18.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch18.SwitchState = UIFramework.SwitchState.Right
         End If
         If WinX = True Then
-            MetroSwitch19.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch19.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch19.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch19.SwitchState = UIFramework.SwitchState.Right
         End If
         If TaskManager = True Then
-            MetroSwitch20.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch20.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch20.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch20.SwitchState = UIFramework.SwitchState.Right
         End If
         If WebSearchPrompt = True Then
-            MetroSwitch21.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch21.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch21.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch21.SwitchState = UIFramework.SwitchState.Right
         End If
         If AutoRebootAfterCrash = True Then
-            MetroSwitch22.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch22.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch22.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch22.SwitchState = UIFramework.SwitchState.Right
         End If
         If ForceShutdown = True Then
-            MetroSwitch23.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch23.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch23.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch23.SwitchState = UIFramework.SwitchState.Right
         End If
         If ErrorReporting = True Then
-            MetroSwitch24.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch24.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch24.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch24.SwitchState = UIFramework.SwitchState.Right
         End If
         If SimpleFileSharing = True Then
-            MetroSwitch25.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch25.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch25.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch25.SwitchState = UIFramework.SwitchState.Right
         End If
         If KernelInMemory = True Then
-            MetroSwitch26.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch26.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch26.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch26.SwitchState = UIFramework.SwitchState.Right
         End If
         If ClearPageFileAtShutdown = True Then
-            MetroSwitch27.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch27.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch27.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch27.SwitchState = UIFramework.SwitchState.Right
         End If
         If BandwidthLimit = True Then
-            MetroSwitch28.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch28.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch28.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch28.SwitchState = UIFramework.SwitchState.Right
         End If
         If VerboseLogging = True Then
-            MetroSwitch29.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch29.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch29.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch29.SwitchState = UIFramework.SwitchState.Right
         End If
         If ShortcutArrows = True Then
-            MetroSwitch1.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch1.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch1.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch1.SwitchState = UIFramework.SwitchState.Right
         End If
         If PaintDesktopVersion = True Then
-            MetroSwitch2.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch2.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch2.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch2.SwitchState = UIFramework.SwitchState.Right
         End If
         If DisplayTrayItems = True Then
-            MetroSwitch3.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch3.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch3.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch3.SwitchState = UIFramework.SwitchState.Right
         End If
         If AnimateWindow = True Then
-            MetroSwitch4.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch4.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch4.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch4.SwitchState = UIFramework.SwitchState.Right
         End If
         If AeroShake = True Then
-            MetroSwitch5.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch5.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch5.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch5.SwitchState = UIFramework.SwitchState.Right
         End If
         If AeroSnap = True Then
-            MetroSwitch6.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch6.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch6.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch6.SwitchState = UIFramework.SwitchState.Right
         End If
         If NotificationBalloons = True Then
-            MetroSwitch7.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch7.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch7.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch7.SwitchState = UIFramework.SwitchState.Right
         End If
         If DesktopPreview = True Then
-            MetroSwitch8.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch8.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch8.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch8.SwitchState = UIFramework.SwitchState.Right
         End If
         If TaskbarVisible = True Then
-            MetroSwitch9.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch9.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch9.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch9.SwitchState = UIFramework.SwitchState.Right
         End If
         If ExtendedContextMenu = True Then
-            MetroSwitch30.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch30.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch30.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch30.SwitchState = UIFramework.SwitchState.Right
         End If
         If RecycleBinOnComputer = True Then
-            MetroSwitch31.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch31.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch31.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch31.SwitchState = UIFramework.SwitchState.Right
         End If
         ' NumericUpDown.Value throws ArgumentOutOfRangeException outside Minimum..Maximum, so the
         ' stored widths and delay must fit the controls' ranges.
@@ -223,9 +248,9 @@ Partial Public Class Form1
         NumericUpDown3.Value = AeroPeekDelayTime
         TextBox1.Text = Computer.CurrentWallpaper
         If LowDiskSpaceCheck = True Then
-            MetroSwitch10.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch10.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch10.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch10.SwitchState = UIFramework.SwitchState.Right
         End If
         ' TrackBar.Value has the same range rule. Setting Value from code does not raise Scroll,
         ' so loading does not change the brightness.
@@ -238,44 +263,44 @@ Partial Public Class Form1
         ' one.
         ComboBox1.SelectedIndex = CMDAccess
         If Firewall = True Then
-            MetroSwitch13.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch13.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch13.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch13.SwitchState = UIFramework.SwitchState.Right
         End If
         If UserAccountControl = True Then
-            MetroSwitch14.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch14.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch14.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch14.SwitchState = UIFramework.SwitchState.Right
         End If
         If LockScreen = True Then
-            MetroSwitch32.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch32.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch32.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch32.SwitchState = UIFramework.SwitchState.Right
         End If
         If Charmbar = True Then
-            MetroSwitch33.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch33.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch33.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch33.SwitchState = UIFramework.SwitchState.Right
         End If
         If HotCorners = True Then
-            MetroSwitch34.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch34.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch34.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch34.SwitchState = UIFramework.SwitchState.Right
         End If
         If SkipMetroStartScreen = True Then
-            MetroSwitch35.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch35.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch35.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch35.SwitchState = UIFramework.SwitchState.Right
         End If
         If UninstallFromStart = True Then
-            MetroSwitch36.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch36.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch36.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch36.SwitchState = UIFramework.SwitchState.Right
         End If
         If ChangeStartScreenBackground = True Then
-            MetroSwitch37.SwitchState = Windows.Forms.SwitchState.On
+            MetroSwitch37.SwitchState = UIFramework.SwitchState.Left
         Else
-            MetroSwitch37.SwitchState = Windows.Forms.SwitchState.Off
+            MetroSwitch37.SwitchState = UIFramework.SwitchState.Right
         End If
         ComboBox3.SelectedIndex = 0
         ' Any system name containing the character 8 counts as Windows 8 here. The ElseIf is the
@@ -293,6 +318,21 @@ Partial Public Class Form1
             MetroSwitch36.Enabled = False
             MetroSwitch37.Enabled = False
         End If
+        ShowOverview()
+        CheckForUpdate()
+        MetroCheck1.Checked = My.Settings.Autostart
+        MetroCheck2.Checked = My.Settings.GlassDesign
+        MetroCheck3.Checked = My.Settings.InControlPanel
+        ' Loading the controls must not count as a user change, so the flag is cleared once
+        ' everything is shown.
+        My.Settings.Changed = False
+        ' From here on every switch and number field saves its change immediately.
+        FirstRun = False
+    End Sub
+    ''' <summary>
+    ''' The overview tab (TextBox4-10); filled at start and again by MetroButton9.
+    ''' </summary>
+    Private Sub ShowOverview()
         TextBox4.Text = Operating_System.Name
         TextBox5.Text = Computer.Name
         TextBox6.Text = Processor.Name
@@ -305,14 +345,6 @@ Partial Public Class Form1
         Else
             TextBox10.Text = "Verbindung nicht hergestellt"
         End If
-        CheckForUpdate()
-        MetroCheck2.Checked = My.Settings.GlassDesign
-        MetroCheck3.Checked = My.Settings.InControlPanel
-        ' Loading the controls must not count as a user change, so the flag is cleared once
-        ' everything is shown.
-        My.Settings.Changed = False
-        ' From here on every switch and number field saves its change immediately.
-        FirstRun = False
     End Sub
     ''' <summary>
     ''' Each display switch keeps its value in two places, RepresentationSettings and the variable
@@ -320,10 +352,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MetroSwitch1_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch1.StateChanged
         If FirstRun = False Then
-            If MetroSwitch1.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch1.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.ShortcutArrows = True
                 ShortcutArrows = True
-            ElseIf MetroSwitch1.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch1.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.ShortcutArrows = False
                 ShortcutArrows = False
             End If
@@ -333,10 +365,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch2_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch2.StateChanged
         If FirstRun = False Then
-            If MetroSwitch2.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch2.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.PaintDesktopVersion = True
                 PaintDesktopVersion = True
-            ElseIf MetroSwitch2.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch2.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.PaintDesktopVersion = False
                 PaintDesktopVersion = False
             End If
@@ -346,10 +378,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch3_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch3.StateChanged
         If FirstRun = False Then
-            If MetroSwitch3.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch3.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.DisplayTrayItems = True
                 DisplayTrayItems = True
-            ElseIf MetroSwitch3.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch3.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.DisplayTrayItems = False
                 DisplayTrayItems = False
             End If
@@ -359,10 +391,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch4_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch4.StateChanged
         If FirstRun = False Then
-            If MetroSwitch4.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch4.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.AnimateWindow = True
                 AnimateWindow = True
-            ElseIf MetroSwitch4.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch4.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.AnimateWindow = False
                 AnimateWindow = False
             End If
@@ -372,10 +404,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch5_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch5.StateChanged
         If FirstRun = False Then
-            If MetroSwitch5.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch5.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.AeroShake = True
                 AeroShake = True
-            ElseIf MetroSwitch5.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch5.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.AeroShake = False
                 AeroShake = False
             End If
@@ -385,10 +417,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch6_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch6.StateChanged
         If FirstRun = False Then
-            If MetroSwitch6.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch6.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.AeroSnap = True
                 AeroSnap = True
-            ElseIf MetroSwitch6.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch6.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.AeroSnap = False
                 AeroSnap = False
             End If
@@ -398,10 +430,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch7_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch7.StateChanged
         If FirstRun = False Then
-            If MetroSwitch7.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch7.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.NotificationBalloons = True
                 NotificationBalloons = True
-            ElseIf MetroSwitch7.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch7.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.NotificationBalloons = False
                 NotificationBalloons = False
             End If
@@ -411,10 +443,10 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch8_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch8.StateChanged
         If FirstRun = False Then
-            If MetroSwitch8.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch8.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.DesktopPreview = True
                 DesktopPreview = True
-            ElseIf MetroSwitch8.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch8.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.DesktopPreview = False
                 DesktopPreview = False
             End If
@@ -424,12 +456,38 @@ Partial Public Class Form1
     End Sub
     Private Sub MetroSwitch9_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch9.StateChanged
         If FirstRun = False Then
-            If MetroSwitch9.SwitchState = Windows.Forms.SwitchState.On Then
+            If MetroSwitch9.SwitchState = UIFramework.SwitchState.Left Then
                 RepresentationSettings.TaskbarVisible = True
                 TaskbarVisible = True
-            ElseIf MetroSwitch9.SwitchState = Windows.Forms.SwitchState.Off Then
+            ElseIf MetroSwitch9.SwitchState = UIFramework.SwitchState.Right Then
                 RepresentationSettings.TaskbarVisible = False
                 TaskbarVisible = False
+            End If
+            My.Settings.Changed = True
+            WriteRepresentationSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch30_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch30.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch30.SwitchState = UIFramework.SwitchState.Left Then
+                RepresentationSettings.ExtendedContextMenu = True
+                ExtendedContextMenu = True
+            ElseIf MetroSwitch30.SwitchState = UIFramework.SwitchState.Right Then
+                RepresentationSettings.ExtendedContextMenu = False
+                ExtendedContextMenu = False
+            End If
+            My.Settings.Changed = True
+            WriteRepresentationSettings()
+        End If
+    End Sub
+    Private Sub MetroSwitch31_StateChanged(sender As Object, e As System.EventArgs) Handles MetroSwitch31.StateChanged
+        If FirstRun = False Then
+            If MetroSwitch31.SwitchState = UIFramework.SwitchState.Left Then
+                RepresentationSettings.RecycleBinOnComputer = True
+                RecycleBinOnComputer = True
+            ElseIf MetroSwitch31.SwitchState = UIFramework.SwitchState.Right Then
+                RepresentationSettings.RecycleBinOnComputer = False
+                RecycleBinOnComputer = False
             End If
             My.Settings.Changed = True
             WriteRepresentationSettings()
@@ -470,8 +528,9 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' The chosen path goes only into RepresentationSettings and the text box. It reaches the file
-    ''' with the next WriteRepresentationSettings call.
+    ''' The chosen path goes into RepresentationSettings, which makes it the desktop background at
+    ''' once (Control Panel\Desktop Wallpaper), and into the text box; the next start reads it back
+    ''' from there (Computer.CurrentWallpaper).
     ''' </summary>
     Private Sub MetroButton1_Click(sender As Object, e As System.EventArgs) Handles MetroButton1.Click
         Dim ofd As New OpenFileDialog

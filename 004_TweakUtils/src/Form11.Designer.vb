@@ -1,7 +1,7 @@
 Namespace TweakUtils
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form11
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,7 +23,7 @@ Partial Class Form11
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.MetroProgress1 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress1 = New UIFramework.Progressbar()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -37,7 +37,7 @@ Partial Class Form11
         Me.MetroProgress1.Maximum = 100
         Me.MetroProgress1.Minimum = 0
         Me.MetroProgress1.Name = "MetroProgress1"
-        Me.MetroProgress1.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress1.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress1.Size = New System.Drawing.Size(390, 23)
         Me.MetroProgress1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress1.TabIndex = 0
@@ -103,7 +103,7 @@ Partial Class Form11
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

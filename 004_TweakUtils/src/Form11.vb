@@ -1,10 +1,10 @@
-Imports Windows.Net
+Imports Downloader
 Imports System.Threading
 Imports System.IO
 
 Namespace TweakUtils
 Public Class Form11
-    Private WithEvents UpdateDownload As New Windows.Net.Download
+    Private WithEvents UpdateDownload As New Downloader.FileDownloader
     Dim UpdateThread As New Thread(AddressOf DownloadUpdate)
 
     Private Sub Form11_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
@@ -24,23 +24,26 @@ Public Class Form11
         UpdateDownload.DownloadFile(My.Settings.UpdateURL, Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
     End Sub
 
-    Private Sub UpdateDownload_DownloadFinished(sender As Object, e As Windows.Net.DownloadFinishedEventArgs) Handles UpdateDownload.DownloadFinished
-        Dim msg = MessageBox.Show("Die Datei befindet sich im Verzeichnis: " & Environment.NewLine & "Möchten Sie den Ordner öffnen?", "Erfolgreich aktualisiert", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+    Private Sub UpdateDownload_DownloadFinished(sender As Object, e As Downloader.DownloadFinishedEventArgs) Handles UpdateDownload.DownloadFinished
+        ' DownloadFinished is raised on UpdateThread, so the message and Close run on the form's thread.
+        Me.Invoke(Sub()
+        Dim msg = MessageBox.Show("Die Datei befindet sich im Verzeichnis: " & Environment.NewLine & Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads") & Environment.NewLine & "Möchten Sie den Ordner öffnen?", "Erfolgreich aktualisiert", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If msg = System.Windows.Forms.DialogResult.Yes Then
-            Process.Start(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
+            Process.Start(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
 
         End If
         Me.Close()
+                  End Sub)
 
     End Sub
 
-    Private Sub UpdateDownload_DownloadProgressChanged(sender As Object, e As Windows.Net.DownloadProgressChangedEventArgs) Handles UpdateDownload.DownloadProgressChanged
+    Private Sub UpdateDownload_DownloadProgressChanged(sender As Object, e As Downloader.DownloadProgressChangedEventArgs) Handles UpdateDownload.DownloadProgressChanged
 
         Me.BeginInvoke(Sub()
                            Me.MetroProgress1.Value = CLng(e.Percentage)
                        End Sub)
         Me.BeginInvoke(Sub()
-                           Me.Label1.Text = e.BytesReceived(SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(SizeUnit.Kilobytes) & " KB"
+                           Me.Label1.Text = e.BytesReceived(SizeUnit.Kilobytes) & " KB von " & e.get_TotalBytes(SizeUnit.Kilobytes) & " KB"
                        End Sub)
         Me.BeginInvoke(Sub()
                            Me.Label2.Text = e.Percentage.ToString & " %"

@@ -1,7 +1,7 @@
 Namespace TweakUtils
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form12
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -25,19 +25,19 @@ Partial Class Form12
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form12))
-        Me.MetroProgress1 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress2 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress3 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress4 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress5 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress6 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress7 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress8 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress1 = New UIFramework.Progressbar()
+        Me.MetroProgress2 = New UIFramework.Progressbar()
+        Me.MetroProgress3 = New UIFramework.Progressbar()
+        Me.MetroProgress4 = New UIFramework.Progressbar()
+        Me.MetroProgress5 = New UIFramework.Progressbar()
+        Me.MetroProgress6 = New UIFramework.Progressbar()
+        Me.MetroProgress7 = New UIFramework.Progressbar()
+        Me.MetroProgress8 = New UIFramework.Progressbar()
         Me.MetroLabel20 = New Windows.Forms.MetroLabel()
         Me.MetroLabel19 = New Windows.Forms.MetroLabel()
         Me.MetroLabel18 = New Windows.Forms.MetroLabel()
         Me.MetroLabel17 = New Windows.Forms.MetroLabel()
-        Me.MetroProgress9 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress9 = New UIFramework.Progressbar()
         Me.MetroLabel16 = New Windows.Forms.MetroLabel()
         Me.MetroLabel9 = New Windows.Forms.MetroLabel()
         Me.MetroLabel15 = New Windows.Forms.MetroLabel()
@@ -64,7 +64,7 @@ Partial Class Form12
         Me.CPU8 = New System.Diagnostics.PerformanceCounter()
         Me.CPUTotal = New System.Diagnostics.PerformanceCounter()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.MetroProgress10 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress10 = New UIFramework.Progressbar()
         Me.MetroLabel21 = New Windows.Forms.MetroLabel()
         Me.MetroLabel22 = New Windows.Forms.MetroLabel()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -88,7 +88,7 @@ Partial Class Form12
         Me.MetroProgress1.Maximum = 100
         Me.MetroProgress1.Minimum = 0
         Me.MetroProgress1.Name = "MetroProgress1"
-        Me.MetroProgress1.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress1.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress1.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress1.TabIndex = 0
@@ -101,7 +101,7 @@ Partial Class Form12
         Me.MetroProgress2.Maximum = 100
         Me.MetroProgress2.Minimum = 0
         Me.MetroProgress2.Name = "MetroProgress2"
-        Me.MetroProgress2.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress2.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress2.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress2.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress2.TabIndex = 1
@@ -114,7 +114,7 @@ Partial Class Form12
         Me.MetroProgress3.Maximum = 100
         Me.MetroProgress3.Minimum = 0
         Me.MetroProgress3.Name = "MetroProgress3"
-        Me.MetroProgress3.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress3.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress3.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress3.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress3.TabIndex = 2
@@ -127,7 +127,7 @@ Partial Class Form12
         Me.MetroProgress4.Maximum = 100
         Me.MetroProgress4.Minimum = 0
         Me.MetroProgress4.Name = "MetroProgress4"
-        Me.MetroProgress4.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress4.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress4.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress4.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress4.TabIndex = 3
@@ -140,7 +140,7 @@ Partial Class Form12
         Me.MetroProgress5.Maximum = 100
         Me.MetroProgress5.Minimum = 0
         Me.MetroProgress5.Name = "MetroProgress5"
-        Me.MetroProgress5.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress5.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress5.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress5.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress5.TabIndex = 4
@@ -153,7 +153,7 @@ Partial Class Form12
         Me.MetroProgress6.Maximum = 100
         Me.MetroProgress6.Minimum = 0
         Me.MetroProgress6.Name = "MetroProgress6"
-        Me.MetroProgress6.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress6.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress6.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress6.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress6.TabIndex = 5
@@ -166,7 +166,7 @@ Partial Class Form12
         Me.MetroProgress7.Maximum = 100
         Me.MetroProgress7.Minimum = 0
         Me.MetroProgress7.Name = "MetroProgress7"
-        Me.MetroProgress7.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress7.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress7.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress7.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress7.TabIndex = 6
@@ -179,7 +179,7 @@ Partial Class Form12
         Me.MetroProgress8.Maximum = 100
         Me.MetroProgress8.Minimum = 0
         Me.MetroProgress8.Name = "MetroProgress8"
-        Me.MetroProgress8.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress8.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress8.Size = New System.Drawing.Size(108, 13)
         Me.MetroProgress8.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress8.TabIndex = 7
@@ -228,7 +228,7 @@ Partial Class Form12
         Me.MetroProgress9.Maximum = 100
         Me.MetroProgress9.Minimum = 0
         Me.MetroProgress9.Name = "MetroProgress9"
-        Me.MetroProgress9.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress9.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress9.Size = New System.Drawing.Size(123, 16)
         Me.MetroProgress9.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress9.TabIndex = 24
@@ -388,56 +388,56 @@ Partial Class Form12
         '
         'CPU1
         '
-        Me.CPU1.CategoryName = "Prozessor"
-        Me.CPU1.CounterName = "Prozessorzeit (%)"
+        Me.CPU1.CategoryName = "Processor"
+        Me.CPU1.CounterName = "% Processor Time"
         Me.CPU1.InstanceName = "0"
         '
         'CPU2
         '
-        Me.CPU2.CategoryName = "Prozessor"
-        Me.CPU2.CounterName = "Prozessorzeit (%)"
+        Me.CPU2.CategoryName = "Processor"
+        Me.CPU2.CounterName = "% Processor Time"
         Me.CPU2.InstanceName = "1"
         '
         'CPU3
         '
-        Me.CPU3.CategoryName = "Prozessor"
-        Me.CPU3.CounterName = "Prozessorzeit (%)"
+        Me.CPU3.CategoryName = "Processor"
+        Me.CPU3.CounterName = "% Processor Time"
         Me.CPU3.InstanceName = "2"
         '
         'CPU4
         '
-        Me.CPU4.CategoryName = "Prozessor"
-        Me.CPU4.CounterName = "Prozessorzeit (%)"
+        Me.CPU4.CategoryName = "Processor"
+        Me.CPU4.CounterName = "% Processor Time"
         Me.CPU4.InstanceName = "3"
         '
         'CPU5
         '
-        Me.CPU5.CategoryName = "Prozessor"
-        Me.CPU5.CounterName = "Prozessorzeit (%)"
+        Me.CPU5.CategoryName = "Processor"
+        Me.CPU5.CounterName = "% Processor Time"
         Me.CPU5.InstanceName = "4"
         '
         'CPU6
         '
-        Me.CPU6.CategoryName = "Prozessor"
-        Me.CPU6.CounterName = "Prozessorzeit (%)"
+        Me.CPU6.CategoryName = "Processor"
+        Me.CPU6.CounterName = "% Processor Time"
         Me.CPU6.InstanceName = "5"
         '
         'CPU7
         '
-        Me.CPU7.CategoryName = "Prozessor"
-        Me.CPU7.CounterName = "Prozessorzeit (%)"
+        Me.CPU7.CategoryName = "Processor"
+        Me.CPU7.CounterName = "% Processor Time"
         Me.CPU7.InstanceName = "6"
         '
         'CPU8
         '
-        Me.CPU8.CategoryName = "Prozessor"
-        Me.CPU8.CounterName = "Prozessorzeit (%)"
+        Me.CPU8.CategoryName = "Processor"
+        Me.CPU8.CounterName = "% Processor Time"
         Me.CPU8.InstanceName = "7"
         '
         'CPUTotal
         '
-        Me.CPUTotal.CategoryName = "Prozessor"
-        Me.CPUTotal.CounterName = "Prozessorzeit (%)"
+        Me.CPUTotal.CategoryName = "Processor"
+        Me.CPUTotal.CounterName = "% Processor Time"
         Me.CPUTotal.InstanceName = "_Total"
         '
         'Timer1
@@ -452,7 +452,7 @@ Partial Class Form12
         Me.MetroProgress10.Maximum = 100
         Me.MetroProgress10.Minimum = 0
         Me.MetroProgress10.Name = "MetroProgress10"
-        Me.MetroProgress10.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress10.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress10.Size = New System.Drawing.Size(13, 165)
         Me.MetroProgress10.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress10.TabIndex = 0
@@ -567,16 +567,16 @@ Partial Class Form12
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress2 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress3 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress4 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress5 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress6 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress7 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress8 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress2 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress3 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress4 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress5 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress6 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress7 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress8 As UIFramework.Progressbar
     Friend WithEvents MetroLabel17 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroProgress9 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress9 As UIFramework.Progressbar
     Friend WithEvents MetroLabel16 As Windows.Forms.MetroLabel
     Friend WithEvents MetroLabel9 As Windows.Forms.MetroLabel
     Friend WithEvents MetroLabel15 As Windows.Forms.MetroLabel
@@ -607,7 +607,7 @@ Partial Class Form12
     Friend WithEvents CPUTotal As System.Diagnostics.PerformanceCounter
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents MetroLabel21 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroProgress10 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress10 As UIFramework.Progressbar
     Friend WithEvents MetroLabel22 As Windows.Forms.MetroLabel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents MetroLabel23 As Windows.Forms.MetroLabel

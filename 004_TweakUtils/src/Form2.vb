@@ -6,7 +6,7 @@ Imports Microsoft.WindowsAPICodePack.Shell.PropertySystem
 
 Namespace TweakUtils
 Partial Public Class Form2
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents Label47 As System.Windows.Forms.Label
@@ -50,9 +50,9 @@ Partial Public Class Form2
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents CPUCounter As System.Diagnostics.PerformanceCounter
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress2 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress3 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress2 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress3 As UIFramework.Progressbar
     Friend WithEvents TextBox65 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox66 As System.Windows.Forms.TextBox
     Friend WithEvents Label73 As System.Windows.Forms.Label
@@ -82,6 +82,19 @@ Partial Public Class Form2
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents DeinstallierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    ' One worker per information group (see GetInformation); background threads do not keep the program alive.
+    Private ComputerThread As New Thread(AddressOf ComputerInfo) With {.IsBackground = True}
+    Private OSThread As New Thread(AddressOf OSInfo) With {.IsBackground = True}
+    Private UserThread As New Thread(AddressOf UserInfo) With {.IsBackground = True}
+    Private CPUThread As New Thread(AddressOf CPUInfo) With {.IsBackground = True}
+    Private RAMThread As New Thread(AddressOf RAMInfo) With {.IsBackground = True}
+    Private MotherboardThread As New Thread(AddressOf MotherboardInfo) With {.IsBackground = True}
+    Private BIOSThread As New Thread(AddressOf BIOSInfo) With {.IsBackground = True}
+    Private GraphicThread As New Thread(AddressOf GraphicInfo) With {.IsBackground = True}
+    Private DriveThread As New Thread(AddressOf DriveInfo) With {.IsBackground = True}
+    Private NetworkThread As New Thread(AddressOf NetworkInfo) With {.IsBackground = True}
+    Private PrinterThread As New Thread(AddressOf PrinterInfo) With {.IsBackground = True}
 
     ''' <summary>
     ''' Starts one worker per information group, so the slow lookups run side by side instead of one
@@ -124,7 +137,13 @@ Partial Public Class Form2
         ' never waits for the UI. It needs the form's window handle, which exists once Load has
         ' been raised.
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox1.Text = ComputerName
+            TextBox2.Text = ComputerFamily
+            TextBox3.Text = ComputerManufacturer
+            TextBox4.Text = ComputerGUID
+            TextBox5.Text = ComputerPCName
+            TextBox6.Text = ComputerDescription
+            PictureBox1.Image = ComputerPicture
         End Sub))
 
     End Sub
@@ -144,7 +163,16 @@ Partial Public Class Form2
         Dim OSLogo As Image = OS.Logo
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox7.Text = OSName
+            TextBox8.Text = OSVersion
+            TextBox9.Text = OSPrettyVersion
+            TextBox10.Text = OSCodename
+            TextBox11.Text = OSArchitecture
+            TextBox12.Text = OSPlatform
+            TextBox13.Text = OSProductKey
+            TextBox14.Text = OSProductID
+            TextBox15.Text = OSBootMode
+            PictureBox2.Image = OSLogo
         End Sub))
 
     End Sub
@@ -158,7 +186,9 @@ Partial Public Class Form2
         Dim UserGroup As String = User.Group
 
         Me.BeginInvoke(New Action(Sub()
-
+            Label16.Text = UserName
+            Label17.Text = UserDomain
+            Label18.Text = UserGroup
         End Sub))
 
     End Sub
@@ -177,7 +207,14 @@ Partial Public Class Form2
         Dim CPUPicture As Image = CPU.Picture
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox16.Text = CPUName
+            TextBox17.Text = CPUSpeed
+            TextBox19.Text = CPULogical
+            TextBox66.Text = CPUCores
+            ' Size and speed carry their units; a speed the machine does not report stays out.
+            TextBox67.Text = CPUL2Size & If(CPUL2Speed = "", "", ", " & CPUL2Speed)
+            TextBox68.Text = CPUL3Size & If(CPUL3Speed = "", "", ", " & CPUL3Speed)
+            PictureBox4.Image = CPUPicture
         End Sub))
 
     End Sub
@@ -190,7 +227,8 @@ Partial Public Class Form2
         Dim VirtualRAM As String = RAM.VirtualRAM(Windows.InfoType.Normal) & " MB"
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox20.Text = PhysicalRAM
+            TextBox22.Text = VirtualRAM
         End Sub))
 
     End Sub
@@ -205,7 +243,11 @@ Partial Public Class Form2
         Dim MotherboardStatus As String = Motherboard.Status
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox24.Text = MotherboardName
+            TextBox25.Text = MotherboardID
+            TextBox26.Text = MotherboardPrimaryBus
+            TextBox27.Text = MotherboardSecondaryBus
+            TextBox28.Text = MotherboardStatus
         End Sub))
 
     End Sub
@@ -220,7 +262,11 @@ Partial Public Class Form2
         Dim BIOSReleaseDate As String = BIOS.ReleaseDate
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox29.Text = BIOSName
+            TextBox30.Text = BIOSVersion
+            TextBox31.Text = BIOSSerialNumber
+            TextBox32.Text = BIOSManufacturer
+            TextBox33.Text = BIOSReleaseDate
         End Sub))
 
     End Sub
@@ -238,7 +284,13 @@ Partial Public Class Form2
         Dim GraphicSupportedResultions() As String = Graphic.SupportedResolutions.ToArray
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox34.Text = GraphicName
+            TextBox35.Text = GraphicScreens
+            TextBox36.Text = GraphicPrimaryResolution
+            TextBox37.Text = GraphicColorDepth & " Bit"
+            TextBox65.Text = GraphicVideoCards
+            ComboBox1.Items.AddRange(GraphicSupportedResultions)
+            ComboBox1.SelectedItem = GraphicPrimaryResolution
         End Sub))
 
     End Sub
@@ -259,7 +311,16 @@ Partial Public Class Form2
         Dim CDDVDBDManufacturer As String = CDDVDBD.Manufacturer
 
         Me.BeginInvoke(New Action(Sub()
-
+            ' Same order as Drives, so ComboBox2's index is the index Drives takes.
+            ComboBox2.Items.AddRange(Drive)
+            If ComboBox2.Items.Count > 0 Then ComboBox2.SelectedIndex = 0
+            TextBox44.Text = CDDVDBDName
+            TextBox45.Text = CDDVDBDDescription
+            TextBox46.Text = CDDVDBDDrive
+            TextBox47.Text = CDDVDBDMediaLoaded
+            TextBox48.Text = CDDVDBDSerialNumber
+            TextBox49.Text = CDDVDBDPNPID
+            TextBox50.Text = CDDVDBDManufacturer
         End Sub))
 
     End Sub
@@ -274,7 +335,10 @@ Partial Public Class Form2
 
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox51.Text = NetworkLocalIP
+            TextBox52.Text = NetworkPublicIP
+            ComboBox4.Items.AddRange(NetworkAdapters)
+            If ComboBox4.Items.Count > 0 Then ComboBox4.SelectedIndex = 0
         End Sub))
 
     End Sub
@@ -288,7 +352,8 @@ Partial Public Class Form2
 
 
         Me.BeginInvoke(New Action(Sub()
-
+            TextBox59.Text = MainPrinter
+            ListBox3.Items.AddRange(Printers)
         End Sub))
 
     End Sub
@@ -373,6 +438,14 @@ Partial Public Class Form2
         ' raises SelectedIndexChanged when the index actually changes.
         ComboBox3.SelectedIndex = 0
 
+        ' Programme
+        ListView1.Columns.Add("Name", 230)
+        ListView1.Columns.Add("Herausgeber", 140)
+        ListView1.Columns.Add("Version", 90)
+        ListView1.Columns.Add("Größe", 65)
+        ListView1.Sorting = SortOrder.Ascending
+        ListPrograms()
+
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
@@ -386,6 +459,133 @@ Partial Public Class Form2
         TextBox41.Text = Drives.FreeSpace(L, True)
         TextBox42.Text = Drives.Format(L)
         TextBox43.Text = Drives.Type(L).ToString
+
+    End Sub
+
+    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox4.SelectedIndexChanged
+
+        ' Network.Adapters lists the same interfaces in the same order, so the index finds the adapter.
+        Dim Adapter = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()(ComboBox4.SelectedIndex)
+        Dim Addresses = Adapter.GetIPProperties().UnicastAddresses.Select(Function(a) a.Address.ToString)
+
+        TextBox64.Text = "Name: " & Adapter.Name & vbCrLf &
+            "Beschreibung: " & Adapter.Description & vbCrLf &
+            "Typ: " & Adapter.NetworkInterfaceType.ToString & vbCrLf &
+            "Status: " & Adapter.OperationalStatus.ToString & vbCrLf &
+            "MAC-Adresse: " & Adapter.GetPhysicalAddress().ToString & vbCrLf &
+            "IP-Adressen: " & String.Join(", ", Addresses)
+
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+
+        ' The lookup waits for the network, so it runs beside the UI like NetworkInfo.
+        Dim PublicIPThread As New Thread(Sub()
+                                             Dim NetworkPublicIP As String = Network.PublicIP
+                                             Me.BeginInvoke(New Action(Sub() TextBox52.Text = NetworkPublicIP))
+                                         End Sub) With {.IsBackground = True}
+        PublicIPThread.Start()
+
+    End Sub
+
+    ''' <summary>
+    ''' Office 2007, 2010 and 2013 (versions 12.0, 14.0, 15.0) register each installed product in a subkey named by
+    ''' its product code under SOFTWARE\Microsoft\Office\version\Registration.
+    ''' </summary>
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
+
+        Dim Version As String = {"12.0", "14.0", "15.0"}(ComboBox3.SelectedIndex)
+        PictureBox7.Image = {My.Resources.Microsoft_Office_2007, My.Resources.Microsoft_Office_2010, My.Resources.Microsoft_Office_2013}(ComboBox3.SelectedIndex)
+        TextBox60.Text = "Nicht installiert"
+        TextBox61.Text = ""
+        TextBox62.Text = ""
+        TextBox63.Text = ""
+
+        Using Registration = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Office\" & Version & "\Registration")
+            If Registration Is Nothing Then Exit Sub
+            For Each ProductCode In Registration.GetSubKeyNames()
+                Using Product = Registration.OpenSubKey(ProductCode)
+                    If Product.GetValue("ProductName") Is Nothing Then Continue For
+                    TextBox60.Text = CStr(Product.GetValue("ProductName"))
+                    TextBox61.Text = OfficeServicePack(Version, CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\" & ProductCode, "DisplayVersion", "")))
+                    TextBox62.Text = CStr(Product.GetValue("ProductID", ""))
+                    ' Office keeps its key encoded like Windows does.
+                    TextBox63.Text = Windows.Information.OS.DecodeProductKey(TryCast(Product.GetValue("DigitalProductID"), Byte()))
+                    Exit For
+                End Using
+            Next
+        End Using
+
+    End Sub
+
+    ''' <summary>
+    ''' The service pack from the build of the installed version (e.g. 14.0.7015.1000): each service pack raised the
+    ''' build to a known number. "" when the version is unknown.
+    ''' </summary>
+    Private Shared Function OfficeServicePack(Version As String, DisplayVersion As String) As String
+
+        Dim Parts = DisplayVersion.Split("."c)
+        Dim Build As Integer
+        If Parts.Length < 3 OrElse Not Integer.TryParse(Parts(2), Build) Then Return ""
+        Dim FirstBuilds As Integer() = If(Version = "12.0", {6213, 6425, 6607}, If(Version = "14.0", {6029, 7015}, {4569}))
+        Dim Level = FirstBuilds.Count(Function(b) Build >= b)
+        Return If(Level = 0, "Kein Service Pack", "Service Pack " & Level)
+
+    End Function
+
+    ''' <summary>
+    ''' Lists the installed programs as Windows keeps them for "Programme und Features": one subkey per program under
+    ''' the Uninstall key of the machine and of the user. Entries without a name and Windows' own components
+    ''' (SystemComponent = 1) are left out; each item keeps its uninstall command in Tag.
+    ''' </summary>
+    Private Sub ListPrograms()
+
+        ListView1.Items.Clear()
+        For Each Root In {Microsoft.Win32.Registry.LocalMachine, Microsoft.Win32.Registry.CurrentUser}
+            Using Uninstall = Root.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall")
+                If Uninstall Is Nothing Then Continue For
+                For Each ProgramKey In Uninstall.GetSubKeyNames()
+                    Using Program = Uninstall.OpenSubKey(ProgramKey)
+                        Dim DisplayName As String = CStr(Program.GetValue("DisplayName", ""))
+                        If DisplayName = "" OrElse CInt(Program.GetValue("SystemComponent", 0)) = 1 Then Continue For
+                        Dim Item = ListView1.Items.Add(DisplayName)
+                        Item.SubItems.Add(CStr(Program.GetValue("Publisher", "")))
+                        Item.SubItems.Add(CStr(Program.GetValue("DisplayVersion", "")))
+                        ' EstimatedSize is kept in KB.
+                        Dim Size As Long = CLng(Program.GetValue("EstimatedSize", 0))
+                        Item.SubItems.Add(If(Size > 0, Math.Round(Size / 1024, 1) & " MB", ""))
+                        Item.Tag = CStr(Program.GetValue("UninstallString", ""))
+                    End Using
+                Next
+            End Using
+        Next
+
+    End Sub
+
+    Private Sub DeinstallierenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeinstallierenToolStripMenuItem.Click
+
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
+        Dim UninstallString As String = CStr(ListView1.SelectedItems(0).Tag)
+        If UninstallString = "" Then
+            MessageBox.Show("Für dieses Programm ist kein Deinstallationsbefehl eingetragen.", "Deinstallieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        Try
+            ' Shell takes the command line as Windows stores it (a path, quoted or not, and its arguments) and waits
+            ' until the uninstaller has finished, so the list below no longer shows the program.
+            Shell(UninstallString, AppWinStyle.NormalFocus, True)
+        Catch ex As IO.FileNotFoundException
+            MessageBox.Show(ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        ListPrograms()
+
+    End Sub
+
+    Private Sub DetailsAnzeigenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DetailsAnzeigenToolStripMenuItem.Click
+
+        ' Form8's measuring thread starts only once, so every showing needs a new window.
+        Dim Details As New Form8
+        Details.Show()
 
     End Sub
 

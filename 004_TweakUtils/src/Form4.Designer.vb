@@ -1,7 +1,7 @@
 Namespace TweakUtils
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form4
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -27,7 +27,7 @@ Partial Class Form5
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form5))
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.MetroProgress1 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress1 = New UIFramework.Progressbar()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.BytesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -42,7 +42,7 @@ Partial Class Form5
         Me.MinutenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StundenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MetroButton1 = New Windows.Forms.MetroButton()
+        Me.MetroButton1 = New UIFramework.Button()
         Me.ContextMenuStrip1.SuspendLayout()
         Me.ContextMenuStrip2.SuspendLayout()
         Me.SuspendLayout()
@@ -70,7 +70,7 @@ Partial Class Form5
         Me.MetroProgress1.Maximum = 100L
         Me.MetroProgress1.Minimum = 0L
         Me.MetroProgress1.Name = "MetroProgress1"
-        Me.MetroProgress1.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress1.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress1.Size = New System.Drawing.Size(304, 23)
         Me.MetroProgress1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress1.TabIndex = 2
@@ -213,12 +213,12 @@ Partial Class Form5
     End Sub
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents MetroButton1 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton1 As UIFramework.Button
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents BytesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents KilobytesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -6,7 +6,7 @@ Imports Microsoft.WindowsAPICodePack.Taskbar
 Namespace TweakUtils
 Public Class Form5
 
-    Private WithEvents Download As New Windows.Net.Download
+    Private WithEvents Download As New Downloader.FileDownloader
     ''' <summary>
     ''' A Thread object can be started only once, so the click handler replaces this one after it
     ''' has run.
@@ -14,8 +14,8 @@ Public Class Form5
     Private DownloadThread As New Thread(AddressOf Download_Download)
 
     Private sfd As New SaveFileDialog
-    Private SizeUnit As Windows.Net.SizeUnit = Windows.Net.SizeUnit.KB
-    Private TimeUnit As Windows.Net.TimeUnit = Windows.Net.TimeUnit.Minutes
+    Private SizeUnit As Downloader.SizeUnit = Downloader.SizeUnit.Kilobytes
+    Private TimeUnit As Downloader.TimeUnit = Downloader.TimeUnit.Minutes
     Private Taskbar As TaskbarManager = TaskbarManager.Instance
 
     Private Sub MetroButton1_Click(sender As System.Object, e As System.EventArgs) Handles MetroButton1.Click
@@ -40,15 +40,15 @@ Public Class Form5
     ''' The labels and bar are changed through BeginInvoke so those updates run on the UI thread.
     ''' The units are read on every event, so a menu choice shows from the next progress report on.
     ''' </summary>
-    Private Sub Download_DownloadProgressChanged(sender As Object, e As Windows.Net.DownloadProgressChangedEventArgs) Handles Download.DownloadProgressChanged
-        If SizeUnit = Windows.Net.SizeUnit.B Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.B) & " B von " & e.TotalBytes(Windows.Net.SizeUnit.B) & " B"))
-        ElseIf SizeUnit = Windows.Net.SizeUnit.KB Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.KB) & " KB von " & e.TotalBytes(Windows.Net.SizeUnit.KB) & " KB"))
-        ElseIf SizeUnit = Windows.Net.SizeUnit.MB Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.MB) & " MB von " & e.TotalBytes(Windows.Net.SizeUnit.MB) & " MB"))
-        ElseIf SizeUnit = Windows.Net.SizeUnit.GB Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Windows.Net.SizeUnit.GB) & " GB von " & e.TotalBytes(Windows.Net.SizeUnit.GB) & " GB"))
+    Private Sub Download_DownloadProgressChanged(sender As Object, e As Downloader.DownloadProgressChangedEventArgs) Handles Download.DownloadProgressChanged
+        If SizeUnit = Downloader.SizeUnit.Bytes Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Bytes) & " B von " & e.get_TotalBytes(Downloader.SizeUnit.Bytes) & " B"))
+        ElseIf SizeUnit = Downloader.SizeUnit.Kilobytes Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Kilobytes) & " KB von " & e.get_TotalBytes(Downloader.SizeUnit.Kilobytes) & " KB"))
+        ElseIf SizeUnit = Downloader.SizeUnit.Megabytes Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Megabytes) & " MB von " & e.get_TotalBytes(Downloader.SizeUnit.Megabytes) & " MB"))
+        ElseIf SizeUnit = Downloader.SizeUnit.Gigabytes Then
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Gigabytes) & " GB von " & e.get_TotalBytes(Downloader.SizeUnit.Gigabytes) & " GB"))
         End If
         ' The bar's Value is a Long with range 0 to 100.
         BeginInvoke(New MethodInvoker(Sub() MetroProgress1.Value = CLng(e.Percentage)))
@@ -56,14 +56,14 @@ Public Class Form5
         Taskbar.SetProgressValue(CInt(e.Percentage), 100)
         BeginInvoke(New MethodInvoker(Sub() Label3.Text = e.Percentage & " %"))
         BeginInvoke(New MethodInvoker(Sub() Label4.Text = e.DownloadSpeed & " KB/s"))
-        If TimeUnit = Windows.Net.TimeUnit.Seconds Then
-            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Seconds) & " Sekunden verbleibend"))
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Minutes Then
-            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Minutes) & " Minuten verbleibend"))
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Hours Then
-            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Hours) & " Stunden verbleibend"))
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Days Then
-            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Days) & " Tage verbleibend"))
+        If TimeUnit = Downloader.TimeUnit.Seconds Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Downloader.TimeUnit.Seconds) & " Sekunden verbleibend"))
+        ElseIf TimeUnit = Downloader.TimeUnit.Minutes Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Downloader.TimeUnit.Minutes) & " Minuten verbleibend"))
+        ElseIf TimeUnit = Downloader.TimeUnit.Hours Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Downloader.TimeUnit.Hours) & " Stunden verbleibend"))
+        ElseIf TimeUnit = Downloader.TimeUnit.Days Then
+            BeginInvoke(New MethodInvoker(Sub() Label5.Text = e.RemainingTime(Downloader.TimeUnit.Days) & " Tage verbleibend"))
         End If
     End Sub
 
@@ -76,35 +76,35 @@ Public Class Form5
 
 #Region "EreignisMethodenVonMirBearbeitet"
     Private Sub BytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles BytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.B
+        SizeUnit = Downloader.SizeUnit.Bytes
     End Sub
 
     Private Sub KilobytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles KilobytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.KB
+        SizeUnit = Downloader.SizeUnit.Kilobytes
     End Sub
 
     Private Sub MegabytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles MegabytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.MB
+        SizeUnit = Downloader.SizeUnit.Megabytes
     End Sub
 
     Private Sub GigabytesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles GigabytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.GB
+        SizeUnit = Downloader.SizeUnit.Gigabytes
     End Sub
 
     Private Sub SekundenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SekundenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Seconds
+        TimeUnit = Downloader.TimeUnit.Seconds
     End Sub
 
     Private Sub MinutenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles MinutenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Minutes
+        TimeUnit = Downloader.TimeUnit.Minutes
     End Sub
 
     Private Sub StundenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles StundenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Hours
+        TimeUnit = Downloader.TimeUnit.Hours
     End Sub
 
     Private Sub TageToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles TageToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Days
+        TimeUnit = Downloader.TimeUnit.Days
     End Sub
 #End Region
 

@@ -27,12 +27,12 @@ Partial Class Form6
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form6))
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.MetroProgress1 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress1 = New UIFramework.Progressbar()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.MetroButton1 = New Windows.Forms.MetroButton()
+        Me.MetroButton1 = New UIFramework.Button()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -73,7 +73,7 @@ Partial Class Form6
         Me.MetroProgress1.Maximum = CType(100, Long)
         Me.MetroProgress1.Minimum = CType(0, Long)
         Me.MetroProgress1.Name = "MetroProgress1"
-        Me.MetroProgress1.Orientation = Windows.Forms.BarOrientation.Horizontal
+        Me.MetroProgress1.Orientation = UIFramework.BarOrientation.Horizontal
         Me.MetroProgress1.Size = New System.Drawing.Size(331, 23)
         Me.MetroProgress1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress1.TabIndex = 2
@@ -243,12 +243,12 @@ Partial Class Form6
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents MetroButton1 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton1 As UIFramework.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button

@@ -5,8 +5,8 @@ Namespace TweakUtils
 Public Class Form6
     Private WithEvents Upload As New Windows.Net.Upload
     Private UploadThread As New Thread(AddressOf Upload_Upload)
-    Dim SizeUnit As Windows.Net.SizeUnit = Windows.Net.SizeUnit.Kilobytes
-    Dim TimeUnit As Windows.Net.TimeUnit = Windows.Net.TimeUnit.Minutes
+    Dim SizeUnit As Downloader.SizeUnit = Downloader.SizeUnit.Kilobytes
+    Dim TimeUnit As Downloader.TimeUnit = Downloader.TimeUnit.Minutes
     Dim CredDiag As New CredentialDialog()
     Dim Creds As New System.Net.NetworkCredential
     Dim ofd As New OpenFileDialog()
@@ -47,47 +47,47 @@ Public Class Form6
         End Sub)
         ' SizeUnit is read when each event is raised, so a menu change shows from the next
         ' progress event.
-        If SizeUnit = Windows.Net.SizeUnit.Bytes Then
+        If SizeUnit = Downloader.SizeUnit.Bytes Then
             Me.BeginInvoke(
             Sub()
-                Label2.Text = e.BytesUploaded(Windows.Net.SizeUnit.Bytes) & " B von " & e.TotalBytes(Windows.Net.SizeUnit.Bytes) & " B"
+                Label2.Text = e.BytesUploaded(Downloader.SizeUnit.Bytes) & " B von " & e.TotalBytes(Downloader.SizeUnit.Bytes) & " B"
             End Sub)
-        ElseIf SizeUnit = Windows.Net.SizeUnit.Kilobytes Then
+        ElseIf SizeUnit = Downloader.SizeUnit.Kilobytes Then
             Me.BeginInvoke(
             Sub()
-                Label2.Text = e.BytesUploaded(Windows.Net.SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(Windows.Net.SizeUnit.Kilobytes) & " KB"
+                Label2.Text = e.BytesUploaded(Downloader.SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(Downloader.SizeUnit.Kilobytes) & " KB"
             End Sub)
-        ElseIf SizeUnit = Windows.Net.SizeUnit.Megabytes Then
+        ElseIf SizeUnit = Downloader.SizeUnit.Megabytes Then
             Me.BeginInvoke(
             Sub()
-                Label2.Text = e.BytesUploaded(Windows.Net.SizeUnit.Megabytes) & " MB von " & e.TotalBytes(Windows.Net.SizeUnit.Megabytes) & " MB"
+                Label2.Text = e.BytesUploaded(Downloader.SizeUnit.Megabytes) & " MB von " & e.TotalBytes(Downloader.SizeUnit.Megabytes) & " MB"
             End Sub)
-        ElseIf SizeUnit = Windows.Net.SizeUnit.Gigabytes Then
+        ElseIf SizeUnit = Downloader.SizeUnit.Gigabytes Then
             Me.BeginInvoke(
             Sub()
-                Label2.Text = e.BytesUploaded(Windows.Net.SizeUnit.Gigabytes) & " GB von " & e.TotalBytes(Windows.Net.SizeUnit.Gigabytes) & " GB"
+                Label2.Text = e.BytesUploaded(Downloader.SizeUnit.Gigabytes) & " GB von " & e.TotalBytes(Downloader.SizeUnit.Gigabytes) & " GB"
             End Sub)
         End If
         ' TimeUnit follows the same rule as SizeUnit.
-        If TimeUnit = Windows.Net.TimeUnit.Seconds Then
+        If TimeUnit = Downloader.TimeUnit.Seconds Then
             Me.BeginInvoke(
             Sub()
-                Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Seconds) & " Sekunden verbleibend"
+                Label5.Text = e.RemainingTime(Downloader.TimeUnit.Seconds) & " Sekunden verbleibend"
             End Sub)
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Minutes Then
+        ElseIf TimeUnit = Downloader.TimeUnit.Minutes Then
             Me.BeginInvoke(
             Sub()
-                Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Minutes) & " Minuten verbleibend"
+                Label5.Text = e.RemainingTime(Downloader.TimeUnit.Minutes) & " Minuten verbleibend"
             End Sub)
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Hours Then
+        ElseIf TimeUnit = Downloader.TimeUnit.Hours Then
             Me.BeginInvoke(
             Sub()
-                Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Hours) & " Stunden verbleibend"
+                Label5.Text = e.RemainingTime(Downloader.TimeUnit.Hours) & " Stunden verbleibend"
             End Sub)
-        ElseIf TimeUnit = Windows.Net.TimeUnit.Days Then
+        ElseIf TimeUnit = Downloader.TimeUnit.Days Then
             Me.BeginInvoke(
             Sub()
-                Label5.Text = e.RemainingTime(Windows.Net.TimeUnit.Days) & " Tage verbleibend"
+                Label5.Text = e.RemainingTime(Downloader.TimeUnit.Days) & " Tage verbleibend"
             End Sub)
         End If
     End Sub
@@ -107,35 +107,35 @@ Public Class Form6
     ''' event.
     ''' </summary>
     Private Sub BytesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.Bytes
+        SizeUnit = Downloader.SizeUnit.Bytes
     End Sub
 
     Private Sub KilobytesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KilobytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.Kilobytes
+        SizeUnit = Downloader.SizeUnit.Kilobytes
     End Sub
 
     Private Sub MegabytesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MegabytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.Megabytes
+        SizeUnit = Downloader.SizeUnit.Megabytes
     End Sub
 
     Private Sub GigabytesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GigabytesToolStripMenuItem.Click
-        SizeUnit = Windows.Net.SizeUnit.Gigabytes
+        SizeUnit = Downloader.SizeUnit.Gigabytes
     End Sub
 
     Private Sub SekundenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SekundenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Seconds
+        TimeUnit = Downloader.TimeUnit.Seconds
     End Sub
 
     Private Sub MinutenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MinutenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Minutes
+        TimeUnit = Downloader.TimeUnit.Minutes
     End Sub
 
     Private Sub StundenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StundenToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Hours
+        TimeUnit = Downloader.TimeUnit.Hours
     End Sub
 
     Private Sub TageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TageToolStripMenuItem.Click
-        TimeUnit = Windows.Net.TimeUnit.Days
+        TimeUnit = Downloader.TimeUnit.Days
     End Sub
 End Class
 End Namespace

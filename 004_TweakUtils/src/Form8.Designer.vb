@@ -1,7 +1,7 @@
 Namespace TweakUtils
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form8
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -25,15 +25,15 @@ Partial Class Form8
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form8))
-        Me.MetroProgress1 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress1 = New UIFramework.Progressbar()
         Me.MetroLabel1 = New Windows.Forms.MetroLabel()
-        Me.MetroProgress2 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress3 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress4 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress5 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress6 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress7 = New Windows.Forms.MetroProgress()
-        Me.MetroProgress8 = New Windows.Forms.MetroProgress()
+        Me.MetroProgress2 = New UIFramework.Progressbar()
+        Me.MetroProgress3 = New UIFramework.Progressbar()
+        Me.MetroProgress4 = New UIFramework.Progressbar()
+        Me.MetroProgress5 = New UIFramework.Progressbar()
+        Me.MetroProgress6 = New UIFramework.Progressbar()
+        Me.MetroProgress7 = New UIFramework.Progressbar()
+        Me.MetroProgress8 = New UIFramework.Progressbar()
         Me.MetroLabel2 = New Windows.Forms.MetroLabel()
         Me.MetroLabel3 = New Windows.Forms.MetroLabel()
         Me.MetroLabel4 = New Windows.Forms.MetroLabel()
@@ -75,7 +75,7 @@ Partial Class Form8
         Me.MetroProgress1.Maximum = 100
         Me.MetroProgress1.Minimum = 0
         Me.MetroProgress1.Name = "MetroProgress1"
-        Me.MetroProgress1.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress1.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress1.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress1.TabIndex = 0
@@ -98,7 +98,7 @@ Partial Class Form8
         Me.MetroProgress2.Maximum = 100
         Me.MetroProgress2.Minimum = 0
         Me.MetroProgress2.Name = "MetroProgress2"
-        Me.MetroProgress2.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress2.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress2.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress2.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress2.TabIndex = 2
@@ -111,7 +111,7 @@ Partial Class Form8
         Me.MetroProgress3.Maximum = 100
         Me.MetroProgress3.Minimum = 0
         Me.MetroProgress3.Name = "MetroProgress3"
-        Me.MetroProgress3.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress3.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress3.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress3.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress3.TabIndex = 3
@@ -124,7 +124,7 @@ Partial Class Form8
         Me.MetroProgress4.Maximum = 100
         Me.MetroProgress4.Minimum = 0
         Me.MetroProgress4.Name = "MetroProgress4"
-        Me.MetroProgress4.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress4.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress4.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress4.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress4.TabIndex = 4
@@ -137,7 +137,7 @@ Partial Class Form8
         Me.MetroProgress5.Maximum = 100
         Me.MetroProgress5.Minimum = 0
         Me.MetroProgress5.Name = "MetroProgress5"
-        Me.MetroProgress5.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress5.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress5.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress5.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress5.TabIndex = 5
@@ -150,7 +150,7 @@ Partial Class Form8
         Me.MetroProgress6.Maximum = 100
         Me.MetroProgress6.Minimum = 0
         Me.MetroProgress6.Name = "MetroProgress6"
-        Me.MetroProgress6.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress6.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress6.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress6.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress6.TabIndex = 6
@@ -163,7 +163,7 @@ Partial Class Form8
         Me.MetroProgress7.Maximum = 100
         Me.MetroProgress7.Minimum = 0
         Me.MetroProgress7.Name = "MetroProgress7"
-        Me.MetroProgress7.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress7.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress7.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress7.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress7.TabIndex = 7
@@ -176,7 +176,7 @@ Partial Class Form8
         Me.MetroProgress8.Maximum = 100
         Me.MetroProgress8.Minimum = 0
         Me.MetroProgress8.Name = "MetroProgress8"
-        Me.MetroProgress8.Orientation = Windows.Forms.BarOrientation.Vertical
+        Me.MetroProgress8.Orientation = UIFramework.BarOrientation.Vertical
         Me.MetroProgress8.Size = New System.Drawing.Size(23, 216)
         Me.MetroProgress8.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.MetroProgress8.TabIndex = 8
@@ -334,50 +334,50 @@ Partial Class Form8
         '
         'Core1
         '
-        Me.Core1.CategoryName = "Prozessor"
-        Me.Core1.CounterName = "Prozessorzeit (%)"
+        Me.Core1.CategoryName = "Processor"
+        Me.Core1.CounterName = "% Processor Time"
         Me.Core1.InstanceName = "0"
         '
         'Core2
         '
-        Me.Core2.CategoryName = "Prozessor"
-        Me.Core2.CounterName = "Prozessorzeit (%)"
+        Me.Core2.CategoryName = "Processor"
+        Me.Core2.CounterName = "% Processor Time"
         Me.Core2.InstanceName = "1"
         '
         'Core3
         '
-        Me.Core3.CategoryName = "Prozessor"
-        Me.Core3.CounterName = "Prozessorzeit (%)"
+        Me.Core3.CategoryName = "Processor"
+        Me.Core3.CounterName = "% Processor Time"
         Me.Core3.InstanceName = "2"
         '
         'Core4
         '
-        Me.Core4.CategoryName = "Prozessor"
-        Me.Core4.CounterName = "Prozessorzeit (%)"
+        Me.Core4.CategoryName = "Processor"
+        Me.Core4.CounterName = "% Processor Time"
         Me.Core4.InstanceName = "3"
         '
         'Core5
         '
-        Me.Core5.CategoryName = "Prozessor"
-        Me.Core5.CounterName = "Prozessorzeit (%)"
+        Me.Core5.CategoryName = "Processor"
+        Me.Core5.CounterName = "% Processor Time"
         Me.Core5.InstanceName = "4"
         '
         'Core6
         '
-        Me.Core6.CategoryName = "Prozessor"
-        Me.Core6.CounterName = "Prozessorzeit (%)"
+        Me.Core6.CategoryName = "Processor"
+        Me.Core6.CounterName = "% Processor Time"
         Me.Core6.InstanceName = "5"
         '
         'Core7
         '
-        Me.Core7.CategoryName = "Prozessor"
-        Me.Core7.CounterName = "Prozessorzeit (%)"
+        Me.Core7.CategoryName = "Processor"
+        Me.Core7.CounterName = "% Processor Time"
         Me.Core7.InstanceName = "6"
         '
         'Core8
         '
-        Me.Core8.CategoryName = "Prozessor"
-        Me.Core8.CounterName = "Prozessorzeit (%)"
+        Me.Core8.CategoryName = "Processor"
+        Me.Core8.CounterName = "% Processor Time"
         Me.Core8.InstanceName = "7"
         '
         'Timer1
@@ -435,15 +435,15 @@ Partial Class Form8
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents MetroProgress1 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress1 As UIFramework.Progressbar
     Friend WithEvents MetroLabel1 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroProgress2 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress3 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress4 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress5 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress6 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress7 As Windows.Forms.MetroProgress
-    Friend WithEvents MetroProgress8 As Windows.Forms.MetroProgress
+    Friend WithEvents MetroProgress2 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress3 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress4 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress5 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress6 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress7 As UIFramework.Progressbar
+    Friend WithEvents MetroProgress8 As UIFramework.Progressbar
     Friend WithEvents MetroLabel2 As Windows.Forms.MetroLabel
     Friend WithEvents MetroLabel3 As Windows.Forms.MetroLabel
     Friend WithEvents MetroLabel4 As Windows.Forms.MetroLabel

@@ -1,7 +1,7 @@
 Namespace TweakUtils
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form9
-    Inherits Windows.Forms.GlassForm
+    Inherits UIFramework.Form
 
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
@@ -25,18 +25,18 @@ Partial Class Form9
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form9))
-        Me.MetroGroup1 = New Windows.Forms.MetroGroup()
+        Me.MetroGroup1 = New UIFramework.Groupbox()
         Me.MetroLabel1 = New Windows.Forms.MetroLabel()
-        Me.MetroSwitch1 = New Windows.Forms.MetroSwitch()
-        Me.MetroGroup2 = New Windows.Forms.MetroGroup()
+        Me.MetroSwitch1 = New UIFramework.Switch()
+        Me.MetroGroup2 = New UIFramework.Groupbox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.MetroLabel2 = New Windows.Forms.MetroLabel()
-        Me.MetroGroup3 = New Windows.Forms.MetroGroup()
+        Me.MetroGroup3 = New UIFramework.Groupbox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.MetroLabel4 = New Windows.Forms.MetroLabel()
         Me.MetroLabel3 = New Windows.Forms.MetroLabel()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.MetroButton1 = New Windows.Forms.MetroButton()
+        Me.MetroButton1 = New UIFramework.Button()
         Me.MetroGroup1.SuspendLayout()
         Me.MetroGroup2.SuspendLayout()
         Me.MetroGroup3.SuspendLayout()
@@ -75,7 +75,7 @@ Partial Class Form9
         Me.MetroSwitch1.RightText = "Off"
         Me.MetroSwitch1.ShowText = False
         Me.MetroSwitch1.Size = New System.Drawing.Size(37, 16)
-        Me.MetroSwitch1.SwitchState = Windows.Forms.SwitchState.On
+        Me.MetroSwitch1.SwitchState = UIFramework.SwitchState.Left
         Me.MetroSwitch1.SwitchWidth = 15
         Me.MetroSwitch1.TabIndex = 0
         Me.MetroSwitch1.Text = Nothing
@@ -197,17 +197,17 @@ Partial Class Form9
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents MetroGroup1 As Windows.Forms.MetroGroup
-    Friend WithEvents MetroSwitch1 As Windows.Forms.MetroSwitch
+    Friend WithEvents MetroGroup1 As UIFramework.Groupbox
+    Friend WithEvents MetroSwitch1 As UIFramework.Switch
     Friend WithEvents MetroLabel1 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroGroup2 As Windows.Forms.MetroGroup
+    Friend WithEvents MetroGroup2 As UIFramework.Groupbox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents MetroLabel2 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroGroup3 As Windows.Forms.MetroGroup
+    Friend WithEvents MetroGroup3 As UIFramework.Groupbox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents MetroLabel3 As Windows.Forms.MetroLabel
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents MetroLabel4 As Windows.Forms.MetroLabel
-    Friend WithEvents MetroButton1 As Windows.Forms.MetroButton
+    Friend WithEvents MetroButton1 As UIFramework.Button
 End Class
 End Namespace
