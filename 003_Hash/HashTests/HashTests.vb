@@ -4,11 +4,6 @@ Imports Xunit
 Public Class HashTests
     Private ReadOnly H As New Hash.Hash()
 
-    <Fact>
-    Public Sub Md5OfAbcIsTheKnownDigest()
-        Assert.Equal("90150983CD24FB0D6963F7D28E17F72", H.MD5Hash("abc", ""))
-    End Sub
-
     ' The standard "abc" test vectors, each byte written with Hex() (no leading zero).
     <Theory>
     <InlineData("SHA512Hash", "DDAF35A193617ABACC417349AE20413112E6FA4E89A97EA2A9EEEE64B55D39A2192992A274FC1A836BA3C23A3FEEBBD454D4423643CE8E2A9AC94FA54CA49F")>
@@ -16,6 +11,7 @@ Public Class HashTests
     <InlineData("SHA256Hash", "BA7816BF8F1CFEA414140DE5DAE2223B0361A396177A9CB410FF61F2015AD")>
     <InlineData("SHA1Hash", "A9993E36476816ABA3E25717850C26C9CD0D89D")>
     <InlineData("RIPEMD160Hash", "8EB28F7E05D987A9B44A8E98C6B087F15ABFC")>
+    <InlineData("MD5Hash", "90150983CD24FB0D6963F7D28E17F72")>
     Public Sub EachFamilyGivesItsKnownDigest(method As String, expected As String)
         Assert.Equal(expected, CallByName(H, method, CallType.Method, "abc", ""))
         Assert.Equal(expected, CallByName(H, method, CallType.Method, Encoding.ASCII.GetBytes("abc"), New Byte() {}))
