@@ -11,7 +11,7 @@ Public Class StartTests
     Private Shared ReadOnly SettingsDir As String = Path.Combine(My.Application.Info.DirectoryPath, "settings")
     Private Shared ReadOnly Settings As Global.My.MySettings = Global.My.MySettings.Default
     Private Const Branch As String = "Software\Sample Vendor"
-    Private Const UpdateURL As String = "http://updates.example/downloads/TweakUtils.exe"
+    Friend Const UpdateURL As String = "http://updates.example/downloads/TweakUtils.exe"
 
     Public Sub New()
         ' The keys every Windows has and a new Mono registry lacks (as run.sh makes them).
@@ -33,17 +33,18 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' A proxy on 127.0.0.1 that answers every request with the version file: "version%address".
+    ''' A proxy on 127.0.0.1 that answers the request for UpdateURL with the update, if one is given, and every other
+    ''' request with the version file: "version%address", the version as the function gives it at that moment.
     ''' </summary>
-    Private Shared Function ServeVersionFile(version As String) As TcpListener
+    Friend Shared Function ServeVersionFile(version As Func(Of String), Optional update As Byte() = Nothing) As TcpListener
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
-        Dim body = Text.Encoding.ASCII.GetBytes(version & "%" & UpdateURL)
         Dim serve As New Threading.Thread(
             Sub()
                 Try
                     Do
                         Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New StreamReader(stream)
+                            Dim body = If(reader.ReadLine().Contains(UpdateURL) AndAlso update IsNot Nothing, update, Text.Encoding.ASCII.GetBytes(version() & "%" & UpdateURL))
                             While reader.ReadLine() <> ""
                             End While
                             Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
@@ -66,7 +67,7 @@ Public Class StartTests
         Settings.SettingsPrepared = False
         Settings.UpdateURL = ""
         Dim previousProxy = WebRequest.DefaultWebProxy
-        Dim proxy = ServeVersionFile(FileVersionInfo.GetVersionInfo(GetType(TweakUtils.Form1).Assembly.Location).FileVersion)
+        Dim proxy = ServeVersionFile(Function() FileVersionInfo.GetVersionInfo(GetType(TweakUtils.Form1).Assembly.Location).FileVersion)
         Try
             Using first As New TweakUtils.Form1
                 Start(first)

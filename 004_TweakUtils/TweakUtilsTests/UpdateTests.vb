@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Xunit
@@ -8,7 +7,6 @@ Imports Xunit
 ' "Nach Updates suchen" (MetroButton10 on "Über") through a proxy on 127.0.0.1, as in StartTests: an older version in the
 ' version file opens Form11, which downloads the address it names into ~/Downloads; a timer answers its message with No.
 Public Class UpdateTests
-    Private Const UpdateURL As String = "http://updates.example/downloads/TweakUtils.exe"
     Private ReadOnly Update As Byte() = Enumerable.Range(0, 100000).Select(Function(i) CByte(i Mod 251)).ToArray()
     Private Version As String = FileVersionInfo.GetVersionInfo(GetType(TweakUtils.Form1).Assembly.Location).FileVersion
     Private Answered As String
@@ -32,28 +30,9 @@ Public Class UpdateTests
         File.Delete(downloaded)
         Global.My.MySettings.Default.SettingsPrepared = False
         Global.My.MySettings.Default.UpdateURL = ""
-        ' The proxy answers the update address with the update and everything else with the version file.
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim serve As New Threading.Thread(
-            Sub()
-                Try
-                    Do
-                        Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New StreamReader(stream)
-                            Dim body = If(reader.ReadLine().Contains(UpdateURL), Update, Text.Encoding.ASCII.GetBytes(Version & "%" & UpdateURL))
-                            While reader.ReadLine() <> ""
-                            End While
-                            Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
-                            stream.Write(head, 0, head.Length)
-                            stream.Write(body, 0, body.Length)
-                        End Using
-                    Loop
-                Catch ex As Exception When TypeOf ex Is SocketException OrElse TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is IOException
-                End Try
-            End Sub) With {.IsBackground = True}
-        serve.Start()
         Dim previousProxy = WebRequest.DefaultWebProxy
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port)
+        ' The proxy answers the update address with the update and everything else with the version file.
+        Dim listener = StartTests.ServeVersionFile(Function() Version, Update)
         Try
             Using form As New TweakUtils.Form1
                 ' The start's check finds this program's version; the button's finds an older one.
@@ -62,7 +41,7 @@ Public Class UpdateTests
                 While (form.FirstRun OrElse Global.My.MySettings.Default.UpdateURL = "") AndAlso DateTime.Now < until
                     Application.DoEvents()
                 End While
-                Assert.Equal(UpdateURL, Global.My.MySettings.Default.UpdateURL)
+                Assert.Equal(StartTests.UpdateURL, Global.My.MySettings.Default.UpdateURL)
                 Version = "0.9.0.0"
                 form.TabControl1.SelectedTab = form.TabPage9
                 Answerer.Start()
