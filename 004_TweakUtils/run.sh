@@ -18,4 +18,4 @@ export http_proxy="${http_proxy:-http://127.0.0.1:9}"
 if [ -n "$DISPLAY" ]; then
     exec mono "$exe" "$@"
 fi
-exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"
+exec xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$exe" "$@"

@@ -2,7 +2,7 @@
 # Starts the qUpdate example. The host program is installed in $WORK/app with the version given as $1 (default
 # 1.0); the update folder, served on 127.0.0.1:$PORT (default: a free port), offers version 2.0. So 1.0 opens the
 # update dialog (Installieren unpacks the update into $WORK/app and starts the program again), 2.0 the "no update"
-# dialog (OK starts the program again). Needs a display (headless: xvfb-run -a bash run.sh).
+# dialog (OK starts the program again). Needs a display (headless: xvfb-run -a -s "-noreset" bash run.sh, see the README).
 set -euo pipefail
 cd "$(dirname "$0")"
 VERSION=${1:-1.0}
