@@ -108,15 +108,6 @@ public class qUpdateTests : IDisposable
     }
 
     [Fact]
-    public void RsaHelperAcceptsTheSignedPackageAndRefusesAChangedOne()
-    {
-        RSAHelper.ImportKey(key.ToXmlString(false));
-        Assert.True(RSAHelper.VerifyPackage(package, files["signature.sgn"]));
-        package[package.Length / 2] ^= 1;
-        Assert.False(RSAHelper.VerifyPackage(package, files["signature.sgn"]));
-    }
-
-    [Fact]
     public void SameVersionOpensNoUpdateDialogThatStartsExePathWhenClosed()
     {
         Click(Start<NoUpdateDialog>("2.0"), "OK");

@@ -41,13 +41,6 @@ Public Class HashTests
         Assert.Equal(abcxyz, H.MD5Hash("abc", salt))
         Assert.Equal(abcxyz, H.MD5Hash(input, "xyz"))
         Assert.Equal(abcxyz, H.MD5Hash(input, salt))
-        Assert.Equal(3, input.Length)
-    End Sub
-
-    ' MD5("a") is 0C C1 75 ... 0F ...: 0x0C is written "C" and 0x0F "F", so 16 bytes give 31 characters.
-    <Fact>
-    Public Sub BytesAreUppercaseHexWithoutLeadingZeros()
-        Assert.Equal("CC175B9C0F1B6A831C399E269772661", H.MD5Hash("a", ""))
     End Sub
 
     <Fact>

@@ -7,38 +7,15 @@ Imports System.Windows.Forms
 Imports Microsoft.WindowsAPICodePack.Taskbar
 Imports Xunit
 
-' Form5 downloads and Form6 uploads against servers on 127.0.0.1 as a user runs them; the modal dialogs
-' (SaveFileDialog, CredentialDialog) are answered by a timer.
+' Form5 downloads and Form6 uploads against servers on 127.0.0.1 as a user runs them.
 Public Class NetToolsTests
     Private ReadOnly Data As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i Mod 251)).ToArray()
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
-    Private ReadOnly Answers As New Queue(Of String())
-    Private WithEvents Answerer As New System.Windows.Forms.Timer With {.Interval = 50}
+    Private ReadOnly Dialogs As New Answerer
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
     End Sub
-
-    ''' <summary>The next modal dialog gets texts in its text and combo boxes (in tab order) and is accepted.</summary>
-    Private Sub Answer(ParamArray texts As String())
-        Answers.Enqueue(texts)
-        Answerer.Start()
-    End Sub
-
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If dialog Is Nothing OrElse Answers.Count = 0 Then Return
-        Dim texts = Answers.Dequeue()
-        Dim boxes = Controls(dialog).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).OrderBy(Function(c) c.TabIndex).ToList()
-        For i = 0 To texts.Length - 1
-            boxes(i).Text = texts(i)
-        Next
-        CType(dialog.AcceptButton, Button).PerformClick()
-    End Sub
-
-    Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
-    End Function
 
     ''' <summary>Clicks the button, then runs the form's messages until the worker thread in field has ended.</summary>
     Private Shared Sub RunThread(form As Form, button As Button, field As String)
@@ -87,7 +64,7 @@ Public Class NetToolsTests
                 form.TextBox1.Text = url & "files/setup.zip"
                 form.BytesToolStripMenuItem.PerformClick()
                 form.SekundenToolStripMenuItem.PerformClick()
-                Answer(Path.Combine(Folder, "one.zip"))
+                Dialogs.Answer(DialogResult.OK, Path.Combine(Folder, "one.zip"))
                 RunThread(form, form.MetroButton1, "DownloadThread")
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(Folder, "one.zip")))
                 Assert.Equal({"300000 B von 300000 B", "100 %"}, {form.Label2.Text, form.Label3.Text})
@@ -98,7 +75,7 @@ Public Class NetToolsTests
                 ' A second download with the same object, shown in KB and minutes from the first report on.
                 form.KilobytesToolStripMenuItem.PerformClick()
                 form.MinutenToolStripMenuItem.PerformClick()
-                Answer(Path.Combine(Folder, "two.zip"))
+                Dialogs.Answer(DialogResult.OK, Path.Combine(Folder, "two.zip"))
                 RunThread(form, form.MetroButton1, "DownloadThread")
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(Folder, "two.zip")))
                 Assert.Equal({"293 KB von 293 KB", "100 %", "0 Minuten verbleibend"}, {form.Label2.Text, form.Label3.Text, form.Label5.Text})
@@ -135,7 +112,7 @@ Public Class NetToolsTests
                 form.TextBox2.Text = Path.Combine(Folder, "bericht.bin")
                 form.BytesToolStripMenuItem.PerformClick()
                 form.SekundenToolStripMenuItem.PerformClick()
-                Answer("tweak", "geheim")
+                Dialogs.Answer(DialogResult.OK, "tweak", "geheim")
                 RunThread(form, form.MetroButton1, "UploadThread")
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(root, "bericht.bin")))
                 Assert.Equal({"300000 B von 300000 B", "100 %"}, {form.Label2.Text, form.Label3.Text})
@@ -146,7 +123,7 @@ Public Class NetToolsTests
                 form.TextBox1.Text = "ftp://127.0.0.1:" & port & "/in/kopie.bin"
                 form.KilobytesToolStripMenuItem.PerformClick()
                 form.MinutenToolStripMenuItem.PerformClick()
-                Answer("tweak", "geheim")
+                Dialogs.Answer(DialogResult.OK, "tweak", "geheim")
                 RunThread(form, form.MetroButton1, "UploadThread")
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(root, "in", "kopie.bin")))
                 Assert.Equal({"293 KB von 293 KB", "100 %", "0 Minuten verbleibend"}, {form.Label2.Text, form.Label3.Text, form.Label5.Text})

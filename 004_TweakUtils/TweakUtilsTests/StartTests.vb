@@ -21,18 +21,6 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' Shows the form and lets its Load run LoadSettingsAndInfos (queued by LoadAll) until the controls are filled.
-    ''' </summary>
-    Private Shared Sub Start(form As TweakUtils.Form1)
-        form.Show()
-        Dim until = DateTime.Now.AddSeconds(20)
-        While form.FirstRun AndAlso DateTime.Now < until
-            Application.DoEvents()
-        End While
-        Assert.False(form.FirstRun)
-    End Sub
-
-    ''' <summary>
     ''' A proxy on 127.0.0.1 that answers the request for UpdateURL with the update, if one is given, and every other
     ''' request with the version file: "version%address", the version as the function gives it at that moment.
     ''' </summary>

@@ -121,6 +121,20 @@ Public Class SystemInformationTests
     End Sub
 
     <Fact>
+    Public Sub DetailsOpenForm8WhoseThreadEndsWithTheWindow()
+        Using form = ShowForm2()
+            form.DetailsAnzeigenToolStripMenuItem.PerformClick()
+            Dim details = Application.OpenForms.OfType(Of Form8).Single()
+            ' The first pass shows the first sample of core 0 (0) in place of the designer's "100 %".
+            WaitFor(Function() details.MetroLabel9.Text <> "100 %")
+            Dim measuring = CType(GetType(Form8).GetField("Processor", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(details), Thread)
+            details.Close()
+            ' Its thread leaves the loop, so it cannot keep the program running.
+            WaitFor(Function() Not measuring.IsAlive)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DriveHandlerShowsTheSelectedDrive()
         Using form = ShowForm2()
             Dim expected = DriveInfo.GetDrives()

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Xunit
 
-' The tweak tabs of Form1 through its own handlers: a change reaches its line of settings\*.sf and the registry value
+' The tweak tabs and the tray menu of Form1 through its own handlers: a change reaches its line of settings\*.sf and the registry value
 ' its settings object sets; a reset writes the defaults. Registry and settings folder as in StartTests; the desktop
 ' (GodMode) and %windir% (logon background) are folders of the test output.
 Public Class TweakTabsTests
@@ -37,18 +37,6 @@ Public Class TweakTabsTests
     End Function
     Private Shared Function Lines(name As String) As String()
         Return File.ReadAllLines(SettingsFile(name))
-    End Function
-
-    ''' <summary>Shows Form1 and waits until its Load has filled the controls (FirstRun False).</summary>
-    Private Shared Function Start() As TweakUtils.Form1
-        Dim form As New TweakUtils.Form1
-        form.Show()
-        Dim until = DateTime.Now.AddSeconds(20)
-        While form.FirstRun AndAlso DateTime.Now < until
-            Application.DoEvents()
-        End While
-        Assert.False(form.FirstRun)
-        Return form
     End Function
 
     Private Shared Sub Switch(form As TweakUtils.Form1, number As Integer, state As UIFramework.SwitchState)
@@ -196,7 +184,7 @@ Public Class TweakTabsTests
     End Sub
 
     <Fact>
-    Public Sub LogonBackgroundIsAppliedAndRestored()
+    Public Sub LogonBackgroundIsAppliedRefusedWhenTooLargeAndRestored()
         Dim picture = Path.Combine(Work, "bild.png")
         Directory.CreateDirectory(Work)
         Using bitmap As New Bitmap(640, 480)
@@ -214,9 +202,45 @@ Public Class TweakTabsTests
             End Using
             Dim logonUI = "SOFTWARE\Microsoft\Windows\CurrentVersion\Authentication\LogonUI\Background"
             Assert.Equal(1, Registry.LocalMachine.OpenSubKey(logonUI).GetValue("OEMBackground"))
+            ' A picture above 256 KB even at the lowest quality (noise) is refused: the background in use stays.
+            Dim applied = File.ReadAllBytes(background)
+            Using noise As New Bitmap(2000, 1500, Imaging.PixelFormat.Format24bppRgb)
+                Dim bits = noise.LockBits(New Rectangle(Point.Empty, noise.Size), Imaging.ImageLockMode.WriteOnly, noise.PixelFormat)
+                Dim bytes(bits.Stride * noise.Height - 1) As Byte
+                Call New Random(1).NextBytes(bytes)
+                Runtime.InteropServices.Marshal.Copy(bytes, 0, bits.Scan0, bytes.Length)
+                noise.UnlockBits(bits)
+                noise.Save(picture, Imaging.ImageFormat.Bmp)
+            End Using
+            Click(form.MetroButton6)
+            Assert.Equal(applied, File.ReadAllBytes(background))
+            Assert.Equal(1, Registry.LocalMachine.OpenSubKey(logonUI).GetValue("OEMBackground"))
             Click(form.MetroButton7)
             Assert.False(File.Exists(background))
             Assert.Equal(0, Registry.LocalMachine.OpenSubKey(logonUI).GetValue("OEMBackground"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrayMenuShowsAndHidesTheGadgetAndBeendenEndsTheProgram()
+        Dim gadgetShown As New List(Of Boolean)
+        Dim steps = 0
+        Using form = Start(), tick As New Timer With {.Interval = 200}
+            AddHandler tick.Tick, Sub()
+                                      steps += 1
+                                      If steps <= 2 Then
+                                          form.GadgetVersionAnzeigenversteckenToolStripMenuItem.PerformClick()
+                                          gadgetShown.Add(Application.OpenForms.OfType(Of TweakUtils.Form12).Any(Function(f) f.Visible))
+                                      ElseIf steps = 3 Then
+                                          form.BeendenToolStripMenuItem.PerformClick()
+                                      Else
+                                          form.Close() ' Beenden did not end the message loop
+                                      End If
+                                  End Sub
+            tick.Start()
+            Application.Run(form)
+            Assert.Equal({True, False}, gadgetShown)
+            Assert.Equal(3, steps)
         End Using
     End Sub
 

@@ -27,17 +27,17 @@ Public Class Form11
     Private Sub UpdateDownload_DownloadFinished(sender As Object, e As Downloader.DownloadFinishedEventArgs) Handles UpdateDownload.DownloadFinished
         ' DownloadFinished is raised on UpdateThread, so the message and Close run on the form's thread.
         Me.Invoke(Sub()
-        Dim msg = MessageBox.Show("Die Datei befindet sich im Verzeichnis: " & Environment.NewLine & Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads") & Environment.NewLine & "Möchten Sie den Ordner öffnen?", "Erfolgreich aktualisiert", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If msg = System.Windows.Forms.DialogResult.Yes Then
-            Try
-                Process.Start(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
-            Catch ex As System.ComponentModel.Win32Exception When Type.GetType("Mono.Runtime") IsNot Nothing
-                ' Mono 6 opens folders and documents only through xdg-open, the desktop's "Öffnen mit" (mono/mono#17204).
-                Process.Start("xdg-open", """" & Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads") & """")
-            End Try
+                      Dim msg = MessageBox.Show("Die Datei befindet sich im Verzeichnis: " & Environment.NewLine & Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads") & Environment.NewLine & "Möchten Sie den Ordner öffnen?", "Erfolgreich aktualisiert", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                      If msg = System.Windows.Forms.DialogResult.Yes Then
+                          Try
+                              Process.Start(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads"))
+                          Catch ex As System.ComponentModel.Win32Exception When Type.GetType("Mono.Runtime") IsNot Nothing
+                              ' Mono 6 opens folders and documents only through xdg-open, the desktop's "Öffnen mit" (mono/mono#17204).
+                              Process.Start("xdg-open", """" & Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads") & """")
+                          End Try
 
-        End If
-        Me.Close()
+                      End If
+                      Me.Close()
                   End Sub)
 
     End Sub

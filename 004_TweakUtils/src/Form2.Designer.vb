@@ -3,7 +3,7 @@ Namespace TweakUtils
 Partial Class Form2
     Inherits UIFramework.Form
 
-    'Form overrides dispose to clean up the component list.
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
@@ -15,7 +15,7 @@ Partial Class Form2
         End Try
     End Sub
 
-    'Required by the Windows Form Designer
+    'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
     'HINWEIS: Die Prozedur ist für den Windows Form-Designer erforderlich.

@@ -4,7 +4,8 @@ Public Class Form8
     ''' The thread is created once per form and can be started only once, so each showing of the
     ''' window needs a new Form8.
     ''' </summary>
-    Dim Processor As New System.Threading.Thread(AddressOf StartMeasuring)
+    Dim Processor As New System.Threading.Thread(AddressOf StartMeasuring) With {.IsBackground = True}
+    Dim StopMeasuring As Boolean
 
     Private Sub StartMeasuring()
         Do
@@ -65,12 +66,13 @@ Public Class Form8
                    End Sub)
             ' One pass takes about 700 ms plus the time spent in the Invoke calls.
             System.Threading.Thread.Sleep(700)
-        Loop
+        Loop Until StopMeasuring
     End Sub
 
     Private Sub Form8_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The thread is not a background thread and never leaves its loop, so without this it
-        ' keeps running after the window closes.
+        ' Under Mono, Abort does not end a thread that waits in Invoke: the loop ends at the flag, and
+        ' as a background thread it cannot keep the program running after the window closes.
+        StopMeasuring = True
         Processor.Abort()
     End Sub
 

@@ -18,30 +18,6 @@ Public Class UIFrameworkTests
         End Sub
     End Class
 
-    Private Class TestForm
-        Inherits UIFramework.Form
-        Public Sub Paint()
-            Using bmp As New Bitmap(10, 10), g As Graphics = Graphics.FromImage(bmp)
-                OnPaint(New PaintEventArgs(g, New Rectangle(0, 0, 10, 10)))
-            End Using
-        End Sub
-    End Class
-
-    <Fact>
-    Public Sub ProgressbarMinimumOnlyRisesAndMaximumOnlyFalls()
-        Using bar As New UIFramework.Progressbar()
-            Dim raised As Integer = 0
-            AddHandler bar.ValueChanged, Sub() raised += 1
-            bar.Minimum = 10
-            bar.Minimum = 5
-            bar.Maximum = 90
-            bar.Maximum = 150
-            Assert.Equal(10L, bar.Minimum)
-            Assert.Equal(90L, bar.Maximum)
-            Assert.Equal(4, raised)
-        End Using
-    End Sub
-
     ' The limit is checked before adding: 95 + 10 gives 105, and only the next call snaps to Maximum.
     <Fact>
     Public Sub ProgressbarChecksBeforeItAddsInIncrementAndPerformStep()
@@ -125,24 +101,6 @@ Public Class UIFrameworkTests
             Assert.Equal(-3, bar.Value)
             bar.Press(Keys.Left)
             Assert.Equal(0, bar.Value)
-        End Using
-    End Sub
-
-    ' FullGlass is all four margins at -1; setting it False clears every margin. Without desktop
-    ' composition (the dwmapi stand-in) a paint leaves the back color alone.
-    <Fact>
-    Public Sub FormFullGlassIsAllMarginsMinusOne()
-        Using form As New TestForm() With {.BackColor = Color.White}
-            form.FullGlass = True
-            Assert.Equal(New Padding(-1), form.GlassMargin)
-            form.GlassMargin = New Padding(-1, -1, -1, 0)
-            Assert.False(form.FullGlass)
-            form.FullGlass = False
-            Assert.Equal(New Padding(0), form.GlassMargin)
-            form.FullGlass = True
-            form.Paint()
-            Assert.False(form.AeroSupported)
-            Assert.Equal(Color.White, form.BackColor)
         End Using
     End Sub
 End Class

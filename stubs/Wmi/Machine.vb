@@ -52,29 +52,22 @@ Namespace System.Management
         Private Function ComputerSystemProduct() As List(Of Dictionary(Of String, Object))
             If Not Directory.Exists(Dmi) Then Return None()
             Return One(New Dictionary(Of String, Object) From {
-                {"Name", Read(Dmi & "product_name")}, {"Vendor", Read(Dmi & "sys_vendor")},
-                {"Version", Read(Dmi & "product_version")}, {"UUID", Read(Dmi & "product_uuid")},
-                {"IdentifyingNumber", Read(Dmi & "product_serial")}})
+                {"Name", Read(Dmi & "product_name")}, {"Vendor", Read(Dmi & "sys_vendor")}, {"UUID", Read(Dmi & "product_uuid")}})
         End Function
 
         Private Function ComputerSystem() As List(Of Dictionary(Of String, Object))
-            Return One(New Dictionary(Of String, Object) From {
-                {"Name", Environment.MachineName}, {"Manufacturer", Read(Dmi & "sys_vendor")},
-                {"Model", Read(Dmi & "product_name")}, {"SystemFamily", Read(Dmi & "product_family")}})
+            Return One(New Dictionary(Of String, Object) From {{"SystemFamily", Read(Dmi & "product_family")}})
         End Function
 
         Private Function BaseBoard() As List(Of Dictionary(Of String, Object))
             If Not Directory.Exists(Dmi) Then Return None()
             Return One(New Dictionary(Of String, Object) From {
-                {"Manufacturer", Read(Dmi & "board_vendor")}, {"Product", Read(Dmi & "board_name")},
-                {"Version", Read(Dmi & "board_version")}, {"SerialNumber", Read(Dmi & "board_serial")}})
+                {"Manufacturer", Read(Dmi & "board_vendor")}, {"Product", Read(Dmi & "board_name")}})
         End Function
 
         Private Function Bios() As List(Of Dictionary(Of String, Object))
             If Not Directory.Exists(Dmi) Then Return None()
-            Dim vendor = Read(Dmi & "bios_vendor")
             Dim version = Read(Dmi & "bios_version")
-            Dim release = Read(Dmi & "bios_release")
             ' bios_date is MM/DD/YYYY; WMI gives a CIM datetime, yyyyMMddHHmmss.ffffff+zzz.
             Dim releaseDate As String = Nothing
             Dim parsed As Date
@@ -82,8 +75,7 @@ Namespace System.Management
                 releaseDate = parsed.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "000000.000000+000"
             End If
             Return One(New Dictionary(Of String, Object) From {
-                {"Name", version}, {"SMBIOSBIOSVersion", version}, {"Manufacturer", vendor},
-                {"Version", If(release Is Nothing, version, vendor & " - " & release)},
+                {"Name", version}, {"SMBIOSBIOSVersion", version}, {"Manufacturer", Read(Dmi & "bios_vendor")},
                 {"SerialNumber", Read(Dmi & "product_serial")}, {"ReleaseDate", releaseDate}})
         End Function
 
@@ -110,10 +102,8 @@ Namespace System.Management
                 If first.ContainsKey("cpu MHz") Then mhz = CUInt(Math.Round(Double.Parse(first("cpu MHz"), CultureInfo.InvariantCulture)))
                 Dim maxKHz = Read(cpus(0) & "/cpufreq/cpuinfo_max_freq")
                 result.Add(New Dictionary(Of String, Object) From {
-                    {"DeviceID", "CPU" & package.Key}, {"Name", If(first.ContainsKey("model name"), first("model name"), Nothing)},
-                    {"Manufacturer", If(first.ContainsKey("vendor_id"), first("vendor_id"), Nothing)},
-                    {"NumberOfCores", CUInt(cores)}, {"NumberOfLogicalProcessors", CUInt(package.Count())},
-                    {"CurrentClockSpeed", mhz}, {"MaxClockSpeed", If(maxKHz Is Nothing, mhz, CObj(CUInt(CLng(maxKHz) \ 1000)))},
+                    {"Name", If(first.ContainsKey("model name"), first("model name"), Nothing)},
+                    {"NumberOfCores", CUInt(cores)}, {"MaxClockSpeed", If(maxKHz Is Nothing, mhz, CObj(CUInt(CLng(maxKHz) \ 1000)))},
                     {"L2CacheSize", CacheSize(cpus, 2)}, {"L3CacheSize", CacheSize(cpus, 3)},
                     {"L2CacheSpeed", Nothing}, {"L3CacheSpeed", Nothing}})
             Next
@@ -186,7 +176,7 @@ Namespace System.Management
             Dim result = None()
             For Each d In PciDevices().Where(Function(x) x(1) IsNot Nothing AndAlso x(1).StartsWith("0x03"))
                 Dim pnp = "PCI\VEN_" & d(2) & "&DEV_" & d(3)
-                result.Add(New Dictionary(Of String, Object) From {{"Name", If(PciName(d(2), d(3)), pnp)}, {"PNPDeviceID", pnp}})
+                result.Add(New Dictionary(Of String, Object) From {{"Name", If(PciName(d(2), d(3)), pnp)}})
             Next
             Return result
         End Function
@@ -251,9 +241,7 @@ Namespace System.Management
             For Each zone In Directory.GetDirectories("/sys/class/thermal", "thermal_zone*").OrderBy(Function(z) z)
                 Dim milliCelsius = Read(zone & "/temp")
                 If milliCelsius Is Nothing Then Continue For
-                result.Add(New Dictionary(Of String, Object) From {
-                    {"InstanceName", "ACPI\ThermalZone\" & Read(zone & "/type")},
-                    {"CurrentTemperature", CUInt(Math.Round(CLng(milliCelsius) / 100 + 2731.5))}})
+                result.Add(New Dictionary(Of String, Object) From {{"CurrentTemperature", CUInt(Math.Round(CLng(milliCelsius) / 100 + 2731.5))}})
             Next
             Return result
         End Function
@@ -276,7 +264,7 @@ Namespace System.Management
                 End Select
                 Dim capacity = Read(supply & "/capacity")
                 result.Add(New Dictionary(Of String, Object) From {
-                    {"DeviceID", Path.GetFileName(supply)}, {"BatteryStatus", status},
+                    {"BatteryStatus", status},
                     {"EstimatedChargeRemaining", If(capacity Is Nothing, Nothing, CObj(CUShort(capacity)))}})
             Next
             Return result

@@ -32,15 +32,8 @@ Namespace System.Management
         End Function
     End Class
 
-    Public Class ManagementObject
-        Inherits ManagementBaseObject
-        Friend Sub New(properties As Dictionary(Of String, Object))
-            MyBase.New(properties)
-        End Sub
-    End Class
-
     Public Class ManagementObjectCollection
-        Implements ICollection, IDisposable
+        Implements IEnumerable
 
         Private ReadOnly _objects As List(Of ManagementBaseObject)
 
@@ -48,34 +41,9 @@ Namespace System.Management
             _objects = objects
         End Sub
 
-        Public ReadOnly Property Count As Integer Implements ICollection.Count
-            Get
-                Return _objects.Count
-            End Get
-        End Property
-
-        Public ReadOnly Property IsSynchronized As Boolean Implements ICollection.IsSynchronized
-            Get
-                Return False
-            End Get
-        End Property
-
-        Public ReadOnly Property SyncRoot As Object Implements ICollection.SyncRoot
-            Get
-                Return Me
-            End Get
-        End Property
-
-        Public Sub CopyTo(array As Array, index As Integer) Implements ICollection.CopyTo
-            CType(_objects, ICollection).CopyTo(array, index)
-        End Sub
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _objects.GetEnumerator()
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
@@ -83,10 +51,6 @@ Namespace System.Management
 
         Private ReadOnly _scope As String
         Private ReadOnly _query As String
-
-        Public Sub New(queryString As String)
-            Me.New("root\CIMV2", queryString)
-        End Sub
 
         Public Sub New(scope As String, queryString As String)
             _scope = scope
@@ -99,7 +63,7 @@ Namespace System.Management
             If Not match.Success Then Throw New ManagementException("Invalid query")
             Dim objects As New List(Of ManagementBaseObject)
             For Each properties In Machine.Instances(_scope, match.Groups(1).Value)
-                objects.Add(New ManagementObject(properties))
+                objects.Add(New ManagementBaseObject(properties))
             Next
             Return New ManagementObjectCollection(objects)
         End Function

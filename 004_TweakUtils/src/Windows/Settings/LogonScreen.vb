@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
 Imports Microsoft.Win32
@@ -59,17 +58,20 @@ Namespace Windows.Settings
             Dim target = BackgroundFile()
             Directory.CreateDirectory(Path.GetDirectoryName(target))
             Dim jpeg = ImageCodecInfo.GetImageEncoders().First(Function(codec) codec.FormatID = ImageFormat.Jpeg.Guid)
+            Dim encoded As MemoryStream = Nothing
             Using picture = Image.FromFile(imagePath), parameters As New EncoderParameters(1)
                 For quality = 90 To 10 Step -10
                     parameters.Param(0) = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
-                    picture.Save(target, jpeg, parameters)
-                    If New FileInfo(target).Length <= MaxBackgroundSize Then Exit For
+                    encoded = New MemoryStream
+                    picture.Save(encoded, jpeg, parameters)
+                    If encoded.Length <= MaxBackgroundSize Then Exit For
                 Next
             End Using
-            If New FileInfo(target).Length > MaxBackgroundSize Then
-                File.Delete(target)
+            ' A refused picture leaves the background in use and its registry value as they are.
+            If encoded.Length > MaxBackgroundSize Then
                 Throw New IOException("Das Bild ist auch in geringer Qualität größer als 256 KB und kann nicht als Anmeldebildschirm verwendet werden.")
             End If
+            File.WriteAllBytes(target, encoded.ToArray())
             RegistryTweak.SetFlag(Registry.LocalMachine, LogonUI & "\Background", "OEMBackground", True)
         End Sub
         ''' <summary>

@@ -31,7 +31,6 @@ Namespace Windows.Settings
         ''' </summary>
         Public WriteOnly Property MonitorGamma As Integer
             Set(value As Integer)
-                If value <= 0 Then Throw New ArgumentOutOfRangeException("value", value, "Der Gammawert muss größer als 0 sein.")
                 Dim ramp(2, 255) As UShort
                 For level = 0 To 255
                     Dim output = CUShort(Math.Min(65535, Math.Round(Math.Pow(level / 255, 10 / value) * 65535)))
