@@ -73,7 +73,7 @@ namespace DownloaderTests
                 Download.DownloadFinished += (s, e) => Finished++;
 
                 Assert.Equal("setup 1.zip", Download.FileName(Server.Url));
-                Download.DownloadFile(Server.Url, Target);
+                Assert.True(Download.DownloadFile(Server.Url, Target));
                 Assert.Equal(Data, File.ReadAllBytes(Target));
                 Assert.Equal(1, Finished);
                 Assert.Equal(100, Progress[Progress.Count - 1].Percentage);
@@ -83,7 +83,8 @@ namespace DownloaderTests
 
                 // The same object downloads again from zero.
                 Progress.Clear();
-                Download.DownloadFile(Server.Url, Target);
+                Assert.True(Download.DownloadFile());
+                Assert.Equal(100, Progress[Progress.Count - 1].Percentage);
                 Assert.Equal(50000, Progress[Progress.Count - 1][SizeUnit.Bytes]);
                 Assert.Equal(2, Finished);
             }
@@ -96,17 +97,23 @@ namespace DownloaderTests
             string Target = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".zip");
             using (var Server = new LocalServer(Body(50000)))
             {
-                var Download = new FileDownloader();
+                var Download = new FileDownloader(new Uri(Server.Url), Target);
                 int Aborted = 0, Finished = 0, Reports = 0;
-                Download.DownloadProgressChanged += (s, e) => { Reports++; Download.CancelDownload(); };
+                FileDownloader.DownloadProgressChangedEventHandler Cancel = (s, e) => { Reports++; Download.CancelDownload(); };
+                Download.DownloadProgressChanged += Cancel;
                 Download.DownloadAborted += (s, e) => Aborted++;
                 Download.DownloadFinished += (s, e) => Finished++;
-                Download.DownloadFile(Server.Url, Target);
-                // Raised by CancelDownload and again by the loop; the first chunk was written.
-                Assert.Equal(2, Aborted);
+                Assert.False(Download.DownloadFile());
+                // Raised once, by the loop; the first chunk was written.
+                Assert.Equal(1, Aborted);
                 Assert.Equal(0, Finished);
                 Assert.Equal(1, Reports);
                 Assert.True(new FileInfo(Target).Length > 0);
+                // The next call downloads the whole file.
+                Download.DownloadProgressChanged -= Cancel;
+                Assert.True(Download.DownloadFile());
+                Assert.Equal(50000, new FileInfo(Target).Length);
+                Assert.Equal(1, Finished);
             }
             File.Delete(Target);
             using (var Server = new LocalServer(null, 404))

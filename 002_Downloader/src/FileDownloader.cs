@@ -100,18 +100,12 @@ namespace Downloader
         }
 
         /// <summary>
-        /// Downloads url to path on the caller's thread. Each call is a new download: the counters,
-        /// the stopwatch and the cancel flag start again from zero, so one object can be reused.
+        /// Downloads url to path on the caller's thread.
         /// </summary>
         public bool DownloadFile(string url, string path)
         {
             URI = new Uri(url);
             LocalFile = path;
-            _BytesReceived = 0;
-            _Percentage = 0;
-            _TotalBytes = 0;
-            UserCanceled = false;
-            StopWatch.Reset();
             return DownloadFile();
         }
 
@@ -133,6 +127,14 @@ namespace Downloader
             BinaryReader StreamReader = default(BinaryReader);
             Stream FileStream = default(Stream);
             HttpWebResponse Response = default(HttpWebResponse);
+
+            // Each call is a new download: the counters, the stopwatch and the cancel flag start
+            // again from zero, so one object can be reused.
+            _BytesReceived = 0;
+            _Percentage = 0;
+            _TotalBytes = 0;
+            UserCanceled = false;
+            StopWatch.Reset();
 
             // BeforeDownload fires before the request is created, so a handler can still call
             // CancelDownload. The loop then aborts on its first pass, but only after the response
@@ -178,8 +180,8 @@ namespace Downloader
                         {
                             DownloadAbortedEvent(this, new System.EventArgs());
                         }
-                        // This returns false, because DownloadFile is never assigned. Aborted runs
-                        // skip StopWatch.Stop and DownloadFinished.
+                        // This returns false, because DownloadFile is set only on completion.
+                        // Aborted runs skip StopWatch.Stop and DownloadFinished.
                         return DownloadFile;
                     }
 
@@ -218,8 +220,6 @@ namespace Downloader
                 }
             }
 
-            // The stopwatch is never reset, so on a second call the new time adds to the previous
-            // total, as do _BytesReceived and the cancel flag.
             StopWatch.Stop();
             // The checked cast throws only after roughly 24.8 days of accumulated time.
             _ElapsedTime = checked((int)StopWatch.ElapsedMilliseconds);
@@ -229,19 +229,14 @@ namespace Downloader
                 DownloadFinishedEvent(this, new DownloadFinishedEventArgs(_ElapsedTime));
             }
 
-            // This is also false on normal completion, since the local is never set.
+            DownloadFile = true;
             return DownloadFile;
         }
 
         public bool CancelDownload()
         {
-            // CancelDownload raises DownloadAborted straight away. The loop in DownloadFile raises
-            // it again when it sees the flag, so handlers can run twice for one cancel.
+            // The loop in DownloadFile raises DownloadAborted when it sees the flag.
             UserCanceled = true;
-            if (DownloadAbortedEvent != null)
-            {
-                DownloadAbortedEvent(this, new System.EventArgs());
-            }
             return true;
         }
 
