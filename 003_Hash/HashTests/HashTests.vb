@@ -17,18 +17,18 @@ Public Class HashTests
         Assert.Equal(expected, CallByName(H, method, CallType.Method, Encoding.ASCII.GetBytes("abc"), New Byte() {}))
     End Sub
 
-    ' HMAC.Create makes a fresh random key on every call, so the same input never gives the same digest.
+    ' HMAC with its fixed, empty key over "abc": the same digest on every call.
     <Theory>
-    <InlineData("HMACMD5Hash", 16)>
-    <InlineData("HMACRIPEMD160Hash", 20)>
-    <InlineData("HMACSHA512Hash", 64)>
-    <InlineData("HMACSHA384Hash", 48)>
-    <InlineData("HMACSHA256Hash", 32)>
-    <InlineData("HMACSHA1Hash", 20)>
-    Public Sub HmacFamiliesUseARandomKeyPerCall(method As String, size As Integer)
-        Dim first As String = CallByName(H, method, CallType.Method, "abc", "")
-        Assert.Matches("^[0-9A-F]{" & size & "," & 2 * size & "}$", first)
-        Assert.NotEqual(first, CallByName(H, method, CallType.Method, "abc", ""))
+    <InlineData("HMACMD5Hash", "DD271993D29FDD0B032C233CEC6343")>
+    <InlineData("HMACRIPEMD160Hash", "CF402F47AE89744C54EE3D8333677B26AAF3D8E2")>
+    <InlineData("HMACSHA512Hash", "29689F6B79A8DD686068C2EEAE97FD8769AD3BA65CB5381F838358A845A358EE3BA1739C689C7805E31734FB672F87261D1256995370D55725CBA0D10BDD0")>
+    <InlineData("HMACSHA384Hash", "948F7C5CAA50C31D7D4A0F52F3E3DA7E33C8A9FE6EF528B8A9AC3E4ADC4E24D908E6F40B73751E82354759DC5E9F6")>
+    <InlineData("HMACSHA256Hash", "FD7ADB152C5EF80DCCF50A1FA4C5D5A3EC6DA95575FC312AE7C5D091836351")>
+    <InlineData("HMACSHA1Hash", "9B4A918F398D74D3E36797ABA3CBE54E4D2B5D9")>
+    Public Sub HmacFamiliesGiveTheSameDigestEachCall(method As String, expected As String)
+        Assert.Equal(expected, CallByName(H, method, CallType.Method, "abc", ""))
+        Assert.Equal(expected, CallByName(H, method, CallType.Method, "ab", "c"))
+        Assert.Equal(expected, CallByName(H, method, CallType.Method, Encoding.ASCII.GetBytes("abc"), New Byte() {}))
     End Sub
 
     <Fact>

@@ -1,5 +1,4 @@
 ' Prints every digest of the Hash class for the text given on the command line.
-' The HMAC methods key themselves randomly on each call, so their lines change from run to run.
 Module Program
     Sub Main(args As String())
         Dim text As String = String.Join(" ", args)

@@ -479,9 +479,9 @@ Public Class Hash
     ''' is 16 bytes.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        ' HMAC.Create takes the algorithm by its registered name. The same pattern repeats for
-        ' each HMAC region below.
-        Dim sha As HMAC = HMAC.Create("HMACMD5")
+        ' Each HMAC is made with one fixed, empty key, so the same input and salt always give the
+        ' same digest. The same pattern repeats for each HMAC region below.
+        Dim sha As HMAC = New HMACMD5(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -500,7 +500,7 @@ Public Class Hash
     ''' HMAC-MD5 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACMD5")
+        Dim sha As HMAC = New HMACMD5(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -517,7 +517,7 @@ Public Class Hash
     ''' HMAC-MD5 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACMD5")
+        Dim sha As HMAC = New HMACMD5(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -534,7 +534,7 @@ Public Class Hash
     ''' HMAC-MD5 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACMD5")
+        Dim sha As HMAC = New HMACMD5(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
@@ -553,7 +553,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 variant. The salt is appended to the message, and the output is 20 bytes.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACRIPEMD160")
+        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -572,7 +572,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACRIPEMD160")
+        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -589,7 +589,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACRIPEMD160")
+        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -606,7 +606,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACRIPEMD160")
+        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
@@ -625,7 +625,7 @@ Public Class Hash
     ''' HMAC-SHA-512 variant. The salt is appended to the message, and the output is 64 bytes.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA512")
+        Dim sha As HMAC = New HMACSHA512(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -644,7 +644,7 @@ Public Class Hash
     ''' HMAC-SHA-512 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA512")
+        Dim sha As HMAC = New HMACSHA512(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -661,7 +661,7 @@ Public Class Hash
     ''' HMAC-SHA-512 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA512")
+        Dim sha As HMAC = New HMACSHA512(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -678,7 +678,7 @@ Public Class Hash
     ''' HMAC-SHA-512 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA512")
+        Dim sha As HMAC = New HMACSHA512(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
@@ -697,7 +697,7 @@ Public Class Hash
     ''' HMAC-SHA-384 variant. The salt is appended to the message, and the output is 48 bytes.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA384")
+        Dim sha As HMAC = New HMACSHA384(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -716,7 +716,7 @@ Public Class Hash
     ''' HMAC-SHA-384 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA384")
+        Dim sha As HMAC = New HMACSHA384(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -733,7 +733,7 @@ Public Class Hash
     ''' HMAC-SHA-384 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA384")
+        Dim sha As HMAC = New HMACSHA384(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -750,7 +750,7 @@ Public Class Hash
     ''' HMAC-SHA-384 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA384")
+        Dim sha As HMAC = New HMACSHA384(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
@@ -769,7 +769,7 @@ Public Class Hash
     ''' HMAC-SHA-256 variant. The salt is appended to the message, and the output is 32 bytes.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA256")
+        Dim sha As HMAC = New HMACSHA256(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -788,7 +788,7 @@ Public Class Hash
     ''' HMAC-SHA-256 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA256")
+        Dim sha As HMAC = New HMACSHA256(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -805,7 +805,7 @@ Public Class Hash
     ''' HMAC-SHA-256 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA256")
+        Dim sha As HMAC = New HMACSHA256(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -822,7 +822,7 @@ Public Class Hash
     ''' HMAC-SHA-256 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA256")
+        Dim sha As HMAC = New HMACSHA256(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
@@ -841,7 +841,7 @@ Public Class Hash
     ''' HMAC-SHA-1 variant. The salt is appended to the message, and the output is 20 bytes.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA1")
+        Dim sha As HMAC = New HMACSHA1(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -860,7 +860,7 @@ Public Class Hash
     ''' HMAC-SHA-1 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA1")
+        Dim sha As HMAC = New HMACSHA1(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -877,7 +877,7 @@ Public Class Hash
     ''' HMAC-SHA-1 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA1")
+        Dim sha As HMAC = New HMACSHA1(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -894,7 +894,7 @@ Public Class Hash
     ''' HMAC-SHA-1 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = HMAC.Create("HMACSHA1")
+        Dim sha As HMAC = New HMACSHA1(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
