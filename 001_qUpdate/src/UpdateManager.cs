@@ -52,6 +52,7 @@ namespace qUpdate
                 HttpWebResponse resp = (HttpWebResponse)wr.GetResponse();
 
                 int size = (int)(resp.ContentLength / 1024);
+                resp.Close();
                 string sizename = " KB";
 
                 if (size > 1024)

@@ -58,23 +58,29 @@ Public Class UpdaterTests
     ''' <summary>Starts Form1 on a UI thread, clicks "Überprüfen" and hands the result window to check; closes it with its second button.</summary>
     Private Shared Sub RunCheck(newVersion As String, check As Action(Of Form, Form))
         Files("/documents/tweakutils_version.txt") = Encoding.ASCII.GetBytes(newVersion & "%http://updates.example/downloads/" & UpdateName)
-        Dim main As Form = Nothing
-        Dim ready As New ManualResetEventSlim()
-        Dim ui As New Thread(Sub()
-                                 main = New Updater.Form1()
-                                 AddHandler main.Shown, Sub() ready.Set()
-                                 Application.Run(main)
-                             End Sub)
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.Start()
-        Assert.True(ready.Wait(30000))
-        main.Invoke(Sub() CType(Find(main, "Button2"), Button).PerformClick())
+        Dim ui As Thread = Nothing
+        Dim main = StartCheck(ui)
         WaitUntil(main, Function() Application.OpenForms("Form2") IsNot Nothing AndAlso Application.OpenForms("Form2").Visible)
         Dim result = CType(main.Invoke(Function() Application.OpenForms("Form2")), Form)
         check(main, result)
         main.Invoke(Sub() CType(Find(result, "Button1"), Button).PerformClick())
         Assert.True(ui.Join(30000))
     End Sub
+
+    Private Shared Function StartCheck(ByRef ui As Thread) As Form
+        Dim main As Form = Nothing
+        Dim ready As New ManualResetEventSlim()
+        ui = New Thread(Sub()
+                            main = New Updater.Form1()
+                            AddHandler main.Shown, Sub() ready.Set()
+                            Application.Run(main)
+                        End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        Assert.True(ready.Wait(30000))
+        main.Invoke(Sub() CType(Find(main, "Button2"), Button).PerformClick())
+        Return main
+    End Function
 
     <Fact>
     Public Sub NewVersionOffersTheUpdateAndButton2DownloadsIt()
@@ -119,5 +125,21 @@ Public Class UpdaterTests
                                 Assert.False(Find(result, "Button2").Visible)
                             End Sub)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableVersionFileIsReportedAndTheWindowStays()
+        Files.TryRemove("/documents/tweakutils_version.txt", Nothing)
+        Dim ui As Thread = Nothing
+        Dim main = StartCheck(ui)
+        WaitUntil(main, Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Verbindungsfehler"))
+        Dim box = Application.OpenForms.Cast(Of Form).First(Function(f) f.Text = "Verbindungsfehler")
+        box.Invoke(Sub() box.DialogResult = DialogResult.OK)
+        WaitUntil(main, Function() CType(Find(main, "ProgressBar1"), ProgressBar).Style = ProgressBarStyle.Continuous)
+        main.Invoke(Sub()
+                        Assert.True(main.Visible)
+                        CType(Find(main, "Button1"), Button).PerformClick()
+                    End Sub)
+        Assert.True(ui.Join(30000))
     End Sub
 End Class

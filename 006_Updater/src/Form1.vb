@@ -30,12 +30,25 @@ Public Class Form1
         Catch ex As FileNotFoundException
 
             MessageBox.Show("Die Datei TweakUtils.exe konnte nicht gefunden werden. Bitte stellen Sie sicher, dass sich der Updater im selben Ordner wie die Datei TweakUtils.exe befindet.", "Datei nicht gefunden", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.BeginInvoke(Sub() Me.ProgressBar1.Style = ProgressBarStyle.Continuous)
+            Exit Sub
 
         End Try
 
         Dim client As New WebClient
+        Dim info() As String
 
-        Dim info() As String = Regex.Split(client.DownloadString(New Uri("http://updates.example/documents/tweakutils_version.txt")), "%")
+        Try
+
+            info = Regex.Split(client.DownloadString(New Uri("http://updates.example/documents/tweakutils_version.txt")), "%")
+
+        Catch ex As WebException
+
+            MessageBox.Show("Die Versionsinformationen konnten nicht abgerufen werden: " & ex.Message, "Verbindungsfehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.BeginInvoke(Sub() Me.ProgressBar1.Style = ProgressBarStyle.Continuous)
+            Exit Sub
+
+        End Try
 
         NewVersion = info(0)
         Dim url As String = info(1)
@@ -95,6 +108,7 @@ Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
         If UpdateThread.ThreadState = Threading.ThreadState.Unstarted Then
+            UpdateThread.IsBackground = True
             UpdateThread.Start()
         End If
 
