@@ -16,22 +16,53 @@ Public Class UIFrameworkTests
         Public Sub Press(key As Keys)
             OnKeyDown(New KeyEventArgs(key))
         End Sub
+        Public Sub Drag(fromX As Integer, toX As Integer)
+            OnMouseDown(New MouseEventArgs(MouseButtons.Left, 1, fromX, 5, 0))
+            OnMouseMove(New MouseEventArgs(MouseButtons.Left, 0, toX, 5, 0))
+            OnMouseUp(New MouseEventArgs(MouseButtons.Left, 1, toX, 5, 0))
+        End Sub
+        Public Sub PaintTo(bmp As Bitmap)
+            OnPaint(New PaintEventArgs(Graphics.FromImage(bmp), ClientRectangle))
+        End Sub
     End Class
 
-    ' The limit is checked before adding: 95 + 10 gives 105, and only the next call snaps to Maximum.
+    Private Class TestDropDownButton
+        Inherits UIFramework.DropDownButton
+        Public Sub PressAndRelease(downX As Integer, upX As Integer)
+            OnMouseDown(New MouseEventArgs(MouseButtons.Left, 1, downX, 10, 0))
+            OnMouseUp(New MouseEventArgs(MouseButtons.Left, 1, upX, 10, 0))
+        End Sub
+        Public ReadOnly Property States As VisualStyles.PushButtonState()
+            Get
+                Return {ButtonState, DropDownButtonState}
+            End Get
+        End Property
+    End Class
+
+    ' Increment and PerformStep stop at Maximum: 95 + 10 gives 100.
     <Fact>
-    Public Sub ProgressbarChecksBeforeItAddsInIncrementAndPerformStep()
+    Public Sub ProgressbarStopsAtMaximumInIncrementAndPerformStep()
         Using bar As New UIFramework.Progressbar()
             bar.Value = 95
             bar.Increment(10)
-            Assert.Equal(105L, bar.Value)
+            Assert.Equal(100L, bar.Value)
             bar.Increment(10)
             Assert.Equal(100L, bar.Value)
             bar.Value = 95
             bar.PerformStep()
-            Assert.Equal(105L, bar.Value)
+            Assert.Equal(100L, bar.Value)
             bar.PerformStep()
             Assert.Equal(100L, bar.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProgressbarMinimumCanFallAndMaximumCanRise()
+        Using bar As New UIFramework.Progressbar() With {.Minimum = 10}
+            bar.Minimum = 5
+            bar.Maximum = 150
+            Assert.Equal(5L, bar.Minimum)
+            Assert.Equal(150L, bar.Maximum)
         End Using
     End Sub
 
@@ -86,21 +117,55 @@ Public Class UIFrameworkTests
         End Using
     End Sub
 
-    ' Up/Right add SmallChange and Left/Down take it away, each checked against the limit before it
-    ' changes Value.
+    ' Up/Right add SmallChange and Left/Down take it away, each stopping at the limit.
     <Fact>
     Public Sub TrackBarArrowKeysStepByTheSmallChange()
         Using bar As New TestTrackBar() With {.SmallChange = 5}
             bar.Value = 98
             bar.Press(Keys.Right)
-            Assert.Equal(103, bar.Value)
+            Assert.Equal(100, bar.Value)
             bar.Press(Keys.Up)
             Assert.Equal(100, bar.Value)
             bar.Value = 2
             bar.Press(Keys.Down)
-            Assert.Equal(-3, bar.Value)
+            Assert.Equal(0, bar.Value)
             bar.Press(Keys.Left)
             Assert.Equal(0, bar.Value)
+        End Using
+    End Sub
+
+    ' Range 10 to 50 on a 210-pixel bar is 0.2 per pixel: the press at x 100 gives 30 and the move
+    ' to x 150 gives 40, each seen by Scroll. Value 20 set from code puts the thumb, and the end of
+    ' the filled bar, at x 50.
+    <Fact>
+    Public Sub TrackBarDragSetsValueAndTheFillFollowsValue()
+        Using bar As New TestTrackBar() With {.Minimum = 10, .Maximum = 50, .Size = New Size(210, 20)}, bmp As New Bitmap(210, 20)
+            Dim seen As New List(Of Integer)
+            AddHandler bar.Scroll, Sub() seen.Add(bar.Value)
+            bar.Drag(100, 150)
+            Assert.Equal({30, 40}, seen.ToArray())
+            bar.Value = 20
+            bar.PaintTo(bmp)
+            Assert.Equal(Color.FromArgb(18, 128, 35).ToArgb(), bmp.GetPixel(40, 10).ToArgb())
+            Assert.Equal(SystemColors.ControlDark.ToArgb(), bmp.GetPixel(100, 10).ToArgb())
+        End Using
+    End Sub
+
+    ' A press on the main area released outside the control is no click and leaves no Pressed look.
+    ' Enabled again after being disabled, both areas are Normal.
+    <Fact>
+    Public Sub DropDownButtonClicksOnlyOnAReleaseInsideAndComesBackFromDisabled()
+        Using button As New TestDropDownButton() With {.Size = New Size(100, 23)}
+            Dim clicks As Integer = 0
+            AddHandler button.ButtonClicked, Sub() clicks += 1
+            button.PressAndRelease(10, 150)
+            Assert.Equal(0, clicks)
+            Assert.Equal({VisualStyles.PushButtonState.Normal, VisualStyles.PushButtonState.Normal}, button.States)
+            button.PressAndRelease(10, 10)
+            Assert.Equal(1, clicks)
+            button.Enabled = False
+            button.Enabled = True
+            Assert.Equal({VisualStyles.PushButtonState.Normal, VisualStyles.PushButtonState.Normal}, button.States)
         End Using
     End Sub
 End Class

@@ -21,6 +21,9 @@ Public Class DropDownButton
         If Not Enabled Then
             ButtonState = PushButtonState.Disabled
             DropDownButtonState = PushButtonState.Disabled
+        Else
+            SetButtonVisualState(False, False)
+            SetDropDownButtonVisualState(False, False)
         End If
     End Sub
 
@@ -31,10 +34,10 @@ Public Class DropDownButton
 
         Set(ByVal Value As Boolean)
             bDropDownButtonEnabled = Value
-            ' Enabling again does not restore the state. It stays Disabled until a mouse event
-            ' calls SetDropDownButtonVisualState.
             If Not Value Then
                 DropDownButtonState = PushButtonState.Disabled
+            Else
+                SetDropDownButtonVisualState(False, False)
             End If
             Me.Refresh()
         End Set
@@ -178,12 +181,13 @@ Public Class DropDownButton
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
         MyBase.OnMouseUp(e)
         If e.Button = MouseButtons.Left AndAlso Not Renderer Is Nothing Then
-            ' Clicks are detected from the Pressed state that OnMouseDown cached. They must be
-            ' raised before the states are recomputed below, which clears Pressed.
-            If IsDropDownButtonClicked Then
+            ' Clicks are detected from the Pressed state that OnMouseDown cached, and count only
+            ' when released on the same area. They must be raised before the states are
+            ' recomputed below, which clears Pressed.
+            If IsDropDownButtonClicked AndAlso Renderer.GetDropDownButtonBounds(Me).Contains(e.Location) Then
                 Me.OnDropDownButtonClicked(New EventArgs)
             End If
-            If IsButtonClicked Then
+            If IsButtonClicked AndAlso Renderer.GetButtonBounds(Me).Contains(e.Location) Then
                 Me.OnButtonClicked(New EventArgs)
             End If
 
@@ -194,6 +198,9 @@ Public Class DropDownButton
             ElseIf Renderer.GetDropDownButtonBounds(Me).Contains(e.Location) Then
                 SetButtonVisualState(False, False)
                 SetDropDownButtonVisualState(True, False)
+            Else
+                SetButtonVisualState(False, False)
+                SetDropDownButtonVisualState(False, False)
             End If
         End If
     End Sub

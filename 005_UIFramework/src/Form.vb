@@ -61,7 +61,9 @@ Public Class Form
                 ' FullGlass means all four margins are -1, which DwmExtendFrameIntoClientArea
                 ' treats as glass over the whole client area.
                 If FullGlass = True Then
-                    e.Graphics.FillRectangles(New SolidBrush(Color.Empty), GetGlassRectangles())
+                    Using GlassBrush As New SolidBrush(Color.Empty)
+                        e.Graphics.FillRectangles(GlassBrush, GetGlassRectangles())
+                    End Using
                     Dim FullGlassmargin As New MARGINS(_GlassMargin.Left, _GlassMargin.Right, _GlassMargin.Top, _GlassMargin.Bottom)
                     ' Under DWM, black client pixels inside the extended frame show as glass, so
                     ' the back color must be black.

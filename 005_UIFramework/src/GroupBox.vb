@@ -68,12 +68,15 @@ Me.Font)
 
             ' Blanks the border line behind the caption. It is 2 px wider and 1 px taller than the
             ' measured text and starts at x 6, the same as DrawString.
-            e.Graphics.FillRectangle(New SolidBrush(clr),
+            Using captionBrush As New SolidBrush(clr)
+                e.Graphics.FillRectangle(captionBrush,
 6, 0, strSize.Width + 2, strSize.Height + 1)
+            End Using
 
 
-            Dim drawFormat As New StringFormat(StringFormat.GenericDefault)
-            e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), 6, 0, drawFormat)
+            Using drawFormat As New StringFormat(StringFormat.GenericDefault), textBrush As New SolidBrush(Me.ForeColor)
+                e.Graphics.DrawString(Me.Text, Me.Font, textBrush, 6, 0, drawFormat)
+            End Using
         End With
     End Sub
 

@@ -45,24 +45,26 @@ Public Class Progressbar
                     ' Minimum, since equal values make the integer division throw. CInt throws if
                     ' Value − Minimum leaves the Integer range.
                     Dim Val As Long = CLng(ClientSize.Width) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
-                    .FillRectangle(New SolidBrush(BarColor), 0, 0, Val - 1, ClientSize.Height - 1)
-                    .DrawRectangle(New Pen(SystemColors.ControlDark), 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
+                    Using BarBrush As New SolidBrush(BarColor)
+                        .FillRectangle(BarBrush, 0, 0, Val - 1, ClientSize.Height - 1)
+                    End Using
+                    .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
                 ElseIf Orientation = BarOrientation.Vertical Then
                     Dim Val As Long = CLng(ClientSize.Height) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
                     ' Fills from the bottom up. With a height of 50 and 40 % progress, the bar is
                     ' 20 px starting at y 30.
-                    .FillRectangle(New SolidBrush(BarColor), 0, ClientSize.Height - Val, ClientSize.Width, ClientSize.Height)
-                    .DrawRectangle(New Pen(SystemColors.ControlDark), 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
+                    Using BarBrush As New SolidBrush(BarColor)
+                        .FillRectangle(BarBrush, 0, ClientSize.Height - Val, ClientSize.Width, ClientSize.Height)
+                    End Using
+                    .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
                 End If
             ElseIf Style = ProgressBarStyle.Blocks Then
-                .DrawRectangle(New Pen(SystemColors.ControlDark), 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
-                ' The message appears on every paint with this style. Resetting Style invalidates,
-                ' so the next paint draws the continuous bar.
-                MessageBox.Show("Dieser Stil wird zurzeit noch nicht unterstützt. Vielen Dank für ihr Verständnis.", "Nicht unterstützt", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
+                ' The Style setter has shown the message. Resetting Style invalidates, so the next
+                ' paint draws the continuous bar.
                 Style = ProgressBarStyle.Continuous
             ElseIf Style = ProgressBarStyle.Marquee Then
-                .DrawRectangle(New Pen(SystemColors.ControlDark), 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
-                MessageBox.Show("Dieser Stil wird zurzeit noch nicht unterstützt. Vielen Dank für ihr Verständnis.", "Nicht unterstützt", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
                 Style = ProgressBarStyle.Continuous
             End If
         End With
@@ -111,9 +113,9 @@ Public Class Progressbar
             Return MinValue
         End Get
         Set(ByVal value As Long)
-            ' A value below the current Minimum only changes the parameter, so Minimum can rise
-            ' but never fall. Minimum 10 set to 5 stays 10.
-            If value < MinValue Then value = MinValue Else MinValue = value
+            ' A value above Maximum only changes the parameter, so Minimum never passes it.
+            ' Minimum set to 150 with Maximum 100 keeps the old Minimum.
+            If value > MaxValue Then value = MaxValue Else MinValue = value
             RaiseEvent ValueChanged(Me, New EventArgs)
             Invalidate()
         End Set
@@ -125,9 +127,9 @@ Public Class Progressbar
             Return MaxValue
         End Get
         Set(ByVal value As Long)
-            ' Mirror of Minimum: Maximum can fall but never rise. Maximum 100 set to 150 stays
-            ' 100.
-            If value > MaxValue Then value = MaxValue Else MaxValue = value
+            ' Mirror of Minimum: Maximum cannot fall below Minimum. Maximum set to -5 with
+            ' Minimum 0 keeps the old Maximum.
+            If value < MinValue Then value = MinValue Else MaxValue = value
             RaiseEvent ValueChanged(Me, New EventArgs)
             Invalidate()
         End Set
@@ -151,30 +153,32 @@ Public Class Progressbar
         End Get
         Set(ByVal value As ProgressBarStyle)
             BarStyle = value
+            ' Only the continuous style is drawn; the next paint resets any other.
+            If value <> ProgressBarStyle.Continuous Then MessageBox.Show("Dieser Stil wird zurzeit noch nicht unterstützt. Vielen Dank für ihr Verständnis.", "Nicht unterstützt", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Invalidate()
         End Set
     End Property
 
     Public Shadows Sub Increment(ByVal value As Long)
-        ' The limit is checked before adding. With Maximum 100 and Value 95, Increment(10) gives
-        ' 105, and the next call snaps it to 100.
-        If CurrValue < Maximum Then CurrValue += value Else CurrValue = Maximum
+        ' The limit is checked after adding. With Maximum 100 and Value 95, Increment(10) gives
+        ' 100.
+        If CurrValue + value < Maximum Then CurrValue += value Else CurrValue = Maximum
         Invalidate()
     End Sub
 
     Public Shadows Sub Decrement(ByVal value As Long)
-        If CurrValue > Minimum Then CurrValue -= value Else CurrValue = Minimum
+        If CurrValue - value > Minimum Then CurrValue -= value Else CurrValue = Minimum
         Invalidate()
     End Sub
 
     Public Shadows Sub PerformStep()
-        ' Same check-then-add rule, using the base Step, which defaults to 10.
-        If CurrValue < Maximum Then CurrValue += [Step] Else CurrValue = Maximum
+        ' Same rule, using the base Step, which defaults to 10.
+        If CurrValue + [Step] < Maximum Then CurrValue += [Step] Else CurrValue = Maximum
         Invalidate()
     End Sub
 
     Public Shadows Sub PerformBackStep()
-        If CurrValue > Minimum Then CurrValue -= [Step] Else CurrValue = Minimum
+        If CurrValue - [Step] > Minimum Then CurrValue -= [Step] Else CurrValue = Minimum
         Invalidate()
     End Sub
 End Class

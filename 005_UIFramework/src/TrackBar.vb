@@ -35,7 +35,8 @@ Public Class TrackBar
         grfx.DrawRectangle(New Pen(BackColor), 0, 0, Width - 1, Height - 1)
 
         ' The filled part runs from 0 to the thumb. The grey remainder starts after the 10-pixel
-        ' thumb.
+        ' thumb. Unless dragged, the thumb is where Value puts it.
+        If ValueMouseChange = False Then MousePos.X = CLng(ClientSize.Width - 10) * (Value - Minimum) / (Maximum - Minimum)
         grfx.FillRectangle(New SolidBrush(Color.FromArgb(18, 128, 35)), 0, 5, MousePos.X, 10)
         grfx.DrawRectangle(New Pen(Color.FromArgb(18, 128, 35)), 0, 5, MousePos.X, 10)
 
@@ -43,9 +44,7 @@ Public Class TrackBar
         grfx.DrawRectangle(SystemPens.ControlDark, MousePos.X + 10, 5, Width - (MousePos.X + 10), 10)
 
         If ValueMouseChange = True Then
-            ' While dragging, Value comes from the mouse. Example: range 0..100 and
-            ' ClientSize.Width 210 give 0.5 per pixel, so X 80 gives Value 40.
-            Value = ((Maximum - Minimum) / (ClientSize.Width - 10)) * MousePos.X
+            ' While dragging, the thumb follows the mouse; OnMouseMove has set Value from it.
             grfx.FillRectangle(Brushes.Gray, MousePos.X, 0, 10, 20)
             grfx.DrawRectangle(Pens.Gray, MousePos.X, 0, 10, 20)
         ElseIf ValueMouseChange = False Then
@@ -74,6 +73,8 @@ Public Class TrackBar
         MyBase.OnMouseDown(e)
         MouseDwn = True
         ValueMouseChange = True
+        ' The press counts as a move to the pressed spot.
+        OnMouseMove(e)
         Me.Invalidate()
     End Sub
 
@@ -86,6 +87,9 @@ Public Class TrackBar
             Dim LowerLimit As Integer = -1
             If e.X >= LowerLimit And e.X <= UpperLimit Then
                 MousePos = e.Location
+                ' Value comes from the mouse. Example: range 0..100 and ClientSize.Width 210
+                ' give 0.5 per pixel, so X 80 gives Value 40.
+                Value = Minimum + ((Maximum - Minimum) / (ClientSize.Width - 10)) * MousePos.X
                 Me.Invalidate()
                 OnScroll(New EventArgs)
             End If
@@ -105,13 +109,13 @@ Public Class TrackBar
         ValueMouseChange = False
         Select Case e.KeyCode
             Case Keys.Up, Keys.Right
-                If Value < Maximum Then
+                If Value + SmallChange < Maximum Then
                     Value = Value + SmallChange
                 Else
                     Value = Maximum
                 End If
             Case Keys.Left, Keys.Down
-                If Value > Minimum Then
+                If Value - SmallChange > Minimum Then
                     Value = Value - SmallChange
                 Else
                     Value = Minimum
