@@ -47,7 +47,7 @@ namespace TweakUtils
             RegistryKey classesRoot = Registry.ClassesRoot.OpenSubKey("CLSID", true);
             // CreateSubKey on an existing key opens it, so calling AddItem again overwrites values
             // instead of failing.
-            classesRoot.CreateSubKey(item.Guid);
+            classesRoot.CreateSubKey(item.Guid).Close();
 
             RegistryKey controlPanelEntry = classesRoot.OpenSubKey(item.Guid, true);
             // The unnamed default value is the name Control Panel shows; InfoTip becomes the hover
@@ -55,12 +55,12 @@ namespace TweakUtils
             controlPanelEntry.SetValue(null, item.Name, RegistryValueKind.String);
             controlPanelEntry.SetValue("InfoTip", item.Description, RegistryValueKind.String);
 
-            controlPanelEntry.CreateSubKey("DefaultIcon");
-            controlPanelEntry.CreateSubKey("Shell");
+            controlPanelEntry.CreateSubKey("DefaultIcon").Close();
+            controlPanelEntry.CreateSubKey("Shell").Close();
             // Shell\Open\command holds the launch command, so its parent keys are created first.
-            controlPanelEntry.CreateSubKey(@"Shell\Open");
-            controlPanelEntry.CreateSubKey(@"Shell\Open\command");
-            controlPanelEntry.CreateSubKey("ShellFolder");
+            controlPanelEntry.CreateSubKey(@"Shell\Open").Close();
+            controlPanelEntry.CreateSubKey(@"Shell\Open\command").Close();
+            controlPanelEntry.CreateSubKey("ShellFolder").Close();
 
             RegistryKey defaultIcon = controlPanelEntry.OpenSubKey("DefaultIcon", true);
             if (item.UseExeIcon)
@@ -74,22 +74,28 @@ namespace TweakUtils
                 // Icon is written as given, so it must already be a path or "file,index" string.
                 defaultIcon.SetValue(null, item.Icon, RegistryValueKind.String);
             }
-            defaultIcon = null;
+            defaultIcon.Close();
 
             RegistryKey openCommand = controlPanelEntry.OpenSubKey(@"Shell\Open\command", true);
             openCommand.SetValue(null, item.Path, RegistryValueKind.String);
+            openCommand.Close();
 
             RegistryKey shellFolder = controlPanelEntry.OpenSubKey("ShellFolder", true);
             // Attributes is written as a DWORD of 30 under ShellFolder.
             shellFolder.SetValue("Attributes", 30, RegistryValueKind.DWord);
+            shellFolder.Close();
+            controlPanelEntry.Close();
+            classesRoot.Close();
 
             /* Namespace register */
             RegistryKey cpanel = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", true);
             // Without this NameSpace entry the CLSID keys alone don't make the item appear in
             // Control Panel.
-            cpanel.CreateSubKey(item.Guid);
+            cpanel.CreateSubKey(item.Guid).Close();
             RegistryKey controlPanelEntry2 = cpanel.OpenSubKey(item.Guid, true);
             controlPanelEntry2.SetValue(null, item.Name, RegistryValueKind.String);
+            controlPanelEntry2.Close();
+            cpanel.Close();
         }
 
         /// <summary>
@@ -101,10 +107,12 @@ namespace TweakUtils
         {
             // Only the CLSID key is checked, so an item whose NameSpace entry is gone still counts
             // as present.
-            if (Registry.ClassesRoot.OpenSubKey("CLSID\\" + guid) is null)
+            RegistryKey key = Registry.ClassesRoot.OpenSubKey("CLSID\\" + guid);
+            if (key is null)
             {
                 return false; // this key is null, signifies it doesn't exist
             }
+            key.Close();
             return true;
         }
 
@@ -117,8 +125,10 @@ namespace TweakUtils
             // Passing true makes each delete throw if its key is missing, so removing an
             // unregistered GUID fails, and if the first call throws, the NameSpace entry is left
             // in place.
-            Registry.ClassesRoot.OpenSubKey("CLSID", true).DeleteSubKeyTree(guid, true);
-            Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", true).DeleteSubKey(guid, true);
+            using (RegistryKey clsid = Registry.ClassesRoot.OpenSubKey("CLSID", true))
+                clsid.DeleteSubKeyTree(guid, true);
+            using (RegistryKey nameSpace = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", true))
+                nameSpace.DeleteSubKey(guid, true);
         }
     }
 }

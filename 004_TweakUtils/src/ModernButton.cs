@@ -87,6 +87,8 @@ namespace TweakUtils
                 g.DrawString(this.Text, this.Font, Brushes.White, this.ClientRectangle, f);
             }
             else g.DrawString(this.Text, this.Font, Brushes.Black, this.ClientRectangle, f);
+
+            f.Dispose();
         }
 
         protected override void OnMouseDown(MouseEventArgs e)
@@ -133,8 +135,7 @@ namespace TweakUtils
         {
             base.OnMouseMove(e);
 
-            // Once down is set nothing here clears it, so after the first press moves no longer
-            // restore the hover look.
+            // While the button is held, moves keep the pressed look; OnMouseUp clears down.
             if (down == false)
             {
                 state = 1;
@@ -150,6 +151,8 @@ namespace TweakUtils
             // Release shows hover rather than normal, since the pointer is normally still over the
             // control when the button comes up.
             state = 1;
+
+            down = false;
 
             Invalidate();
         }

@@ -104,41 +104,46 @@ namespace TweakUtils
         private void DrawBackground(Graphics g)
         {
             Rectangle rect = new Rectangle(0, 0, this.Width, this.Height);
-            g.FillRectangle(new SolidBrush(this.BackColor), rect);
+            using (SolidBrush brush = new SolidBrush(this.BackColor))
+                g.FillRectangle(brush, rect);
         }
 
         private void DrawProgressHorizontal(Graphics g)
         {
             // Fill width scales linearly with the value; with width 200, min 0, max 100 and value
-            // 30 this gives 200*30/100 = 60 pixels. Multiplying first keeps integer precision, and
-            // Maximum equal to Minimum divides by zero.
-            int range = (Width * (Value - Minimum) / (Maximum - Minimum));
+            // 30 this gives 200*30/100 = 60 pixels. Multiplying first keeps integer precision; an
+            // empty range (Maximum equal to Minimum) draws no fill.
+            int range = Maximum == Minimum ? 0 : (Width * (Value - Minimum) / (Maximum - Minimum));
 
             Rectangle rect = new Rectangle(0, 0, range, this.Height);
 
-            g.FillRectangle(new SolidBrush(this.BarColor), rect);
+            using (SolidBrush brush = new SolidBrush(this.BarColor))
+                g.FillRectangle(brush, rect);
         }
 
         private void DrawProgressVertical(Graphics g)
         {
             // Same scaling as the horizontal bar, but the fill grows upward from the bottom edge.
-            int range = (this.Height * (Value - Minimum) / (Maximum - Minimum));
+            int range = Maximum == Minimum ? 0 : (this.Height * (Value - Minimum) / (Maximum - Minimum));
 
             // The height is the full control height, so the rectangle reaches past the bottom edge
             // and is clipped by the control bounds.
             Rectangle rect = new Rectangle(0, this.Height - range, this.Width, this.Height);
 
-            g.FillRectangle(new SolidBrush(this.BarColor), rect);
+            using (SolidBrush brush = new SolidBrush(this.BarColor))
+                g.FillRectangle(brush, rect);
         }
 
         private void DrawMarqueeHorizontal(Graphics g)
         {
-            g.FillRectangle(new SolidBrush(this.BarColor), marqueeRect);
+            using (SolidBrush brush = new SolidBrush(this.BarColor))
+                g.FillRectangle(brush, marqueeRect);
         }
 
         private void DrawMarqueeVertical(Graphics g)
         {
-            g.FillRectangle(new SolidBrush(this.BarColor), marqueeRect);
+            using (SolidBrush brush = new SolidBrush(this.BarColor))
+                g.FillRectangle(brush, marqueeRect);
         }
 
         private void DrawBorder(Graphics g)
@@ -263,13 +268,17 @@ namespace TweakUtils
         {
             set
             {
+                // The orientation the bar already has leaves its shape as it is.
+                if (orient == value)
+                {
+                    return;
+                }
                 orient = value;
                 switch (orient)
                 {
                     case BarOrientation.Horizontal:
-                        // Both orientations swap width and height, so each assignment flips the
-                        // control between a wide and a tall shape. Setting the same orientation
-                        // twice flips it back.
+                        // Both orientations swap width and height, so each change flips the
+                        // control between a wide and a tall shape.
                         this.Size = new Size(this.Height, this.Width);
                         break;
                     case BarOrientation.Vertical:
@@ -299,13 +308,15 @@ namespace TweakUtils
                 // timer. A later orientation change does not rebuild it.
                 if (Style == ProgressBarStyle.Marquee)
                 {
+                    this.Resize -= new EventHandler(ResizeEvent_1);
+                    this.Resize -= new EventHandler(ResizeEvent_2);
                     switch (Orientation)
                     {
                         case BarOrientation.Horizontal:
                             tmr.Stop();
                             marqueeRect = new Rectangle(-MarqueeLength, 0, MarqueeLength, Height);
-                            // A resize handler is added each time marquee is selected and never
-                            // removed, so choosing marquee repeatedly stacks handlers.
+                            // Only the handler for the current orientation stays attached; both
+                            // are removed above, so choosing marquee again does not stack them.
                             this.Resize += new EventHandler(ResizeEvent_1);
                             break;
                         case BarOrientation.Vertical:
@@ -471,9 +482,8 @@ namespace TweakUtils
         /// <param name="value"></param>
         public void Increment(int value)
         {
-            // The bound is checked before adding, so one call can step past Maximum; the value is
-            // only clamped on the next call made at or over the bound.
-            if (this.value < this.Maximum)
+            // A step that would reach or pass Maximum stops at Maximum.
+            if (this.value + value < this.Maximum)
             {
                 this.value += value;
             }
@@ -491,9 +501,8 @@ namespace TweakUtils
         /// <param name="value"></param>
         public void Decrement(int value)
         {
-            // As with Increment, the value can fall below Minimum by one step before being clamped
-            // on a later call.
-            if (this.value > this.Minimum)
+            // As with Increment, a step that would reach or pass Minimum stops at Minimum.
+            if (this.value - value > this.Minimum)
             {
                 this.value -= value;
             }
@@ -511,7 +520,7 @@ namespace TweakUtils
         {
             // Inside this method, value names the field, because there is no parameter with that
             // name.
-            if (value < this.Maximum)
+            if (value + this.Step < this.Maximum)
             {
                 value = value + this.Step;
             }
@@ -527,7 +536,7 @@ namespace TweakUtils
         /// </summary>
         public void PerformBackStep()
         {
-            if (value > this.Minimum)
+            if (value - this.Step > this.Minimum)
             {
                 value = value - this.Step;
             }
@@ -552,6 +561,7 @@ namespace TweakUtils
             if (disposing && (components != null))
             {
                 components.Dispose();
+                tmr.Dispose();
             }
             base.Dispose(disposing);
         }

@@ -42,22 +42,25 @@ namespace TweakUtils
 
             // The pen is 6 wide and centred on the client edges, so only about half its width
             // stays visible; the fill inset by 4 pixels covers the inner part.
-            g.DrawRectangle(new Pen(Color.DarkGray, 6), 0, 0, this.Width, this.Height);
+            using (Pen border = new Pen(Color.DarkGray, 6))
+                g.DrawRectangle(border, 0, 0, this.Width, this.Height);
         }
 
         public void DrawMiddle(Graphics g)
         {
             if (SwitcherState == SwitchState.Left) {
-                g.FillRectangle(new SolidBrush(Color.DarkGray), 4, 4, this.Width - 8, this.Height - 8);
+                g.FillRectangle(Brushes.DarkGray, 4, 4, this.Width - 8, this.Height - 8);
             } else {
-                g.FillRectangle(new SolidBrush(this.BackColor), 4, 4, this.Width - 8, this.Height - 8);
+                using (SolidBrush middle = new SolidBrush(this.BackColor))
+                    g.FillRectangle(middle, 4, 4, this.Width - 8, this.Height - 8);
             }
 
             if (hover == true)
             {
                 // Semi-transparent white over the middle lightens the current colour while the
                 // pointer is over the control.
-                g.FillRectangle(new SolidBrush(Color.FromArgb(50, Color.White)), 4, 4, this.Width - 8, this.Height - 8);
+                using (SolidBrush wash = new SolidBrush(Color.FromArgb(50, Color.White)))
+                    g.FillRectangle(wash, 4, 4, this.Width - 8, this.Height - 8);
             }
         }
 

@@ -109,6 +109,7 @@ namespace TweakUtils
             // icon.
             SolidBrush hoverBrush = new SolidBrush(Color.FromArgb(40, Color.White));
             g.FillRectangle(hoverBrush, this.ClientRectangle);            
+            hoverBrush.Dispose();
         }
 
         private void DrawPressed(Graphics g)
@@ -117,6 +118,7 @@ namespace TweakUtils
             // Width - 1 and Height - 1 keep the right and bottom edges inside the client area;
             // with a 5 pixel pen about half of the stroke falls outside and is clipped.
             g.DrawRectangle(pressedOutline, 0, 0, this.Width - 1, this.Height - 1);
+            pressedOutline.Dispose();
             
         }
 
@@ -130,6 +132,7 @@ namespace TweakUtils
             {
                 SolidBrush txt = new SolidBrush(this.ForeColor);
                 g.DrawString(this.Text, this.Font, txt, new Point(8, this.Height - (int)(textSZ.Height + 5)));
+                txt.Dispose();
             }
         }
 

@@ -84,9 +84,9 @@ namespace TweakUtils
                 // writeSettings.
                 saveFileDialog1.Filter = "TweakUtils settings file (*.tus)|*.tus";
                 saveFileDialog1.DefaultExt = ".tus";
-                // Colons are replaced because Windows does not allow ':' in file names. Other
-                // characters in the date depend on the current culture's format.
-                saveFileDialog1.FileName = "tu_settings_" + Info.Computer.ComputerName + "_" + DateTime.Now.ToString().Replace(':', '_') + ".tus";
+                // Colons and slashes are replaced because Windows does not allow ':' or '/' in file
+                // names. Other characters in the date depend on the current culture's format.
+                saveFileDialog1.FileName = "tu_settings_" + Info.Computer.ComputerName + "_" + DateTime.Now.ToString().Replace(':', '_').Replace('/', '_') + ".tus";
                 if (saveFileDialog1.ShowDialog() == DialogResult.OK)
                 {
                     // The chosen file is only put into the text box here. Nothing is written until
@@ -99,7 +99,7 @@ namespace TweakUtils
                 // The filter offers .rtf, but writeInformation always writes plain text lines.
                 saveFileDialog1.Filter = "Text file (*.txt)|*.txt|Richt Text File (*.rtf)|*.rtf";
                 saveFileDialog1.DefaultExt = ".txt";
-                saveFileDialog1.FileName = "system_info_" + Info.Computer.ComputerName + "_" + DateTime.Now.ToString().Replace(':', '_') + ".txt";
+                saveFileDialog1.FileName = "system_info_" + Info.Computer.ComputerName + "_" + DateTime.Now.ToString().Replace(':', '_').Replace('/', '_') + ".txt";
                 if (saveFileDialog1.ShowDialog() == DialogResult.OK)
                 {
                     textBox1.Text = saveFileDialog1.FileName;
@@ -141,8 +141,8 @@ namespace TweakUtils
             sw.WriteLine("LimitBandwidth=" + Tweak.General.BandwidthLimit);
             sw.WriteLine("VerboseLogging=" + Tweak.General.VerboseLogging);
             sw.WriteLine("MobilityCentre=" + Tweak.General.MobilityCentre);
-            // The key spelling here is exactly what is written to the file.
-            sw.WriteLine("CrashOnCtrlScoll=" + Tweak.General.CrashOnCtrlScroll);
+            // The key is spelt as frm_dataMgrImport looks for it.
+            sw.WriteLine("CrashOnCtrlScroll=" + Tweak.General.CrashOnCtrlScroll);
             sw.WriteLine("SeperateExplorerProcess=" + Tweak.General.SeperateExplorerProcess);
 
             // Each writer is flushed and closed before the next file is opened. The zip step below
@@ -621,7 +621,7 @@ namespace TweakUtils
                 sw.WriteLine("Release date: " + Info.Bios.ReleaseDate);
                 sw.WriteLine("Current language: " + Info.Bios.CurrentLanguage);
                 sw.WriteLine("Installable languages: " + Info.Bios.InstallableLanguages);
-                sw.WriteLine("Languages: " + string.Join(", ", Info.Bios.Languages.ToString()));
+                sw.WriteLine("Languages: " + string.Join(", ", Info.Bios.Languages));
                 sw.WriteLine("Primary BIOS: " + Info.Bios.IsPrimaryBIOS.ToString());
                 sw.WriteLine("SMBIOS version: " + Info.Bios.SMBIOSVersion);
                 sw.WriteLine("Software Element ID: " + Info.Bios.SoftwareElementID);
@@ -654,8 +654,9 @@ namespace TweakUtils
                 // The writer must be closed before the move, because the file cannot be renamed
                 // while this stream still holds it open.
                 sw.Close();
-                // File.Move throws if path already exists, so an existing report of the same name
-                // is not replaced and the .partial file stays behind.
+                // File.Move throws if path already exists, so a file of that name is deleted first
+                // and replaced, as Save does in writeSettings.
+                File.Delete(path);
                 File.Move(path + ".partial", path);
                 MessageBox.Show("Your system information was exported successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information);
                 // Process.Start with a file path opens the report in the program associated with

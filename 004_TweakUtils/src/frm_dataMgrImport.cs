@@ -425,9 +425,9 @@ namespace TweakUtils
                 else if(line.Contains("Message"))
                 {
                     // Only the text between the first '=' and the first '$' becomes the title, so
-                    // a title cannot contain either character.
-                    string strTitle = line.Split('=')[1].Split('$')[0];
-                    string strMessage = line.Split('=')[1].Split('$')[1];
+                    // a title cannot contain '$'; the message is all that follows that '$'.
+                    string strTitle = line.Split(new char[] { '=' }, 2)[1].Split('$')[0];
+                    string strMessage = line.Split(new char[] { '=' }, 2)[1].Split(new char[] { '$' }, 2)[1];
                     Tweak.Logon.Message = new TweakAPI.Helper.LogonMessage() { Title = strTitle, Message = strMessage };
                 }
                 else if(line.Contains("ShadeStyle"))

@@ -86,8 +86,10 @@ namespace TweakUtils
             it.StartTime = DateTime.Now.ToLocalTime().ToShortTimeString();
             actionList1.Items.Add(it);
 
-            // Handlers are attached before the thread starts so no early event is missed.
-            upld.UploadProgressChanged += new Upload.UploadProgressChangedEventHandler(upld_UploadProgressChanged);
+            // Handlers are attached before the thread starts so no early event is missed. The
+            // progress event names no sender, so its handler is handed this upload.
+            Upload upload = upld;
+            upld.UploadProgressChanged += new Upload.UploadProgressChangedEventHandler(e => upld_UploadProgressChanged(upload, e));
             upld.UploadFinished += new EventHandler(upld_UploadFinished);
             upld.UploadAborted += new EventHandler(upld_UploadAborted);
             // The upload runs on its own thread, so these handlers may be called off the UI
@@ -96,7 +98,10 @@ namespace TweakUtils
             t.Start();
         }
 
-        private void upld_UploadProgressChanged(UploadProgressChangedEventArgs e)
+        /// <summary>
+        /// upld is the upload that raised the event; the field of that name holds only the newest.
+        /// </summary>
+        private void upld_UploadProgressChanged(Upload upld, UploadProgressChangedEventArgs e)
         {
             int i = 0;
             // Finds the row index of upld; with no match the index stays 0.
@@ -177,12 +182,18 @@ namespace TweakUtils
             it.ProgressInfo = RT + " remaining - " + BU + " of " + TB + " (" + US + ")";
 
             // Repainting is marshaled to the UI thread because this handler can run on the upload
-            // thread; only this item's rectangle is redrawn.
-            this.Invoke((MethodInvoker)(() =>
+            // thread; only this item's rectangle is redrawn. Once the window is closed the upload
+            // runs on and Invoke throws (ObjectDisposedException is an InvalidOperationException);
+            // there is no list left to repaint then.
+            try
             {
-                actionList1.Invalidate(actionList1.GetItemRectangle(i));
-                return;
-            }));
+                this.Invoke((MethodInvoker)(() =>
+                {
+                    actionList1.Invalidate(actionList1.GetItemRectangle(i));
+                    return;
+                }));
+            }
+            catch (InvalidOperationException) { }
             i = 0;
         }
 
@@ -191,7 +202,7 @@ namespace TweakUtils
             int i = 0;
             for (int x = 0; x <= uploads.Count - 1; x++)
             {
-                if (uploads[x] == upld)
+                if (uploads[x] == sender)
                 {
                     i = x;
                 }
@@ -200,7 +211,12 @@ namespace TweakUtils
             ActionListItem it = (ActionListItem)actionList1.Items[i];
             it.Completed = true;
             it.EndTime = DateTime.Now.ToLocalTime().ToShortTimeString();
-            actionList1.Invalidate();
+            // Raised on the upload thread: repainted as in upld_UploadProgressChanged.
+            try
+            {
+                this.Invoke((MethodInvoker)(() => actionList1.Invalidate()));
+            }
+            catch (InvalidOperationException) { }
         }
 
         private void upld_UploadAborted(object sender, EventArgs e)
@@ -208,7 +224,7 @@ namespace TweakUtils
             int i = 0;
             for (int x = 0; x <= uploads.Count - 1; x++)
             {
-                if (uploads[x] == upld)
+                if (uploads[x] == sender)
                 {
                     i = x;
                 }
@@ -220,7 +236,11 @@ namespace TweakUtils
             it.StartTime = "Aborted";
             it.EndTime = DateTime.Now.ToLocalTime().ToShortTimeString();
             it.Completed = true;
-            actionList1.Invalidate();
+            try
+            {
+                this.Invoke((MethodInvoker)(() => actionList1.Invalidate()));
+            }
+            catch (InvalidOperationException) { }
         }
 
         private void pictureBox5_Click(object sender, EventArgs e)

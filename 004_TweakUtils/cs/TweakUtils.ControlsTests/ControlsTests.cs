@@ -1,3 +1,4 @@
+using System.Drawing;
 using System.Windows.Forms;
 using Xunit;
 
@@ -15,9 +16,9 @@ namespace TweakUtils.ControlsTests
                 form.Controls.AddRange(new Control[] { bar, new Switcher(), new ModernButton(), new Tile() });
                 form.Show();
                 Application.DoEvents();
-                // The bound is checked before adding: one step past Maximum, then back to it.
+                // A step past Maximum stops at Maximum.
                 bar.Increment(10);
-                Assert.Equal(105, bar.Value);
+                Assert.Equal(100, bar.Value);
                 bar.Increment(10);
                 Assert.Equal(100, bar.Value);
             }
@@ -26,6 +27,21 @@ namespace TweakUtils.ControlsTests
             Assert.True(command.CanExecute(null));
             command.Execute(null);
             Assert.False(command.CanExecute(null));
+        }
+
+        [Fact]
+        public void TheProgressBarSwapsItsSidesOnlyOnAChangeAndPaintsAnEmptyRange()
+        {
+            using (var bar = new ModernProgressBar { Size = new Size(200, 20) })
+            using (var bitmap = new Bitmap(200, 200))
+            {
+                bar.Orientation = ModernProgressBar.BarOrientation.Horizontal;
+                Assert.Equal(new Size(200, 20), bar.Size);
+                bar.Orientation = ModernProgressBar.BarOrientation.Vertical;
+                Assert.Equal(new Size(20, 200), bar.Size);
+                bar.Maximum = 0;
+                bar.DrawToBitmap(bitmap, new Rectangle(0, 0, 20, 200));
+            }
         }
     }
 }

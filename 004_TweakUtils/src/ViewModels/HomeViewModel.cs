@@ -1349,7 +1349,8 @@ namespace TweakUtils.ViewModels
                 {
                     // The returned string is discarded; only whether this line completes without
                     // an exception matters.
-                    Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run").GetValue("TweakUtils").ToString();
+                    using (RegistryKey run = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run"))
+                        run.GetValue("TweakUtils").ToString();
                     return true;
                 }
                 catch
@@ -1363,13 +1364,15 @@ namespace TweakUtils.ViewModels
                 // is the full executable path, so it must be written again if the program moves.
                 if(value == true)
                 {
-                    Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true).SetValue("TweakUtils", System.Windows.Forms.Application.ExecutablePath, RegistryValueKind.String);
+                    using (RegistryKey run = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true))
+                        run.SetValue("TweakUtils", System.Windows.Forms.Application.ExecutablePath, RegistryValueKind.String);
                 } else
                 {
                     // DeleteValue without a second argument throws when the value does not exist.
                     // OpenSubKey returns null if the Run key is missing, and calling a method on
                     // that null also throws.
-                    Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true).DeleteValue("TweakUtils");
+                    using (RegistryKey run = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true))
+                        run.DeleteValue("TweakUtils");
                 }
             }
         }

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.ComponentModel;
 using System.Runtime.CompilerServices;
 using System.Text;
@@ -15,8 +16,8 @@ namespace TweakUtils.ViewModels
 {
     /// <summary>
     /// View model for the system-information screen. Static details are filled once by background
-    /// tasks in Fetching; live memory and temperature figures are re-read through their getters
-    /// every time the half-second timer raises change notifications.
+    /// tasks in Fetching; live memory and temperature figures are re-read every time the
+    /// half-second timer ticks.
     /// </summary>
     public class InfoViewModel : INotifyPropertyChanged
     {
@@ -64,9 +65,9 @@ namespace TweakUtils.ViewModels
             Timer timer = new Timer() { Interval = 500 };
             timer.Tick += (o, e) =>
             {
-                // These assignments store nothing. Each setter only raises PropertyChanged, so
+                // These assignments store nothing. Each setter raises PropertyChanged, so
                 // bindings call the getters again, and those getters query Info.Ram or return the
-                // last temperature text.
+                // temperature text the setter has just read.
                 AvailPhysicalRam = "";
                 AvailVirtualRam = "";
                 UsedRam = "";
@@ -78,12 +79,16 @@ namespace TweakUtils.ViewModels
             timer.Start();
             // Assigning index 0 runs each setter, which fills the detail fields for the first
             // adapter, module or drive. If a list is empty, indexing it with 0 throws while the
-            // constructor is still running.
+            // constructor is still running; a machine without an optical drive is common, so that
+            // index is only set when there is one.
             NetIndex = 0;
             DIMMIndex = 0;
             LogDriveIndex = 0;
             PhysDriveIndex = 0;
-            OptDriveIndex = 0;
+            if (Info.Drives.OpticalDrive.EnumerateDrives().Any())
+            {
+                OptDriveIndex = 0;
+            }
         }
 
         /// <summary>
@@ -480,8 +485,8 @@ namespace TweakUtils.ViewModels
             }
         }
         /// <summary>
-        /// The setter ignores its value and only raises a notification. The getter returns the text
-        /// captured once in Fetching.
+        /// The setter ignores its value; it reads the temperatures again, the same way Fetching
+        /// does, and raises a notification. The getter returns the last text read.
         /// </summary>
         public string Temperature
         {
@@ -491,6 +496,16 @@ namespace TweakUtils.ViewModels
             }
             set
             {
+                StringBuilder sb = new StringBuilder();
+                string pretemp = "";
+                foreach (string reading in Info.Processor.Temperature)
+                {
+                    if (reading == pretemp)
+                        break;
+                    sb.Append(reading + ",");
+                    pretemp = reading;
+                }
+                temp = sb.ToString().TrimEnd(',');
                 NotifyPropertyChanged();
             }
         }
@@ -641,12 +656,11 @@ namespace TweakUtils.ViewModels
                 return dimmIndex;
             }
             // Assigning DIMMInfo only raises its notification. The getter is then evaluated with
-            // the current dimmIndex, because that is the value in place when the notification
-            // fires.
+            // the current dimmIndex, so the new index is stored before the notification fires.
             set
             {
-                DIMMInfo = "";
                 dimmIndex = value;
+                DIMMInfo = "";
                 NotifyPropertyChanged();
             }
         }
