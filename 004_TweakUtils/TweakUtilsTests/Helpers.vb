@@ -37,6 +37,12 @@ Friend Class Answerer
         Timer.Start()
     End Sub
 
+    ''' <summary>Drops the answers that no dialog has taken.</summary>
+    Friend Sub Forget()
+        Answers.Clear()
+        Timer.Stop()
+    End Sub
+
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
         Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If dialog Is Nothing OrElse dialog Is Answered OrElse Answers.Count = 0 Then Return

@@ -21,6 +21,12 @@ Public Class LogonOptionsTests
         Assert.Equal("Hinweis", Registry.GetValue(Machine & "Windows\CurrentVersion\Policies\System", "legalnoticecaption", Nothing))
         Assert.Equal("Nur für befugte Benutzer.", Registry.GetValue(Machine & "Windows\CurrentVersion\Policies\System", "legalnoticetext", Nothing))
         Assert.Equal(1, Registry.GetValue(Machine & "Windows\CurrentVersion\Authentication\LogonUI", "ButtonSet", Nothing))
+        ' With no style chosen (always so on Windows 8) the style in use stays.
+        Using form As New TweakUtils.Form9
+            form.Show()
+            form.MetroButton1.PerformClick()
+        End Using
+        Assert.Equal(1, Registry.GetValue(Machine & "Windows\CurrentVersion\Authentication\LogonUI", "ButtonSet", Nothing))
     End Sub
 
     ' Windows 8 has no Aero design: where the system's name says so, the style choice is off.

@@ -79,6 +79,11 @@ Public Class NetToolsTests
                 RunThread(form, form.MetroButton1, "DownloadThread")
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(Folder, "two.zip")))
                 Assert.Equal({"293 KB von 293 KB", "100 %", "0 Minuten verbleibend"}, {form.Label2.Text, form.Label3.Text, form.Label5.Text})
+                ' A download whose window is closed (run here on the test's thread): the first progress finds no
+                ' window, and the download ends there.
+                form.Close()
+                GetType(TweakUtils.Form5).GetMethod("Download_Download", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {url & "files/setup.zip"})
+                Assert.True(New FileInfo(Path.Combine(Folder, "two.zip")).Length < Data.Length)
             End Using
         Finally
             WebRequest.DefaultWebProxy = saved
@@ -113,7 +118,12 @@ Public Class NetToolsTests
                 form.BytesToolStripMenuItem.PerformClick()
                 form.SekundenToolStripMenuItem.PerformClick()
                 Dialogs.Answer(DialogResult.OK, "tweak", "geheim")
+                form.MetroButton1.PerformClick()
+                ' A click while the upload runs starts nothing and asks nothing.
+                Dialogs.Answer(DialogResult.Cancel)
                 RunThread(form, form.MetroButton1, "UploadThread")
+                Assert.Equal(1, Dialogs.Titles.Count)
+                Dialogs.Forget()
                 Assert.Equal(Data, File.ReadAllBytes(Path.Combine(root, "bericht.bin")))
                 Assert.Equal({"300000 B von 300000 B", "100 %"}, {form.Label2.Text, form.Label3.Text})
                 Assert.Matches("^\d+ KB/s$", form.Label4.Text)

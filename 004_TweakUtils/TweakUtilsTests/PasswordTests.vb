@@ -29,10 +29,20 @@ Public Class PasswordTests
             Assert.Equal({"anna"}, form.ListBox1.Items.Cast(Of String))
             Assert.Equal(Alt1, key.GetValue("anna"))
 
+            ' Abbrechen creates nothing; the name of an account that exists is refused and its password stays.
+            Dialogs.Answer(DialogResult.Cancel) : Dialogs.Answer(DialogResult.OK)
+            form.CommandLink1.PerformClick()
+            Dialogs.Forget()
+            Dialogs.Answer(DialogResult.OK, "anna", "Neu2") : Dialogs.Answer(DialogResult.OK)
+            form.CommandLink1.PerformClick()
+            Assert.Equal("Benutzer vorhanden", Dialogs.Titles.Last)
+            Assert.Equal({"anna"}, form.ListBox1.Items.Cast(Of String))
+            Assert.Equal(Alt1, key.GetValue("anna"))
+
             ' Changing asks for the old password, then twice for the new one.
             Dialogs.Answer(DialogResult.OK, "anna", "Alt1") : Dialogs.Answer(DialogResult.OK, "Neu2", "Neu2") : Dialogs.Answer(DialogResult.OK)
             form.CommandLink2.PerformClick()
-            Assert.Equal({"Verifizierung", "Erfolg"}, {Dialogs.Titles(2), Dialogs.Titles(4)})
+            Assert.Equal({"Verifizierung", "Erfolg"}, {Dialogs.Titles(5), Dialogs.Titles(7)})
             Assert.Equal(Neu2, key.GetValue("anna"))
             Assert.Equal("", Settings.NewPassword & "")
 
@@ -83,22 +93,13 @@ Public Class PasswordTests
             Dialogs.Answer(DialogResult.Cancel) : Dialogs.Answer(DialogResult.OK)
             Assert.False(app.Start())
             Assert.Equal(5, Dialogs.Titles.Count)
-            ' "Neues Konto erstellen" answered with Abbrechen stores an account with an empty name and password: it lets in.
-            Using form As New TweakUtils.Form4
-                form.Show()
-                Dialogs.Answer(DialogResult.Cancel) : Dialogs.Answer(DialogResult.OK)
-                form.CommandLink1.PerformClick()
-            End Using
-            Dialogs.Answer(DialogResult.OK, "", "")
-            Assert.True(app.Start())
             ' Without protection the start asks nothing.
             Settings.UsePasswordSecure = False
             Assert.True(app.Start())
-            Assert.Equal(8, Dialogs.Titles.Count)
+            Assert.Equal(5, Dialogs.Titles.Count)
         Finally
             Settings.UsePasswordSecure = False
             key.DeleteValue("berta")
-            key.DeleteValue("", False)
         End Try
     End Sub
 End Class

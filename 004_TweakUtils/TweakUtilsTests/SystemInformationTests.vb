@@ -121,6 +121,14 @@ Public Class SystemInformationTests
     End Sub
 
     <Fact>
+    Public Sub Form2ClosedBeforeALookupEndsDropsItsValues()
+        Dim form = ShowForm2()
+        form.Close()
+        ' A lookup that ends after the window is gone (run here on the test's thread).
+        GetType(Form2).GetMethod("NetworkInfo", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
+    End Sub
+
+    <Fact>
     Public Sub DetailsOpenForm8WhoseThreadEndsWithTheWindow()
         Using form = ShowForm2()
             form.DetailsAnzeigenToolStripMenuItem.PerformClick()

@@ -909,7 +909,10 @@ Partial Public Class Form1
             ' Image.FromFile keeps the file locked while the image is alive. ImagePath is set
             ' before loading, so if the file is not a valid image and FromFile throws, ImagePath
             ' already holds the new path while the text box still shows the old one.
+            Dim OldImage = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(file.FileName)
+            ' The picture shown before is released, and with it the lock on its file.
+            If OldImage IsNot Nothing Then OldImage.Dispose()
             TextBox2.Text = file.FileName
         End If
     End Sub
@@ -949,25 +952,25 @@ Partial Public Class Form1
     Sub AddTweakUtilsToControlPanel()
         Dim key = Registry.ClassesRoot.OpenSubKey("CLSID", True)
         ' CreateSubKey opens the key if it already exists, so running this again rewrites the
-        ' values instead of failing. The key it returns is not kept, so the key is opened again
-        ' below for writing.
-        key.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        ' values instead of failing. The key it returns is closed at once, so the key is opened
+        ' again below for writing.
+        key.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}").Close()
         Dim TweakUtilsKey = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
         ' Nothing as the value name sets the key's default value, which is the display name.
         TweakUtilsKey.SetValue(Nothing, "TweakUtils", Microsoft.Win32.RegistryValueKind.String)
         TweakUtilsKey.SetValue("InfoTip", "Mit TweakUtils können Sie ihren Computer an ihre Bedürfnisse anpassen und können Informationen zum besseren Verständnis über ihren Computer auslesen.", Microsoft.Win32.RegistryValueKind.String)
-        TweakUtilsKey.CreateSubKey("DefaultIcon")
+        TweakUtilsKey.CreateSubKey("DefaultIcon").Close()
         Dim DefaultIcon = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\DefaultIcon", True)
         ' ",0" after the path selects the first icon resource in the executable.
         DefaultIcon.SetValue(Nothing, Application.ExecutablePath + ",0", Microsoft.Win32.RegistryValueKind.String)
-        TweakUtilsKey.CreateSubKey("Shell")
-        TweakUtilsKey.CreateSubKey("Shell\Open")
-        TweakUtilsKey.CreateSubKey("Shell\Open\command")
+        TweakUtilsKey.CreateSubKey("Shell").Close()
+        TweakUtilsKey.CreateSubKey("Shell\Open").Close()
+        TweakUtilsKey.CreateSubKey("Shell\Open\command").Close()
         Dim cmdkey = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\Shell\Open\command", True)
         ' The default value of Shell\Open\command is the command Explorer runs when the entry is
         ' opened.
         cmdkey.SetValue(Nothing, Application.ExecutablePath, Microsoft.Win32.RegistryValueKind.String)
-        TweakUtilsKey.CreateSubKey("ShellFolder")
+        TweakUtilsKey.CreateSubKey("ShellFolder").Close()
         Dim ShellFolder = Registry.ClassesRoot.OpenSubKey("CLSID\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}\ShellFolder", True)
         ' The four flags are distinct bits, so their sum equals their Or: &H10 + &H4 + &H2 + &H8 =
         ' &H1E (30), stored as a DWORD.
@@ -975,9 +978,12 @@ Partial Public Class Form1
         'Folgender Quelltext trägt die Apllikation in die Windows Systemsteuerung ein. (Eine Art 'Fake-Eintrag'), sodass TweakUtils
         'in der Windows Systemsteuerung auffindbar ist.
         Dim key2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
-        key2.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        key2.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}").Close()
         Dim TweakUtilsKey2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
         TweakUtilsKey2.SetValue(Nothing, "Fügt TweakUtils zur Systemsteuerung hinzu ...", Microsoft.Win32.RegistryValueKind.String)
+        For Each OpenKey In {TweakUtilsKey2, key2, ShellFolder, cmdkey, DefaultIcon, TweakUtilsKey, key}
+            OpenKey.Close()
+        Next
     End Sub
 End Class
 End Namespace

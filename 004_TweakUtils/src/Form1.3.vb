@@ -14,8 +14,10 @@ Partial Public Class Form1
     Public Sub RemoveTweakUtilsFromControlPanel()
         Dim mk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("CLSID", True)
         mk.DeleteSubKeyTree("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        mk.Close()
         Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
         key.DeleteSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        key.Close()
     End Sub
 
     Private Sub MetroCheck3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles MetroCheck3.CheckedChanged

@@ -21,7 +21,12 @@ Public Class Form11
     End Sub
 
     Private Sub DownloadUpdate()
-        UpdateDownload.DownloadFile(My.Settings.UpdateURL, Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
+        Try
+            UpdateDownload.DownloadFile(My.Settings.UpdateURL, Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads", UpdateDownload.FileName(My.Settings.UpdateURL)))
+        Catch ex As InvalidOperationException
+            ' The window was closed during the download: BeginInvoke finds no window, and the
+            ' download ends here.
+        End Try
     End Sub
 
     Private Sub UpdateDownload_DownloadFinished(sender As Object, e As Downloader.DownloadFinishedEventArgs) Handles UpdateDownload.DownloadFinished

@@ -118,6 +118,17 @@ Partial Public Class Form2
     End Sub
 
     ''' <summary>
+    ''' The workers show their values through this. A window closed before a lookup ends has no
+    ''' handle left, so BeginInvoke throws InvalidOperationException: the values are dropped.
+    ''' </summary>
+    Private Sub BeginInvokeWhileOpen(Values As Action)
+        Try
+            Me.BeginInvoke(Values)
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' All values are read into locals on the calling thread first. Only the delegate passed to
     ''' BeginInvoke may touch controls, because Windows Forms controls belong to the thread that
     ''' created the form.
@@ -136,7 +147,7 @@ Partial Public Class Form2
         ' BeginInvoke queues the delegate on the UI thread and returns at once, so the worker
         ' never waits for the UI. It needs the form's window handle, which exists once Load has
         ' been raised.
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox1.Text = ComputerName
             TextBox2.Text = ComputerFamily
             TextBox3.Text = ComputerManufacturer
@@ -162,7 +173,7 @@ Partial Public Class Form2
         Dim OSBootMode As String = OS.BootMode
         Dim OSLogo As Image = OS.Logo
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox7.Text = OSName
             TextBox8.Text = OSVersion
             TextBox9.Text = OSPrettyVersion
@@ -185,7 +196,7 @@ Partial Public Class Form2
         Dim UserDomain As String = User.Domain
         Dim UserGroup As String = User.Group
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             Label16.Text = UserName
             Label17.Text = UserDomain
             Label18.Text = UserGroup
@@ -206,7 +217,7 @@ Partial Public Class Form2
         Dim CPUL3Speed As String = CPU.L3CacheSpeed.ToString
         Dim CPUPicture As Image = CPU.Picture
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox16.Text = CPUName
             TextBox17.Text = CPUSpeed
             TextBox19.Text = CPULogical
@@ -226,7 +237,7 @@ Partial Public Class Form2
         Dim PhysicalRAM As String = RAM.PhysicalRAM(Windows.InfoType.Normal) & " MB"
         Dim VirtualRAM As String = RAM.VirtualRAM(Windows.InfoType.Normal) & " MB"
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox20.Text = PhysicalRAM
             TextBox22.Text = VirtualRAM
         End Sub))
@@ -242,7 +253,7 @@ Partial Public Class Form2
         Dim MotherboardSecondaryBus As String = Motherboard.SecondaryBusType
         Dim MotherboardStatus As String = Motherboard.Status
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox24.Text = MotherboardName
             TextBox25.Text = MotherboardID
             TextBox26.Text = MotherboardPrimaryBus
@@ -261,7 +272,7 @@ Partial Public Class Form2
         Dim BIOSManufacturer As String = BIOS.Manufacturer
         Dim BIOSReleaseDate As String = BIOS.ReleaseDate
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox29.Text = BIOSName
             TextBox30.Text = BIOSVersion
             TextBox31.Text = BIOSSerialNumber
@@ -283,7 +294,7 @@ Partial Public Class Form2
         ' source changes later.
         Dim GraphicSupportedResultions() As String = Graphic.SupportedResolutions.ToArray
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox34.Text = GraphicName
             TextBox35.Text = GraphicScreens
             TextBox36.Text = GraphicPrimaryResolution
@@ -310,7 +321,7 @@ Partial Public Class Form2
         Dim CDDVDBDPNPID As String = CDDVDBD.ID
         Dim CDDVDBDManufacturer As String = CDDVDBD.Manufacturer
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             ' Same order as Drives, so ComboBox2's index is the index Drives takes.
             ComboBox2.Items.AddRange(Drive)
             If ComboBox2.Items.Count > 0 Then ComboBox2.SelectedIndex = 0
@@ -334,7 +345,7 @@ Partial Public Class Form2
         Dim NetworkAdapters() As String = Network.Adapters.ToArray
 
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox51.Text = NetworkLocalIP
             TextBox52.Text = NetworkPublicIP
             ComboBox4.Items.AddRange(NetworkAdapters)
@@ -351,7 +362,7 @@ Partial Public Class Form2
         Dim Printers() As String = Printer.Printers.ToArray
 
 
-        Me.BeginInvoke(New Action(Sub()
+        BeginInvokeWhileOpen(New Action(Sub()
             TextBox59.Text = MainPrinter
             ListBox3.Items.AddRange(Printers)
         End Sub))
@@ -482,7 +493,7 @@ Partial Public Class Form2
         ' The lookup waits for the network, so it runs beside the UI like NetworkInfo.
         Dim PublicIPThread As New Thread(Sub()
                                              Dim NetworkPublicIP As String = Network.PublicIP
-                                             Me.BeginInvoke(New Action(Sub() TextBox52.Text = NetworkPublicIP))
+                                             BeginInvokeWhileOpen(New Action(Sub() TextBox52.Text = NetworkPublicIP))
                                          End Sub) With {.IsBackground = True}
         PublicIPThread.Start()
 

@@ -126,8 +126,12 @@ Public Class Form4
 
     Private Sub CommandLink1_Click(sender As Object, e As EventArgs) Handles CommandLink1.Click
         Dim Credential As New Net.NetworkCredential
-        CredentialDialog.ShowCredentialDialog("Neues Konto erstellen", "Bitte geben Sie ihren Benutzernamen und ihr Passwort an um ein neues Konto zu erstellen.", Credential, Nothing)
+        If CredentialDialog.ShowCredentialDialog("Neues Konto erstellen", "Bitte geben Sie ihren Benutzernamen und ihr Passwort an um ein neues Konto zu erstellen.", Credential, Nothing) <> DialogResult.OK Then Exit Sub
         Dim StrName$ = Credential.UserName
+        If AccountsRegKey.GetValue(StrName) IsNot Nothing Then
+            MessageBox.Show("Der Benutzer existiert bereits. Sein Passwort ändern Sie mit ""Passwort ändern"".", "Benutzer vorhanden", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim StrValue$ = MD5StringHash(Credential.Password)
         AccountsRegKey.SetValue(StrName, StrValue, RegistryValueKind.String)
         MessageBox.Show("Der Benutzer wurde erfolgreich erstellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)

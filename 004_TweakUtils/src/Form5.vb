@@ -32,7 +32,7 @@ Public Class Form5
             ' A thread that has finished cannot be restarted, so a new one is created on the same
             ' method.
             If DownloadThread.ThreadState <> System.Threading.ThreadState.Unstarted Then DownloadThread = New Thread(AddressOf Download_Download)
-            DownloadThread.Start()
+            DownloadThread.Start(TextBox1.Text)
         End If
     End Sub
 
@@ -68,10 +68,16 @@ Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Runs on DownloadThread. The URL and target path are read once, when the thread starts.
+    ''' Runs on DownloadThread. The URL is read from TextBox1 on the form's thread and handed over
+    ''' when the thread starts; the target path is read then too.
     ''' </summary>
-    Private Sub Download_Download()
-        Download.DownloadFile(TextBox1.Text, sfd.FileName)
+    Private Sub Download_Download(URL As Object)
+        Try
+            Download.DownloadFile(CStr(URL), sfd.FileName)
+        Catch ex As InvalidOperationException
+            ' The window was closed during the download: BeginInvoke finds no window, and the
+            ' download ends here.
+        End Try
     End Sub
 
 #Region "EreignisMethodenVonMirBearbeitet"

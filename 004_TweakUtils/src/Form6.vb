@@ -13,6 +13,8 @@ Public Class Form6
     Dim Taskbar As TaskbarManager = Microsoft.WindowsAPICodePack.Taskbar.TaskbarManager.Instance
 
     Private Sub MetroButton1_Click(sender As Object, e As EventArgs) Handles MetroButton1.Click
+        ' Only one upload runs at a time: a click during an upload starts nothing.
+        If UploadThread.IsAlive Then Return
         ' Upload_Upload reads UserName and Password from Creds, so this dialog has to run before
         ' the thread starts.
         CredDiag.ShowCredentialDialog("Benutzerdaten angeben", "Geben Sie ihre Benutzerdaten für ihren FTP-Server sein.", Creds, Nothing)
@@ -21,7 +23,7 @@ Public Class Form6
         If (UploadThread.ThreadState And ThreadState.Stopped) = ThreadState.Stopped Then
             UploadThread = New Thread(AddressOf Upload_Upload)
         End If
-        UploadThread.Start()
+        UploadThread.Start({TextBox1.Text, TextBox2.Text})
     End Sub
     ''' <summary>
     ''' Control updates go through BeginInvoke, which queues them on the form's thread without
@@ -91,10 +93,15 @@ Public Class Form6
             End Sub)
         End If
     End Sub
-    Private Sub Upload_Upload()
+    Private Sub Upload_Upload(Addresses As Object)
         ' The server address comes from TextBox1 and the local path from TextBox2. Both are read
-        ' when the thread runs.
-        Upload.UploadFile(TextBox1.Text, TextBox2.Text, Creds.UserName, Creds.Password)
+        ' on the form's thread and handed to this one when it starts.
+        Try
+            Upload.UploadFile(Addresses(0), Addresses(1), Creds.UserName, Creds.Password)
+        Catch ex As InvalidOperationException
+            ' The window was closed during the upload: BeginInvoke finds no window, and the
+            ' upload ends here.
+        End Try
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ofd.Filter = "Alle Dateien(*.*)|*.*"

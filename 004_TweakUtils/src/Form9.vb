@@ -27,9 +27,9 @@ Public Class Form9
         Me.MetroGroup3.BackColor = SystemColors.Control
 
         'Windows 8 besitzt kein Aero-Design, also sollte die Stil-Auswahl deaktiviert werden
-        If OS.Name.Contains("8") Then
+        If OS.Name.Contains("Windows 8") Then
 
-            ' This matches any OS name that contains the character 8.
+            ' This matches Windows 8 and 8.1, and no other name with an 8 in it (Server 2008).
             Me.ComboBox1.Enabled = False
 
         End If
@@ -76,8 +76,8 @@ Public Class Form9
         'Neue Message übernehmen
         LogonScreen.Message = message
 
-        'Neues Shade übernehmen
-        LogonScreen.ShadeStyle = SelectShadeType()
+        'Neues Shade übernehmen; ohne Auswahl (auf Windows 8 immer) bleibt das bisherige
+        If Me.ComboBox1.SelectedIndex <> -1 Then LogonScreen.ShadeStyle = SelectShadeType()
 
         'Settings.Changed auf True setzen, weil neues Shade eingestellt
         My.Settings.Changed = True
