@@ -5,7 +5,8 @@ Imports Microsoft.Win32
 Imports Xunit
 
 ' "Nach Updates suchen" (MetroButton10 on "Über") through a proxy on 127.0.0.1, as in StartTests: an older version in the
-' version file opens Form11, which downloads the address it names into ~/Downloads; a timer answers its message with No.
+' version file opens Form11, which downloads the address it names into ~/Downloads; a timer answers its message with Yes,
+' which opens the folder through xdg-open (here a script on PATH that notes what it was given).
 Public Class UpdateTests
     Private ReadOnly Update As Byte() = Enumerable.Range(0, 100000).Select(Function(i) CByte(i Mod 251)).ToArray()
     Private Version As String = FileVersionInfo.GetVersionInfo(GetType(TweakUtils.Form1).Assembly.Location).FileVersion
@@ -16,7 +17,7 @@ Public Class UpdateTests
         Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If box Is Nothing Then Return
         Answered = box.Text & ": " & Application.OpenForms.OfType(Of TweakUtils.Form11).FirstOrDefault()?.Label2.Text
-        box.DialogResult = DialogResult.No
+        box.DialogResult = DialogResult.Yes
     End Sub
 
     <Fact>
@@ -31,6 +32,12 @@ Public Class UpdateTests
         Global.My.MySettings.Default.SettingsPrepared = False
         Global.My.MySettings.Default.UpdateURL = ""
         Dim previousProxy = WebRequest.DefaultWebProxy
+        Dim previousPath = Environment.GetEnvironmentVariable("PATH")
+        Dim bin = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & bin & "/opened""" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & previousPath)
         ' The proxy answers the update address with the update and everything else with the version file.
         Dim listener = StartTests.ServeVersionFile(Function() Version, Update)
         Try
@@ -52,11 +59,18 @@ Public Class UpdateTests
                 End While
                 Assert.Equal("Erfolgreich aktualisiert: 100 %", Answered)
                 Assert.Equal(Update, File.ReadAllBytes(downloaded))
+                until = DateTime.Now.AddSeconds(10)
+                While Not File.Exists(Path.Combine(bin, "opened")) AndAlso DateTime.Now < until
+                    Threading.Thread.Sleep(50)
+                End While
+                Assert.Equal(Path.GetDirectoryName(downloaded), File.ReadAllText(Path.Combine(bin, "opened")).Trim())
             End Using
         Finally
             Answerer.Dispose()
             listener.Stop()
             WebRequest.DefaultWebProxy = previousProxy
+            Environment.SetEnvironmentVariable("PATH", previousPath)
+            Directory.Delete(bin, True)
         End Try
     End Sub
 End Class
