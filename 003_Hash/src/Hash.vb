@@ -23,7 +23,6 @@ Public Class Hash
 #End Region
 
 #Region "SHA512"
-#Region "SHA512"
     ''' <summary>
     ''' Takes a String input and a String salt. Both are encoded as ASCII before hashing. A Nothing
     ''' input makes Encoding.ASCII.GetBytes throw ArgumentNullException.
@@ -107,7 +106,6 @@ Public Class Hash
         Next
         Return returnString
     End Function
-#End Region
 #End Region
 
 #Region "SHA384"
