@@ -46,8 +46,8 @@ Public Class Hash
         ' Hex writes each byte in uppercase with no leading zero: 10 becomes "A" and 171 becomes
         ' "AB". A 64-byte SHA-512 digest can therefore be shorter than 128 characters. Stored
         ' digests depend on this exact format.
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -65,8 +65,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -84,8 +84,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -101,8 +101,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -126,8 +126,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -143,8 +143,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -160,8 +160,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -176,8 +176,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -198,8 +198,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -215,8 +215,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -232,8 +232,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -248,8 +248,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -270,8 +270,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -287,8 +287,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -304,8 +304,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -320,8 +320,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -342,8 +342,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -359,8 +359,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -376,8 +376,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -392,8 +392,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -414,8 +414,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -431,8 +431,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -448,8 +448,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -464,8 +464,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -489,8 +489,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -506,8 +506,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -523,8 +523,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -539,8 +539,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -561,8 +561,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -578,8 +578,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -595,8 +595,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -611,8 +611,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -633,8 +633,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -650,8 +650,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -667,8 +667,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -683,8 +683,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -705,8 +705,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -722,8 +722,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -739,8 +739,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -755,8 +755,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -777,8 +777,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -794,8 +794,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -811,8 +811,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -827,8 +827,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -849,8 +849,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -866,8 +866,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -883,8 +883,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(bA)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(bA)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
@@ -899,8 +899,8 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each XChar As Byte In sha.ComputeHash(Input)
-            returnString &= Hex(XChar).ToString
+        For Each digestByte As Byte In sha.ComputeHash(Input)
+            returnString &= Hex(digestByte)
         Next
         Return returnString
     End Function
