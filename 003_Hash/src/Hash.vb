@@ -332,7 +332,7 @@ Public Class Hash
     ''' MD5 variant. The digest is 16 bytes, up to 32 hex characters.
     ''' </summary>
     Public Function MD5Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As MD5 = MD5.Create
+        Dim algorithm As MD5 = MD5.Create
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -342,7 +342,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -351,7 +351,7 @@ Public Class Hash
     ''' MD5 with a byte input and a String salt.
     ''' </summary>
     Public Function MD5Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As MD5 = MD5.Create
+        Dim algorithm As MD5 = MD5.Create
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -359,7 +359,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -368,7 +368,7 @@ Public Class Hash
     ''' MD5 with a String input and a byte salt.
     ''' </summary>
     Public Function MD5Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As MD5 = MD5.Create
+        Dim algorithm As MD5 = MD5.Create
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -376,7 +376,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -385,14 +385,14 @@ Public Class Hash
     ''' MD5 with a byte input and a byte salt.
     ''' </summary>
     Public Function MD5Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As MD5 = MD5.Create
+        Dim algorithm As MD5 = MD5.Create
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -404,7 +404,7 @@ Public Class Hash
     ''' RIPEMD-160 variant. The digest is 20 bytes, up to 40 hex characters.
     ''' </summary>
     Public Function RIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As RIPEMD160 = RIPEMD160.Create
+        Dim algorithm As RIPEMD160 = RIPEMD160.Create
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -414,7 +414,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -423,7 +423,7 @@ Public Class Hash
     ''' RIPEMD-160 with a byte input and a String salt.
     ''' </summary>
     Public Function RIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As RIPEMD160 = RIPEMD160.Create
+        Dim algorithm As RIPEMD160 = RIPEMD160.Create
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -431,7 +431,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -440,7 +440,7 @@ Public Class Hash
     ''' RIPEMD-160 with a String input and a byte salt.
     ''' </summary>
     Public Function RIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As RIPEMD160 = RIPEMD160.Create
+        Dim algorithm As RIPEMD160 = RIPEMD160.Create
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -448,7 +448,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -457,14 +457,14 @@ Public Class Hash
     ''' RIPEMD-160 with a byte input and a byte salt.
     ''' </summary>
     Public Function RIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As RIPEMD160 = RIPEMD160.Create
+        Dim algorithm As RIPEMD160 = RIPEMD160.Create
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -479,7 +479,7 @@ Public Class Hash
     Public Function HMACMD5Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
         ' Each HMAC is made with one fixed, empty key, so the same input and salt always give the
         ' same digest. The same pattern repeats for each HMAC region below.
-        Dim sha As HMAC = New HMACMD5(New Byte() {})
+        Dim algorithm As HMAC = New HMACMD5(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -489,7 +489,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -498,7 +498,7 @@ Public Class Hash
     ''' HMAC-MD5 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACMD5(New Byte() {})
+        Dim algorithm As HMAC = New HMACMD5(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -506,7 +506,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -515,7 +515,7 @@ Public Class Hash
     ''' HMAC-MD5 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACMD5(New Byte() {})
+        Dim algorithm As HMAC = New HMACMD5(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -523,7 +523,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -532,14 +532,14 @@ Public Class Hash
     ''' HMAC-MD5 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACMD5Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACMD5(New Byte() {})
+        Dim algorithm As HMAC = New HMACMD5(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -551,7 +551,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 variant. The salt is appended to the message, and the output is 20 bytes.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
+        Dim algorithm As HMAC = New HMACRIPEMD160(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -561,7 +561,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -570,7 +570,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
+        Dim algorithm As HMAC = New HMACRIPEMD160(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -578,7 +578,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -587,7 +587,7 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
+        Dim algorithm As HMAC = New HMACRIPEMD160(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -595,7 +595,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -604,14 +604,14 @@ Public Class Hash
     ''' HMAC-RIPEMD-160 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACRIPEMD160Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACRIPEMD160(New Byte() {})
+        Dim algorithm As HMAC = New HMACRIPEMD160(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -623,7 +623,7 @@ Public Class Hash
     ''' HMAC-SHA-512 variant. The salt is appended to the message, and the output is 64 bytes.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA512(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA512(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -633,7 +633,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -642,7 +642,7 @@ Public Class Hash
     ''' HMAC-SHA-512 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA512(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA512(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -650,7 +650,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -659,7 +659,7 @@ Public Class Hash
     ''' HMAC-SHA-512 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA512(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA512(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -667,7 +667,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -676,14 +676,14 @@ Public Class Hash
     ''' HMAC-SHA-512 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA512Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA512(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA512(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -695,7 +695,7 @@ Public Class Hash
     ''' HMAC-SHA-384 variant. The salt is appended to the message, and the output is 48 bytes.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA384(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA384(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -705,7 +705,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -714,7 +714,7 @@ Public Class Hash
     ''' HMAC-SHA-384 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA384(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA384(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -722,7 +722,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -731,7 +731,7 @@ Public Class Hash
     ''' HMAC-SHA-384 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA384(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA384(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -739,7 +739,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -748,14 +748,14 @@ Public Class Hash
     ''' HMAC-SHA-384 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA384Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA384(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA384(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -767,7 +767,7 @@ Public Class Hash
     ''' HMAC-SHA-256 variant. The salt is appended to the message, and the output is 32 bytes.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA256(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA256(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -777,7 +777,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -786,7 +786,7 @@ Public Class Hash
     ''' HMAC-SHA-256 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA256(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA256(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -794,7 +794,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -803,7 +803,7 @@ Public Class Hash
     ''' HMAC-SHA-256 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA256(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA256(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -811,7 +811,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -820,14 +820,14 @@ Public Class Hash
     ''' HMAC-SHA-256 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA256Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA256(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA256(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -839,7 +839,7 @@ Public Class Hash
     ''' HMAC-SHA-1 variant. The salt is appended to the message, and the output is 20 bytes.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As String, Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA1(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA1(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         Dim sA As Byte()
         If Not Salt Is Nothing Then
@@ -849,7 +849,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -858,7 +858,7 @@ Public Class Hash
     ''' HMAC-SHA-1 with a byte input and a String salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As Byte(), Optional ByVal Salt As String = Nothing) As String
-        Dim sha As HMAC = New HMACSHA1(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA1(New Byte() {})
         If Not Salt Is Nothing Then
             Dim bA As Byte() = Encoding.ASCII.GetBytes(Salt)
             Array.Resize(Input, Input.Length + bA.Length)
@@ -866,7 +866,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -875,7 +875,7 @@ Public Class Hash
     ''' HMAC-SHA-1 with a String input and a byte salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As String, Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA1(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA1(New Byte() {})
         Dim bA As Byte() = Encoding.ASCII.GetBytes(Input)
         If Not Salt Is Nothing Then
             Array.Resize(bA, bA.Length + Salt.Length)
@@ -883,7 +883,7 @@ Public Class Hash
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(bA)
+        For Each digestByte As Byte In algorithm.ComputeHash(bA)
             returnString &= Hex(digestByte)
         Next
         Return returnString
@@ -892,14 +892,14 @@ Public Class Hash
     ''' HMAC-SHA-1 with a byte input and a byte salt.
     ''' </summary>
     Public Function HMACSHA1Hash(ByVal Input As Byte(), Optional ByVal Salt As Byte() = Nothing) As String
-        Dim sha As HMAC = New HMACSHA1(New Byte() {})
+        Dim algorithm As HMAC = New HMACSHA1(New Byte() {})
         If Not Salt Is Nothing Then
             Array.Resize(Input, Input.Length + Salt.Length)
             Array.Copy(Salt, 0, Input, Input.Length - Salt.Length, Salt.Length)
         End If
 
         Dim returnString As String = ""
-        For Each digestByte As Byte In sha.ComputeHash(Input)
+        For Each digestByte As Byte In algorithm.ComputeHash(Input)
             returnString &= Hex(digestByte)
         Next
         Return returnString
