@@ -51,9 +51,8 @@ Public Class Form1
         End Try
 
         NewVersion = info(0)
-        Dim url As String = info(1)
 
-        My.Settings.UpdateURL = url
+        My.Settings.UpdateURL = info(1)
 
         Threading.Thread.Sleep(3000)
 
