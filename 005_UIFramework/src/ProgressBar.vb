@@ -44,17 +44,17 @@ Public Class Progressbar
                     ' of 200, Value 30 and range 0 to 100, the bar is 60 px. Maximum must exceed
                     ' Minimum, since equal values make the integer division throw. CInt throws if
                     ' Value − Minimum leaves the Integer range.
-                    Dim Val As Long = CLng(ClientSize.Width) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
+                    Dim BarLength As Long = CLng(ClientSize.Width) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
                     Using BarBrush As New SolidBrush(BarColor)
-                        .FillRectangle(BarBrush, 0, 0, Val - 1, ClientSize.Height - 1)
+                        .FillRectangle(BarBrush, 0, 0, BarLength - 1, ClientSize.Height - 1)
                     End Using
                     .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
                 ElseIf Orientation = BarOrientation.Vertical Then
-                    Dim Val As Long = CLng(ClientSize.Height) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
+                    Dim BarLength As Long = CLng(ClientSize.Height) * CInt(CurrValue - MinValue) \ (MaxValue - MinValue)
                     ' Fills from the bottom up. With a height of 50 and 40 % progress, the bar is
                     ' 20 px starting at y 30.
                     Using BarBrush As New SolidBrush(BarColor)
-                        .FillRectangle(BarBrush, 0, ClientSize.Height - Val, ClientSize.Width, ClientSize.Height)
+                        .FillRectangle(BarBrush, 0, ClientSize.Height - BarLength, ClientSize.Width, ClientSize.Height)
                     End Using
                     .DrawRectangle(SystemPens.ControlDark, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1)
                 End If
