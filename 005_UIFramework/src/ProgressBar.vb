@@ -84,7 +84,7 @@ Public Class Progressbar
     End Property
 
     <Browsable(True), Category("Verhalten"), Description("Ruft den Prozentwert der Fortschrittsanzeige ab oder legt diesen fest.")> _
-    Public Property Value() As Long
+    Public Shadows Property Value() As Long
         Get
             Return CurrValue
         End Get
@@ -108,7 +108,7 @@ Public Class Progressbar
     End Property
 
     <Browsable(True), Category("Verhalten"), Description("Ruft den minimalen Wert der Fortschrittsanzeige ab oder legt diesen fest.")> _
-    Public Property Minimum() As Long
+    Public Shadows Property Minimum() As Long
         Get
             Return MinValue
         End Get
@@ -122,7 +122,7 @@ Public Class Progressbar
     End Property
 
     <Browsable(True), Category("Verhalten"), Description("Ruft den maximalen Wert der Fortschrittsanzeige ab oder legt diesen fest.")> _
-    Public Property Maximum() As Long
+    Public Shadows Property Maximum() As Long
         Get
             Return MaxValue
         End Get
