@@ -52,8 +52,8 @@ Public Class Form
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
 
-        e.Graphics.SmoothingMode = (Drawing2D.SmoothingMode.AntiAlias)
-        e.Graphics.TextRenderingHint = (System.Drawing.Text.TextRenderingHint.AntiAlias)
+        e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
 
         ' With composition off, nothing is done and the back color is left untouched.
         If _AeroSupported Then
@@ -121,10 +121,10 @@ Public Class Form
     Public Property FullGlass() As Boolean
         Get
             ' True only when all four margins are -1. Any mixed value reads as False.
-            Return If(GlassMargin.Top = -1 _
+            Return GlassMargin.Top = -1 _
                      AndAlso GlassMargin.Left = -1 _
                      AndAlso GlassMargin.Right = -1 _
-                     AndAlso GlassMargin.Bottom = -1, True, False)
+                     AndAlso GlassMargin.Bottom = -1
         End Get
         Set(ByVal value As Boolean)
             ' Setting False resets all margins to 0, discarding any custom margin.
