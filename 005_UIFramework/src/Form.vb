@@ -64,15 +64,15 @@ Public Class Form
                     Using GlassBrush As New SolidBrush(Color.Empty)
                         e.Graphics.FillRectangles(GlassBrush, GetGlassRectangles())
                     End Using
-                    Dim FullGlassmargin As New MARGINS(_GlassMargin.Left, _GlassMargin.Right, _GlassMargin.Top, _GlassMargin.Bottom)
+                    Dim FrameMargins As New MARGINS(_GlassMargin.Left, _GlassMargin.Right, _GlassMargin.Top, _GlassMargin.Bottom)
                     ' Under DWM, black client pixels inside the extended frame show as glass, so
                     ' the back color must be black.
                     FromHandle(Me.Handle).BackColor = Color.Black
-                    DwmExtendFrameIntoClientArea(Me.Handle, FullGlassmargin)
+                    DwmExtendFrameIntoClientArea(Me.Handle, FrameMargins)
                 Else
-                    Dim FullGlassmargin As New MARGINS(_GlassMargin.Left, _GlassMargin.Right, _GlassMargin.Top, _GlassMargin.Bottom)
+                    Dim FrameMargins As New MARGINS(_GlassMargin.Left, _GlassMargin.Right, _GlassMargin.Top, _GlassMargin.Bottom)
                     FromHandle(Me.Handle).BackColor = Color.Black
-                    DwmExtendFrameIntoClientArea(Me.Handle, FullGlassmargin)
+                    DwmExtendFrameIntoClientArea(Me.Handle, FrameMargins)
                 End If
             Else
                 FromHandle(Me.Handle).BackColor = NormalBackColor
