@@ -122,7 +122,7 @@ Imports System.ComponentModel
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
         Get
             Dim cp As CreateParams = MyBase.CreateParams
-            cp.ExStyle = cp.ExStyle Or 32
+            cp.ExStyle = cp.ExStyle Or &H20 'WS_EX_TRANSPARENT
             ' Text reads Nothing, and Mono cannot create a window with a Nothing caption.
             cp.Caption = String.Empty
             Return cp

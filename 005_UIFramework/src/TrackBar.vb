@@ -64,7 +64,7 @@ Public Class TrackBar
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
         Get
             Dim cp As CreateParams = MyBase.CreateParams
-            cp.ExStyle = cp.ExStyle Or 32
+            cp.ExStyle = cp.ExStyle Or &H20 'WS_EX_TRANSPARENT
             Return cp
         End Get
     End Property
