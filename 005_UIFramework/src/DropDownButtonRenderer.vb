@@ -31,18 +31,18 @@ Public Class DropDownButtonRenderer
         ' This is the center of the arrow area. For example, bounds (80, 0, 20, 23) give the
         ' center (90, 11.5).
         Dim pfArrowCenter As PointF = New PointF(args.Bounds.Width / 2 + args.Bounds.X, args.Bounds.Height / 2 + args.Bounds.Y)
-        Dim pfpa(2) As PointF
+        Dim pfArrowPoints(2) As PointF
         ' The triangle is 5 pixels wide and points down, with its tip 3 pixels below the center.
-        pfpa(0) = New PointF(pfArrowCenter.X - 3, pfArrowCenter.Y)
-        pfpa(1) = New PointF(pfArrowCenter.X + 2, pfArrowCenter.Y)
-        pfpa(2) = New PointF(pfArrowCenter.X, pfArrowCenter.Y + 3)
+        pfArrowPoints(0) = New PointF(pfArrowCenter.X - 3, pfArrowCenter.Y)
+        pfArrowPoints(1) = New PointF(pfArrowCenter.X + 2, pfArrowCenter.Y)
+        pfArrowPoints(2) = New PointF(pfArrowCenter.X, pfArrowCenter.Y + 3)
 
         If state = PushButtonState.Disabled Then
-            surface.FillPolygon(Brushes.DarkGray, pfpa)
-            surface.DrawPolygon(Pens.LightGray, pfpa)
+            surface.FillPolygon(Brushes.DarkGray, pfArrowPoints)
+            surface.DrawPolygon(Pens.LightGray, pfArrowPoints)
         Else
-            surface.FillPolygon(Brushes.Black, pfpa)
-            surface.DrawPolygon(Pens.DimGray, pfpa)
+            surface.FillPolygon(Brushes.Black, pfArrowPoints)
+            surface.DrawPolygon(Pens.DimGray, pfArrowPoints)
         End If
     End Sub
 
