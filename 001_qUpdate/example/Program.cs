@@ -1,9 +1,5 @@
 namespace qUpdateExample
 {
-    // Libs
-
-    // ManageStd
-
     using System;
     using System.IO;
     using System.Reflection;

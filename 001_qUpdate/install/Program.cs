@@ -1,9 +1,5 @@
 namespace install
 {
-    // Libs
-
-    // ManageStd
-
     using System;
     using System.Diagnostics;
     using System.IO;

@@ -1,9 +1,5 @@
 namespace qUpdate
 {
-    // Libs
-
-    // ManageStd
-
     using System.Diagnostics;
     using System.Windows.Forms;
 

@@ -1,10 +1,5 @@
 namespace qUpdate
 {
-    // Libs
-
-    // ManageStd
-
-
     using System.Security.Cryptography;
 
     public static class RSAHelper

@@ -1,9 +1,5 @@
 namespace qUpdate
 {
-    // Libs
-
-    // ManageStd
-
     using System;
 
     using System.Net;

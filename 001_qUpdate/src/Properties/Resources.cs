@@ -1,9 +1,5 @@
 namespace qUpdate.Properties
 {
-    // Libs
-
-    // ManageStd
-
     using System.IO;
 
     // The two files embedded by qUpdate.csproj (EmbeddedResource with LogicalName), read out as byte[].
