@@ -78,7 +78,7 @@ namespace DownloaderTests
                 Assert.Equal(1, Finished);
                 Assert.Equal(100, Progress[Progress.Count - 1].Percentage);
                 Assert.Equal(50000, Progress[Progress.Count - 1][SizeUnit.Bytes]);
-                Assert.Equal(49, Progress[Progress.Count - 1].get_TotalBytes(SizeUnit.Kilobytes));
+                Assert.Equal(49, Progress[Progress.Count - 1].TotalBytes(SizeUnit.Kilobytes));
                 Assert.Equal(0, Progress[Progress.Count - 1].RemainingTime(TimeUnit.Seconds));
 
                 // The same object downloads again from zero.
@@ -132,8 +132,8 @@ namespace DownloaderTests
             Assert.Equal(1536, e[SizeUnit.Kilobytes]);
             Assert.Equal(2, e[SizeUnit.Megabytes]);   // 1.5 rounds to even
             Assert.Equal(0, e[SizeUnit.Gigabytes]);
-            Assert.Equal(1048576, e.get_TotalBytes(SizeUnit.Kilobytes));
-            Assert.Equal(1, e.get_TotalBytes(SizeUnit.Gigabytes));
+            Assert.Equal(1048576, e.TotalBytes(SizeUnit.Kilobytes));
+            Assert.Equal(1, e.TotalBytes(SizeUnit.Gigabytes));
             Assert.Equal(768, e.DownloadSpeed);
             // (1073741824 - 1572864) / 786432 B/s = 1363.33 s
             Assert.Equal(1363, e.RemainingTime(TimeUnit.Seconds));

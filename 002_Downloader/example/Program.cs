@@ -19,7 +19,7 @@ namespace DownloadExample
             string Target = args.Length > 1 ? args[1] : Download.FileName(args[0]);
             Download.DownloadProgressChanged += (s, e) =>
                 Console.WriteLine("{0,3} %  {1} von {2} KB  {3} KB/s  {4} Sekunden verbleibend",
-                    e.Percentage, e[Downloader.SizeUnit.Kilobytes], e.get_TotalBytes(Downloader.SizeUnit.Kilobytes),
+                    e.Percentage, e[Downloader.SizeUnit.Kilobytes], e.TotalBytes(Downloader.SizeUnit.Kilobytes),
                     e.DownloadSpeed, e.RemainingTime(Downloader.TimeUnit.Seconds));
             Download.DownloadFinished += (s, e) =>
                 Console.WriteLine("Fertig: {0} in {1} ms", Target, e.ElapsedTime);

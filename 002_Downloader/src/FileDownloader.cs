@@ -284,7 +284,7 @@ namespace Downloader
         }
 
         [Description("Gibt die Gesamthöhe des Downloadvorgangs zurück.")]
-        public int get_TotalBytes(SizeUnit SizeUnit)
+        public int TotalBytes(SizeUnit SizeUnit)
         {
             if (SizeUnit == SizeUnit.Bytes)
             {
@@ -369,7 +369,7 @@ namespace Downloader
         }
 
         [System.ComponentModel.Description("Die Gesamthöhe des Downloadvorgangs.")]
-        public int get_TotalBytes(SizeUnit SizeUnit)
+        public int TotalBytes(SizeUnit SizeUnit)
         {
             if (SizeUnit == SizeUnit.Bytes)
             {

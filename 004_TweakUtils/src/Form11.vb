@@ -53,7 +53,7 @@ Public Class Form11
                            Me.MetroProgress1.Value = CLng(e.Percentage)
                        End Sub)
         Me.BeginInvoke(Sub()
-                           Me.Label1.Text = e.BytesReceived(SizeUnit.Kilobytes) & " KB von " & e.get_TotalBytes(SizeUnit.Kilobytes) & " KB"
+                           Me.Label1.Text = e.BytesReceived(SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(SizeUnit.Kilobytes) & " KB"
                        End Sub)
         Me.BeginInvoke(Sub()
                            Me.Label2.Text = e.Percentage.ToString & " %"

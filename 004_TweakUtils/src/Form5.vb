@@ -42,13 +42,13 @@ Public Class Form5
     ''' </summary>
     Private Sub Download_DownloadProgressChanged(sender As Object, e As Downloader.DownloadProgressChangedEventArgs) Handles Download.DownloadProgressChanged
         If SizeUnit = Downloader.SizeUnit.Bytes Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Bytes) & " B von " & e.get_TotalBytes(Downloader.SizeUnit.Bytes) & " B"))
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Bytes) & " B von " & e.TotalBytes(Downloader.SizeUnit.Bytes) & " B"))
         ElseIf SizeUnit = Downloader.SizeUnit.Kilobytes Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Kilobytes) & " KB von " & e.get_TotalBytes(Downloader.SizeUnit.Kilobytes) & " KB"))
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Kilobytes) & " KB von " & e.TotalBytes(Downloader.SizeUnit.Kilobytes) & " KB"))
         ElseIf SizeUnit = Downloader.SizeUnit.Megabytes Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Megabytes) & " MB von " & e.get_TotalBytes(Downloader.SizeUnit.Megabytes) & " MB"))
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Megabytes) & " MB von " & e.TotalBytes(Downloader.SizeUnit.Megabytes) & " MB"))
         ElseIf SizeUnit = Downloader.SizeUnit.Gigabytes Then
-            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Gigabytes) & " GB von " & e.get_TotalBytes(Downloader.SizeUnit.Gigabytes) & " GB"))
+            BeginInvoke(New MethodInvoker(Sub() Label2.Text = e.BytesReceived(Downloader.SizeUnit.Gigabytes) & " GB von " & e.TotalBytes(Downloader.SizeUnit.Gigabytes) & " GB"))
         End If
         ' The bar's Value is a Long with range 0 to 100.
         BeginInvoke(New MethodInvoker(Sub() MetroProgress1.Value = CLng(e.Percentage)))
