@@ -124,8 +124,8 @@ namespace Downloader
         {
             bool DownloadFile = default(bool);
             FileStream LocalFileStream = default(FileStream);
-            BinaryReader StreamReader = default(BinaryReader);
-            Stream FileStream = default(Stream);
+            BinaryReader ResponseReader = default(BinaryReader);
+            Stream ResponseStream = default(Stream);
             HttpWebResponse Response = default(HttpWebResponse);
 
             // Each call is a new download: the counters, the stopwatch and the cancel flag start
@@ -156,10 +156,10 @@ namespace Downloader
             using (Response)
 
 
-            using (FileStream = Response.GetResponseStream())
+            using (ResponseStream = Response.GetResponseStream())
 
 
-            using (StreamReader = new BinaryReader(FileStream))
+            using (ResponseReader = new BinaryReader(ResponseStream))
 
             using (LocalFileStream = new FileStream(LocalFile, FileMode.Create, FileAccess.Write))
             {
@@ -187,7 +187,7 @@ namespace Downloader
 
                     // Reads up to 4097 bytes, the full length of Buffer. A return of 0 means the
                     // response stream has ended, and only that case leaves the loop.
-                    _BytesRead = StreamReader.Read(Buffer, 0, 4097);
+                    _BytesRead = ResponseReader.Read(Buffer, 0, 4097);
                     // The count is added before the zero test, which is harmless because adding 0
                     // changes nothing. The checked add throws OverflowException once more than
                     // int.MaxValue bytes (about 2 GiB) have been received.
