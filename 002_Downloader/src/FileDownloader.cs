@@ -122,7 +122,6 @@ namespace Downloader
 
         public bool DownloadFile()
         {
-            bool DownloadFile = default(bool);
             FileStream LocalFileStream = default(FileStream);
             BinaryReader ResponseReader = default(BinaryReader);
             Stream ResponseStream = default(Stream);
@@ -180,9 +179,8 @@ namespace Downloader
                         {
                             DownloadAbortedEvent(this, new System.EventArgs());
                         }
-                        // This returns false, because DownloadFile is set only on completion.
                         // Aborted runs skip StopWatch.Stop and DownloadFinished.
-                        return DownloadFile;
+                        return false;
                     }
 
                     // Reads up to 4097 bytes, the full length of Buffer. A return of 0 means the
@@ -229,8 +227,7 @@ namespace Downloader
                 DownloadFinishedEvent(this, new DownloadFinishedEventArgs(_ElapsedTime));
             }
 
-            DownloadFile = true;
-            return DownloadFile;
+            return true;
         }
 
         public bool CancelDownload()
