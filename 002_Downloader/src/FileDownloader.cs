@@ -264,15 +264,15 @@ namespace Downloader
                     // Rounds to the nearest unit. Example: 1536 bytes / 1024 = 1.5, which rounds
                     // to 2 because Math.Round uses banker's rounding. 512 bytes gives 0.5, which
                     // rounds to 0.
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024);
                 }
                 else if (SizeUnit == SizeUnit.Megabytes)
                 {
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024 / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024 / 1024);
                 }
                 else if (SizeUnit == SizeUnit.Gigabytes)
                 {
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024 / (double)1024 / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024 / 1024 / 1024);
                 }
                 // This is reached only for an integer cast to SizeUnit that is not one of the four
                 // named values.
@@ -291,15 +291,15 @@ namespace Downloader
             }
             else if (SizeUnit == SizeUnit.Kilobytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024);
             }
             else if (SizeUnit == SizeUnit.Megabytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024 / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024 / 1024);
             }
             else if (SizeUnit == SizeUnit.Gigabytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024 / (double)1024 / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024 / 1024 / 1024);
             }
             return default(int);
         }
@@ -351,15 +351,15 @@ namespace Downloader
                 }
                 else if (SizeUnit == SizeUnit.Kilobytes)
                 {
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024);
                 }
                 else if (SizeUnit == SizeUnit.Megabytes)
                 {
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024 / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024 / 1024);
                 }
                 else if (SizeUnit == SizeUnit.Gigabytes)
                 {
-                    return (int)Math.Round(Math.Round(_BytesReceived / (double)1024 / (double)1024 / (double)1024));
+                    return (int)Math.Round(_BytesReceived / (double)1024 / 1024 / 1024);
                 }
                 return default(int);
             }
@@ -374,15 +374,15 @@ namespace Downloader
             }
             else if (SizeUnit == SizeUnit.Kilobytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024);
             }
             else if (SizeUnit == SizeUnit.Megabytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024 / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024 / 1024);
             }
             else if (SizeUnit == SizeUnit.Gigabytes)
             {
-                return (int)Math.Round(Math.Round(_TotalBytes / (double)1024 / (double)1024 / (double)1024));
+                return (int)Math.Round(_TotalBytes / (double)1024 / 1024 / 1024);
             }
             return default(int);
         }
