@@ -308,8 +308,8 @@ namespace TweakUtils
                 // timer. A later orientation change does not rebuild it.
                 if (Style == ProgressBarStyle.Marquee)
                 {
-                    this.Resize -= new EventHandler(ResizeEvent_1);
-                    this.Resize -= new EventHandler(ResizeEvent_2);
+                    this.Resize -= new EventHandler(ResizeHorizontalMarquee);
+                    this.Resize -= new EventHandler(ResizeVerticalMarquee);
                     switch (Orientation)
                     {
                         case BarOrientation.Horizontal:
@@ -317,12 +317,12 @@ namespace TweakUtils
                             marqueeRect = new Rectangle(-MarqueeLength, 0, MarqueeLength, Height);
                             // Only the handler for the current orientation stays attached; both
                             // are removed above, so choosing marquee again does not stack them.
-                            this.Resize += new EventHandler(ResizeEvent_1);
+                            this.Resize += new EventHandler(ResizeHorizontalMarquee);
                             break;
                         case BarOrientation.Vertical:
                             tmr.Stop();
                             marqueeRect = new Rectangle(0, Height + MarqueeLength, Width, MarqueeLength);
-                            this.Resize += new EventHandler(ResizeEvent_2);
+                            this.Resize += new EventHandler(ResizeVerticalMarquee);
                             break;
                     }
 
@@ -346,12 +346,12 @@ namespace TweakUtils
             }
         }
 
-        private void ResizeEvent_1(object sender, EventArgs e)
+        private void ResizeHorizontalMarquee(object sender, EventArgs e)
         {
             marqueeRect.Height = this.Height;
         }
 
-        private void ResizeEvent_2(object sender, EventArgs e)
+        private void ResizeVerticalMarquee(object sender, EventArgs e)
         {
             marqueeRect.Width = this.Width;
         }
