@@ -44,12 +44,12 @@ namespace TweakUtils
         public static void AddItem(ControlPanelItem item)
         {
             /* Main entries */
-            RegistryKey classesRoot = Registry.ClassesRoot.OpenSubKey("CLSID", true);
+            RegistryKey clsid = Registry.ClassesRoot.OpenSubKey("CLSID", true);
             // CreateSubKey on an existing key opens it, so calling AddItem again overwrites values
             // instead of failing.
-            classesRoot.CreateSubKey(item.Guid).Close();
+            clsid.CreateSubKey(item.Guid).Close();
 
-            RegistryKey controlPanelEntry = classesRoot.OpenSubKey(item.Guid, true);
+            RegistryKey controlPanelEntry = clsid.OpenSubKey(item.Guid, true);
             // The unnamed default value is the name Control Panel shows; InfoTip becomes the hover
             // text.
             controlPanelEntry.SetValue(null, item.Name, RegistryValueKind.String);
@@ -85,16 +85,16 @@ namespace TweakUtils
             shellFolder.SetValue("Attributes", 30, RegistryValueKind.DWord);
             shellFolder.Close();
             controlPanelEntry.Close();
-            classesRoot.Close();
+            clsid.Close();
 
             /* Namespace register */
             RegistryKey cpanel = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", true);
             // Without this NameSpace entry the CLSID keys alone don't make the item appear in
             // Control Panel.
             cpanel.CreateSubKey(item.Guid).Close();
-            RegistryKey controlPanelEntry2 = cpanel.OpenSubKey(item.Guid, true);
-            controlPanelEntry2.SetValue(null, item.Name, RegistryValueKind.String);
-            controlPanelEntry2.Close();
+            RegistryKey nameSpaceEntry = cpanel.OpenSubKey(item.Guid, true);
+            nameSpaceEntry.SetValue(null, item.Name, RegistryValueKind.String);
+            nameSpaceEntry.Close();
             cpanel.Close();
         }
 
