@@ -14,7 +14,7 @@ namespace TweakUtils
         /// <summary>
         /// Asked each time WPF requeries, so it should be cheap and free of side effects.
         /// </summary>
-        private readonly Func<bool> canExecuteElevator;
+        private readonly Func<bool> canExecuteEvaluator;
 
         /// <summary>
         /// Hooking into RequerySuggested lets WPF re-evaluate CanExecute on input and focus changes
@@ -32,11 +32,11 @@ namespace TweakUtils
         /// uses a separate method to determine if it can be executed.
         /// </summary>
         /// <param name="task">The task to perform upon execution</param>
-        /// <param name="canExecuteElevator">The task to determine if this command is active</param>
-        public RelayCommand(Action task, Func<bool> canExecuteElevator)
+        /// <param name="canExecuteEvaluator">The task to determine if this command is active</param>
+        public RelayCommand(Action task, Func<bool> canExecuteEvaluator)
         {
             this.task = task;
-            this.canExecuteElevator = canExecuteElevator;
+            this.canExecuteEvaluator = canExecuteEvaluator;
         }
 
         /// <summary>
@@ -57,7 +57,7 @@ namespace TweakUtils
         public bool CanExecute(object parameter)
         {
             // The parameter is ignored, so CommandParameter bindings have no effect.
-            return canExecuteElevator();
+            return canExecuteEvaluator();
         }
 
         /// <summary>
