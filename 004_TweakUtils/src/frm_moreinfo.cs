@@ -20,9 +20,9 @@ namespace TweakUtils {
     private const int CP_NOCLOSE_BUTTON = 0x200;
     protected override CreateParams CreateParams {
       get {
-        CreateParams etParams = base.CreateParams;
-        etParams.ClassStyle = etParams.ClassStyle | CP_NOCLOSE_BUTTON;
-        return etParams;
+        CreateParams cp = base.CreateParams;
+        cp.ClassStyle = cp.ClassStyle | CP_NOCLOSE_BUTTON;
+        return cp;
       }
     }
 
@@ -55,14 +55,14 @@ namespace TweakUtils {
     }
 
     private void tile3_Click(object sender, EventArgs e) {
-      var graphics = new frm_powersupply(this);
-      graphics.Show();
+      var powerSupply = new frm_powersupply(this);
+      powerSupply.Show();
       Hide();
     }
 
     private void tile12_Click(object sender, EventArgs e) {
-      var graphics = new frm_usbctrl(this);
-      graphics.Show();
+      var usbControllers = new frm_usbctrl(this);
+      usbControllers.Show();
       Hide();
     }
 
@@ -85,32 +85,32 @@ namespace TweakUtils {
     }
 
     private void tile13_Click(object sender, EventArgs e) {
-      var graphics = new frm_bios(this);
-      graphics.Show();
+      var bios = new frm_bios(this);
+      bios.Show();
       Hide();
     }
 
     private void tile10_Click(object sender, EventArgs e) {
-      var graphics = new frm_boot(this);
-      graphics.Show();
+      var boot = new frm_boot(this);
+      boot.Show();
       Hide();
     }
 
     private void tile7_Click(object sender, EventArgs e) {
-      var graphics = new frm_programs(this);
-      graphics.Show();
+      var programs = new frm_programs(this);
+      programs.Show();
       Hide();
     }
 
     private void tile9_Click(object sender, EventArgs e) {
-      var graphics = new frm_sound(this);
-      graphics.Show();
+      var sound = new frm_sound(this);
+      sound.Show();
       Hide();
     }
 
     private void tile8_Click(object sender, EventArgs e) {
-      var graphics = new frm_msoffice(this);
-      graphics.Show();
+      var office = new frm_msoffice(this);
+      office.Show();
       Hide();
     }
   }
