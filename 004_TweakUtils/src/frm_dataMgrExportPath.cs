@@ -115,13 +115,13 @@ namespace TweakUtils
         void writeSettings(string path)
         {
             // Staging folder is %LocalAppData%\TweakUtils.
-            string path1 = Path.Combine(Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), "TweakUtils");
+            string appData = Path.Combine(Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), "TweakUtils");
             // CreateDirectory does nothing if the folder already exists, so this is fine on every
             // run.
-            System.IO.Directory.CreateDirectory(path1);
+            System.IO.Directory.CreateDirectory(appData);
             // StreamWriter with only a path overwrites any earlier general.txt left in the staging
             // folder.
-            StreamWriter sw = new StreamWriter(Path.Combine(path1, "general.txt"));
+            StreamWriter sw = new StreamWriter(Path.Combine(appData, "general.txt"));
             sw.WriteLine("GodMode=" + Tweak.General.GodMode);
             sw.WriteLine("DeleteConfirmation=" + Tweak.General.DeleteConfirmation);
             sw.WriteLine("AutoReboot=" + Tweak.General.AutoReboot);
@@ -150,7 +150,7 @@ namespace TweakUtils
             sw.Flush();
             sw.Close();
 
-            StreamWriter sw1 = new StreamWriter(Path.Combine(path1, "winsurface.txt"));
+            StreamWriter sw1 = new StreamWriter(Path.Combine(appData, "winsurface.txt"));
             sw1.WriteLine("PaintDesktopVersion=" + Tweak.Surface.PaintDesktopVersion);
             sw1.WriteLine("DisplayTrayItems=" + Tweak.Surface.DisplayTrayItems);
             sw1.WriteLine("AnimateWindows=" + Tweak.Surface.AnimateWindow);
@@ -177,7 +177,7 @@ namespace TweakUtils
             sw1.Flush();
             sw1.Close();
 
-            StreamWriter sw2 = new StreamWriter(Path.Combine(path1, "windows8.txt"));
+            StreamWriter sw2 = new StreamWriter(Path.Combine(appData, "windows8.txt"));
             sw2.WriteLine("LockScreen=" + Tweak.Windows8.EnableLockScreen);
             sw2.WriteLine("Charmbars=" + Tweak.Windows8.EnableCharmbar);
             sw2.WriteLine("HotCorners=" + Tweak.Windows8.EnableHotCorners);
@@ -202,7 +202,7 @@ namespace TweakUtils
             sw2.Flush();
             sw2.Close();
 
-            StreamWriter sw3 = new StreamWriter(Path.Combine(path1, "logon_screen.txt"));
+            StreamWriter sw3 = new StreamWriter(Path.Combine(appData, "logon_screen.txt"));
             sw3.WriteLine("AutoLogin=" + Tweak.Logon.AutoLogin);
             // Title and message are joined with '$' into one line. A '$' inside the title makes
             // the split point ambiguous.
@@ -215,7 +215,7 @@ namespace TweakUtils
             sw3.Flush();
             sw3.Close();
 
-            StreamWriter sw4 = new StreamWriter(Path.Combine(path1, "devices.txt"));
+            StreamWriter sw4 = new StreamWriter(Path.Combine(appData, "devices.txt"));
             sw4.WriteLine("LowDiskSpaceCheck=" + Tweak.Devices.LowDiskSpaceCheck);
             sw4.WriteLine("DriveLetterFirst=" + Tweak.Devices.DriveLetterFirst);
 
@@ -227,11 +227,11 @@ namespace TweakUtils
             {
                 // The "/" directory puts each file at the archive root, with no staging path
                 // inside the zip.
-                zf.AddFile(Path.Combine(path1, "general.txt"), "/");
-                zf.AddFile(Path.Combine(path1, "winsurface.txt"), "/");
-                zf.AddFile(Path.Combine(path1, "windows8.txt"), "/");
-                zf.AddFile(Path.Combine(path1, "logon_screen.txt"), "/");
-                zf.AddFile(Path.Combine(path1, "devices.txt"), "/");
+                zf.AddFile(Path.Combine(appData, "general.txt"), "/");
+                zf.AddFile(Path.Combine(appData, "winsurface.txt"), "/");
+                zf.AddFile(Path.Combine(appData, "windows8.txt"), "/");
+                zf.AddFile(Path.Combine(appData, "logon_screen.txt"), "/");
+                zf.AddFile(Path.Combine(appData, "devices.txt"), "/");
                 // Save writes the whole archive to the user's path and replaces a file already
                 // there.
                 zf.Save(path);
@@ -239,11 +239,11 @@ namespace TweakUtils
 
             // The staging files are removed only after the archive has been saved. If an earlier
             // step throws, they remain in the staging folder.
-            File.Delete(Path.Combine(path1, "general.txt"));
-            File.Delete(Path.Combine(path1, "winsurface.txt"));
-            File.Delete(Path.Combine(path1, "windows8.txt"));
-            File.Delete(Path.Combine(path1, "logon_screen.txt"));
-            File.Delete(Path.Combine(path1, "devices.txt"));
+            File.Delete(Path.Combine(appData, "general.txt"));
+            File.Delete(Path.Combine(appData, "winsurface.txt"));
+            File.Delete(Path.Combine(appData, "windows8.txt"));
+            File.Delete(Path.Combine(appData, "logon_screen.txt"));
+            File.Delete(Path.Combine(appData, "devices.txt"));
             MessageBox.Show("Your settings were exported successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information);
             // The home form is shown before this dialog closes, so the user always has a window to
             // return to.
