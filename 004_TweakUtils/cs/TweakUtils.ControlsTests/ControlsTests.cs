@@ -4,7 +4,7 @@ using Xunit;
 
 namespace TweakUtils.ControlsTests
 {
-    // These classes serve no job of the program but being built: one test uses them as built.
+    // Nothing in the program uses these classes: one test uses them as built.
     public class ControlsTests
     {
         [Fact]
