@@ -135,7 +135,7 @@ Public Class SystemInformationTests
             Dim details = Application.OpenForms.OfType(Of Form8).Single()
             ' The first pass shows the first sample of core 0 (0) in place of the designer's "100 %".
             WaitFor(Function() details.MetroLabel9.Text <> "100 %")
-            Dim measuring = CType(GetType(Form8).GetField("Processor", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(details), Thread)
+            Dim measuring = CType(GetType(Form8).GetField("MeasuringThread", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(details), Thread)
             details.Close()
             ' Its thread leaves the loop, so it cannot keep the program running.
             WaitFor(Function() Not measuring.IsAlive)

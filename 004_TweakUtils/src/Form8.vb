@@ -4,7 +4,7 @@ Public Class Form8
     ''' The thread is created once per form and can be started only once, so each showing of the
     ''' window needs a new Form8.
     ''' </summary>
-    Dim Processor As New System.Threading.Thread(AddressOf StartMeasuring) With {.IsBackground = True}
+    Dim MeasuringThread As New System.Threading.Thread(AddressOf StartMeasuring) With {.IsBackground = True}
     Dim StopMeasuring As Boolean
 
     Private Sub StartMeasuring()
@@ -73,7 +73,7 @@ Public Class Form8
         ' Under Mono, Abort does not end a thread that waits in Invoke: the loop ends at the flag, and
         ' as a background thread it cannot keep the program running after the window closes.
         StopMeasuring = True
-        Processor.Abort()
+        MeasuringThread.Abort()
     End Sub
 
     Private Sub Form8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -96,9 +96,9 @@ Public Class Form8
         MetroLabel14.BackColor = Color.Transparent
         MetroLabel15.BackColor = Color.Transparent
         MetroLabel16.BackColor = Color.Transparent
-        Processor.Priority = Threading.ThreadPriority.Highest
+        MeasuringThread.Priority = Threading.ThreadPriority.Highest
         ' Started in Load, when the window handle already exists, which Invoke needs.
-        Processor.Start()
+        MeasuringThread.Start()
     End Sub
 End Class
 End Namespace
