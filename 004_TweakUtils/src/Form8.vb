@@ -20,49 +20,49 @@ Public Class Form8
             Invoke(Sub()
                        ' The text is read back from the bar, so the label always matches what the
                        ' bar shows.
-                       MetroLabel9.Text = CStr(MetroProgress1.Value) & " %"
+                       MetroLabel9.Text = MetroProgress1.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress2.Value = Math.Round(Core2.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel10.Text = CStr(MetroProgress2.Value) & " %"
+                       MetroLabel10.Text = MetroProgress2.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress3.Value = Math.Round(Core3.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel11.Text = CStr(MetroProgress3.Value) & " %"
+                       MetroLabel11.Text = MetroProgress3.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress4.Value = Math.Round(Core4.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel12.Text = CStr(MetroProgress4.Value) & " %"
+                       MetroLabel12.Text = MetroProgress4.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress5.Value = Math.Round(Core5.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel13.Text = CStr(MetroProgress5.Value) & " %"
+                       MetroLabel13.Text = MetroProgress5.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress6.Value = Math.Round(Core6.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel14.Text = CStr(MetroProgress6.Value) & " %"
+                       MetroLabel14.Text = MetroProgress6.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress7.Value = Math.Round(Core7.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel15.Text = CStr(MetroProgress7.Value) & " %"
+                       MetroLabel15.Text = MetroProgress7.Value & " %"
                    End Sub)
             Invoke(Sub()
                        MetroProgress8.Value = Math.Round(Core8.NextValue, 1)
                    End Sub)
             Invoke(Sub()
-                       MetroLabel16.Text = CStr(MetroProgress8.Value) & " %"
+                       MetroLabel16.Text = MetroProgress8.Value & " %"
                    End Sub)
             ' One pass takes about 700 ms plus the time spent in the Invoke calls.
             System.Threading.Thread.Sleep(700)
