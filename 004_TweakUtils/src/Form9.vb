@@ -62,7 +62,7 @@ Public Class Form9
         message.Message = Me.TextBox2.Text
 
         'Ist die Strg+Alt+Entf Abfrage aktiviert?
-        If Me.MetroSwitch1.SwitchState = 0 Then
+        If Me.MetroSwitch1.SwitchState = UIFramework.SwitchState.Left Then
 
             'Ja, Einstellung übernehmen
             LogonScreen.UseStrgAltEntf = True
