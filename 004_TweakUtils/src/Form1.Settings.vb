@@ -391,8 +391,8 @@ Partial Public Class Form1
 
 #Region "Darstellung"
     Sub ReadRepresentationSettings()
-        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf"))
-        For Each line In readgeneral
+        Dim readrepresentation = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "representation.sf"))
+        For Each line In readrepresentation
             ' The underscore in "Border_Width" keeps this branch from also matching the
             ' "PaddedBorderWidth" line, which contains "BorderWidth". The key must stay the same
             ' as the one WriteRepresentationSettings writes.
@@ -529,8 +529,8 @@ Partial Public Class Form1
 
 #Region "Geräte"
     Sub ReadDevicesSettings()
-        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf"))
-        For Each line In readgeneral
+        Dim readdevices = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "devices.sf"))
+        For Each line In readdevices
             If line.Contains("LowDiskSpaceCheck") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
                 LowDiskSpaceCheck = linesplit(1)
@@ -611,8 +611,8 @@ Partial Public Class Form1
     ''' Same line format and first-match rules as ReadGeneralSettings.
     ''' </summary>
     Sub ReadSecuritySettings()
-        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf"))
-        For Each line In readgeneral
+        Dim readsecurity = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "security.sf"))
+        For Each line In readsecurity
             If line.Contains("CMDAccess") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
                 CMDAccess = linesplit(1)
@@ -700,8 +700,8 @@ Partial Public Class Form1
     ''' in any later key, so its branch cannot catch the other screen keys.
     ''' </summary>
     Sub ReadWindows8Settings()
-        Dim readgeneral = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf"))
-        For Each line In readgeneral
+        Dim readwindows8 = System.IO.File.ReadAllLines(IO.Path.Combine(My.Application.Info.DirectoryPath, "settings", "windows8.sf"))
+        For Each line In readwindows8
             If line.Contains("LockScreen") Then
                 Dim linesplit = System.Text.RegularExpressions.Regex.Split(line, ":")
                 LockScreen = linesplit(1)
