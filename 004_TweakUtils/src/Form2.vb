@@ -463,13 +463,13 @@ Partial Public Class Form2
 
         ' SelectedIndex is -1 when nothing is selected. The index is passed to Drives unchanged,
         ' so ComboBox2's items must be in the same order as the entries in Drives.
-        Dim L As Integer = ComboBox2.SelectedIndex
+        Dim DriveIndex As Integer = ComboBox2.SelectedIndex
 
-        TextBox39.Text = Drives.Name(L)
-        TextBox40.Text = Drives.Capacity(L, True)
-        TextBox41.Text = Drives.FreeSpace(L, True)
-        TextBox42.Text = Drives.Format(L)
-        TextBox43.Text = Drives.Type(L).ToString
+        TextBox39.Text = Drives.Name(DriveIndex)
+        TextBox40.Text = Drives.Capacity(DriveIndex, True)
+        TextBox41.Text = Drives.FreeSpace(DriveIndex, True)
+        TextBox42.Text = Drives.Format(DriveIndex)
+        TextBox43.Text = Drives.Type(DriveIndex).ToString
 
     End Sub
 
