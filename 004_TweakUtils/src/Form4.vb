@@ -91,12 +91,9 @@ Public Class Form4
     Private Sub CommandLink2_Click(sender As Object, e As EventArgs) Handles CommandLink2.Click
         Dim Credential As New Net.NetworkCredential
         CredentialDialog.ShowCredentialDialog("Verifizierung", "Bitte geben Sie den Benutzernamen und das alte Passwort an um das Passwort ändern zu können.", Credential, Nothing)
-        Dim StrValueEntry = MD5StringHash(Credential.Password)
-        If StrValueEntry = CStr(AccountsRegKey.GetValue(Credential.UserName)) Then
-            Dim res = Dialog1.ShowDialog
-            If res = DialogResult.OK Then
-                Dim NewPassword$ = My.Settings.NewPassword
-                Dim NewValue$ = MD5StringHash(NewPassword)
+        If MD5StringHash(Credential.Password) = CStr(AccountsRegKey.GetValue(Credential.UserName)) Then
+            If Dialog1.ShowDialog = DialogResult.OK Then
+                Dim NewValue$ = MD5StringHash(My.Settings.NewPassword)
                 My.Settings.NewPassword = Nothing
                 AccountsRegKey.SetValue(Credential.UserName, NewValue)
                 MessageBox.Show("Das Passwort wurde erfolgreich geändert.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -111,8 +108,7 @@ Public Class Form4
     Private Sub CommandLink3_Click(sender As Object, e As EventArgs) Handles CommandLink3.Click
         Dim Credential As New Net.NetworkCredential
         CredentialDialog.ShowCredentialDialog("Verifizierung", "Geben Sie den Benutzernamen und das Passwort an um den Benutzer zu löschen.", Credential, Nothing)
-        Dim StrValueEntry = MD5StringHash(Credential.Password)
-        If StrValueEntry = CStr(AccountsRegKey.GetValue(Credential.UserName)) Then
+        If MD5StringHash(Credential.Password) = CStr(AccountsRegKey.GetValue(Credential.UserName)) Then
             AccountsRegKey.DeleteValue(Credential.UserName)
             MessageBox.Show("Der Benutzer wurde erfolgreich gelöscht.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
@@ -132,8 +128,7 @@ Public Class Form4
             MessageBox.Show("Der Benutzer existiert bereits. Sein Passwort ändern Sie mit ""Passwort ändern"".", "Benutzer vorhanden", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        Dim StrValue$ = MD5StringHash(Credential.Password)
-        AccountsRegKey.SetValue(StrName, StrValue, RegistryValueKind.String)
+        AccountsRegKey.SetValue(StrName, MD5StringHash(Credential.Password), RegistryValueKind.String)
         MessageBox.Show("Der Benutzer wurde erfolgreich erstellt.", "Erfolg", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ListBox1.Items.Clear()
         ListBox1.Items.AddRange(AccountsRegKey.GetValueNames)
