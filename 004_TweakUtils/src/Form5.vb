@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Threading
-Imports Windows.Net
 Imports Microsoft.WindowsAPICodePack.Taskbar
 
 Namespace TweakUtils
