@@ -977,11 +977,11 @@ Partial Public Class Form1
         ShellFolder.SetValue("Attributes", (&H10 + &H4 + &H2 + &H8), Microsoft.Win32.RegistryValueKind.DWord)
         'Folgender Quelltext trägt die Apllikation in die Windows Systemsteuerung ein. (Eine Art 'Fake-Eintrag'), sodass TweakUtils
         'in der Windows Systemsteuerung auffindbar ist.
-        Dim key2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
-        key2.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}").Close()
-        Dim TweakUtilsKey2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
-        TweakUtilsKey2.SetValue(Nothing, "Fügt TweakUtils zur Systemsteuerung hinzu ...", Microsoft.Win32.RegistryValueKind.String)
-        For Each OpenKey In {TweakUtilsKey2, key2, ShellFolder, cmdkey, DefaultIcon, TweakUtilsKey, key}
+        Dim NameSpaceKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
+        NameSpaceKey.CreateSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}").Close()
+        Dim NameSpaceTweakUtilsKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace\{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}", True)
+        NameSpaceTweakUtilsKey.SetValue(Nothing, "Fügt TweakUtils zur Systemsteuerung hinzu ...", Microsoft.Win32.RegistryValueKind.String)
+        For Each OpenKey In {NameSpaceTweakUtilsKey, NameSpaceKey, ShellFolder, cmdkey, DefaultIcon, TweakUtilsKey, key}
             OpenKey.Close()
         Next
     End Sub

@@ -12,9 +12,9 @@ Partial Public Class Form1
     Private GadgetVersionShown As Boolean
 
     Public Sub RemoveTweakUtilsFromControlPanel()
-        Dim mk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("CLSID", True)
-        mk.DeleteSubKeyTree("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
-        mk.Close()
+        Dim ClsidKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("CLSID", True)
+        ClsidKey.DeleteSubKeyTree("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
+        ClsidKey.Close()
         Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\ControlPanel\NameSpace", True)
         key.DeleteSubKey("{D14ED2E1-C75B-443c-BD7C-FC03B2F08C19}")
         key.Close()
